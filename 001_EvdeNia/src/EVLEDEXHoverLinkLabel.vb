@@ -1,0 +1,29 @@
+Public Class EVLEDEXHoverLinkLabel
+    Inherits LinkLabel
+
+    Public Property HoverColor As Color = System.Drawing.Color.LightBlue
+    Public Property NormalForeColor As Color = System.Drawing.Color.Black
+
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'EVLEDEXHoverLinkLabel
+        '
+        Me.Name = "EVLEDEXHoverLinkLabel"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    ''' <summary>
+    ''' MouseHover waits for the pointer to rest, so the colour changes after a short delay.
+    ''' </summary>
+    Private Sub MeHover() Handles Me.MouseHover
+        Me.ForeColor = HoverColor
+
+    End Sub
+
+    Private Sub MeLeave() Handles Me.MouseLeave
+        Me.ForeColor = NormalForeColor
+    End Sub
+
+End Class

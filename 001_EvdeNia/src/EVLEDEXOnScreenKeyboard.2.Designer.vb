@@ -1,0 +1,53 @@
+Partial Public Class EVLEDEXOnScreenKeyboard
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents cmdB As System.Windows.Forms.Button
+    Friend WithEvents cmdN As System.Windows.Forms.Button
+    Friend WithEvents cmdM As System.Windows.Forms.Button
+    Friend WithEvents cmdCommaLessThan As System.Windows.Forms.Button
+    Friend WithEvents cmdFullStopGreaterThan As System.Windows.Forms.Button
+    Friend WithEvents cmdUp As System.Windows.Forms.Button
+    Friend WithEvents cmdShift2 As System.Windows.Forms.Button
+    Friend WithEvents storeCurrentWindow As System.Windows.Forms.Timer
+    Friend WithEvents MainLayout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents ZXCVBNM As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents QWERTYUIOP As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents ASDFGHJKL As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmdCtrl As System.Windows.Forms.Button
+    Friend WithEvents cmdSymbolsAndNumbers As System.Windows.Forms.Button
+    Friend WithEvents cmdSmilies As System.Windows.Forms.Button
+    Friend WithEvents cmdSpace As System.Windows.Forms.Button
+    Friend WithEvents cmdRight As System.Windows.Forms.Button
+    Friend WithEvents cmdDown As System.Windows.Forms.Button
+    Friend WithEvents cmdLeft As System.Windows.Forms.Button
+    Friend WithEvents cmdHide As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents repeatTimer As System.Windows.Forms.Timer
+    Friend WithEvents keepRepeating As System.Windows.Forms.Timer
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents cmdF1 As System.Windows.Forms.Button
+    Friend WithEvents cmdF2 As System.Windows.Forms.Button
+    Friend WithEvents cmdF3 As System.Windows.Forms.Button
+    Friend WithEvents cmdF4 As System.Windows.Forms.Button
+    Friend WithEvents cmdF5 As System.Windows.Forms.Button
+    Friend WithEvents cmdF6 As System.Windows.Forms.Button
+    Friend WithEvents cmdF7 As System.Windows.Forms.Button
+    Friend WithEvents cmdF8 As System.Windows.Forms.Button
+    Friend WithEvents cmdF9 As System.Windows.Forms.Button
+    Friend WithEvents cmdF10 As System.Windows.Forms.Button
+    Friend WithEvents cmdLock As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DefaultThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlueThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RedAndBlackThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenAndBlackThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlueAndBlackThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrangeThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OrangeAndBlackThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MagentaThemeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,58 @@
+Imports System.Drawing.Drawing2D
+Friend Class PRILANEXGradientMode
+
+    ''' <summary>
+    ''' Vertical matches radioTopToBottom, the button checked when the form opens. The caller reads
+    ''' this after OK; Cancel does not undo a choice already made.
+    ''' </summary>
+    Public Property gMode As LinearGradientMode = LinearGradientMode.Vertical
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub PRILANEXGradientMode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Draws the preview for gMode before the form first appears.
+        RefreshGradient()
+
+
+    End Sub
+
+    Private Sub RefreshGradient()
+        Dim b As New Bitmap(imageDisp.Width, imageDisp.Height)
+        Dim g As Graphics = Graphics.FromImage(b)
+        ' Fixed at 100 by 100, the designer size of imageDisp, so the gradient fills the whole
+        ' bitmap.
+        Dim rect As New Rectangle(0, 0, 100, 100)
+        Using lgb As New LinearGradientBrush(rect, Color.Blue, Color.Red, gMode)
+            g.FillRectangle(lgb, rect)
+        End Using
+        imageDisp.Image = b
+    End Sub
+    
+    Private Sub radioTopToBottom_CheckedChanged(sender As Object, e As EventArgs) Handles radioTopToBottom.CheckedChanged
+        gMode = LinearGradientMode.Vertical
+        RefreshGradient()
+    End Sub
+
+    Private Sub radioHorizontal_CheckedChanged(sender As Object, e As EventArgs) Handles radioHorizontal.CheckedChanged
+        gMode = LinearGradientMode.Horizontal
+        RefreshGradient()
+    End Sub
+
+    Private Sub radioDiag1_CheckedChanged(sender As Object, e As EventArgs) Handles radioDiag1.CheckedChanged
+        gMode = LinearGradientMode.BackwardDiagonal
+        RefreshGradient()
+    End Sub
+
+    Private Sub radioDiag2_CheckedChanged(sender As Object, e As EventArgs) Handles radioDiag2.CheckedChanged
+        gMode = LinearGradientMode.ForwardDiagonal
+        RefreshGradient()
+    End Sub
+End Class

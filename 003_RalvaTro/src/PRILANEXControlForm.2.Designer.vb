@@ -1,0 +1,52 @@
+Partial Class PRILANEXControlForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CommandsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddressLinesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IfStatementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IfNotStatementToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputReturnValuesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RequiredReadScriptToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveReturnValuesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MathToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SubtractToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MultiplyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DivideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RootToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CosineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TangentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RootInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SineInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CosineInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TangentInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RandomNumberToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImagingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BatchEditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrayscaleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MirrorHorizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MirrorVerticalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReflectAnImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SepiaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickQuiz2011ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuiltInQuestionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickQuizLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RunApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ApplicationOrFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MelriDex2011ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CobwebInternetBrowserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataProjectUltraEditionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickQuiz2011ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PainterProUltraEditionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TutorialMasterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VUEBBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WonderwordBlackEditionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WonderwordUltraEditionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EndApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ApplicationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,49 @@
+Partial Class PRILANEXControlForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MelriDex2011ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CobwebInternetBrowserToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataProjectUltraEditionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PainterProUltraEditionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickQuiz2011ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TutorialMasterToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VUEBBToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WonderwordBlackEditionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WonderwordUltraEditionToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputAndOutputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectARandomValueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetAYesOrNoInputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReadOutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetVariableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetVariableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputMessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutputBBMessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColourDialogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenDialogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveDialogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BeepToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DelayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyAFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReadRegistryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WriteRegistryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogOffSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestartSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShutdownSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendKeyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpecialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LikeAFacebookPageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RandomFromListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RebugToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SendSerialPortDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReverseTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MoreCommandsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PromptCommandsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

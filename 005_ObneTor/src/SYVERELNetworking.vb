@@ -1,0 +1,70 @@
+Option Strict On
+Option Explicit On
+Imports System.Management
+Imports System.Net
+Imports System.Net.Mail
+Friend Class SYVERELNetworking
+    Public Function MacAddress() As String
+        Try
+
+            'MAC Listing
+            Dim mc As New ManagementClass("Win32_NetworkAdapterConfiguration")
+            Dim moc As ManagementObjectCollection = mc.GetInstances()
+            Dim macAddress1 As String = String.Empty
+
+            For Each mo As ManagementObject In moc
+                If (macAddress1 = String.Empty) Then
+                    If CBool(mo("IPEnabled")) Then
+                        macAddress1 = mo("MacAddress").ToString()
+                    End If
+                End If
+                mo.Dispose()
+            Next
+
+            macAddress1 = macAddress1.Replace(":", "")
+
+            Return macAddress1
+        Catch ex As Exception
+            Return "231543534"
+        End Try
+    End Function
+    Public Function IPAddress() As String
+        Dim ipA As String = Net.Dns.GetHostEntry(Net.Dns.GetHostName).AddressList(0).ToString()
+        Return ipA
+    End Function
+    Public Function HostName() As String
+        Return Net.Dns.GetHostName().ToString()
+    End Function
+    Public Function SendEmail(ToWho As String, SmtpClient As String, Subject As String, LoginID As String, LoginPassword As String, TextToInsert As String, Optional ByVal AttachmentLocation As String = Nothing) As Boolean
+        Try
+            Dim client As New Net.Mail.SmtpClient(SmtpClient)
+            Dim Message As New MailMessage(LoginID, ToWho, Subject, TextToInsert) 'The message you type and send
+            If AttachmentLocation = Nothing Then
+            Else
+                Try
+                    If My.Computer.FileSystem.FileExists(AttachmentLocation) Then
+                        Dim data As New Attachment(AttachmentLocation)
+                        Message.Attachments.Add(data)
+                    End If
+                Catch ex As Exception
+
+                End Try
+            End If
+            client.EnableSsl = True
+            client.Credentials = New Net.NetworkCredential(LoginID, LoginPassword)
+            Try
+                client.Send(Message)
+                MessageBox.Show("Message sent with success", " Successful", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Return True
+
+            Catch ex As Net.Mail.SmtpException
+
+                MessageBox.Show(ex.StatusCode.ToString() + ": " + ex.Message, " Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+
+        Catch ex As Exception
+            MsgBox("Failure")
+            Return False
+        End Try
+    End Function
+End Class

@@ -1,0 +1,38 @@
+Option Strict On
+Imports System.Runtime.Serialization.Formatters.Binary
+Imports System.Runtime.Serialization
+Imports System.IO
+Friend Module SYVERELSerialize
+	Friend Sub Serialize(ByVal strPath As String, ByVal myProps As Object)
+		Try
+			Dim sfs As New FileStream(strPath, FileMode.OpenOrCreate)
+			Dim bf As New BinaryFormatter
+			bf.Serialize(sfs, CType(myProps, Object))
+			sfs.Close()
+		Catch ex As Exception
+		End Try
+	End Sub 'Serialize
+
+	Friend Function Deserialize(ByVal strPath As String) As Object
+
+		Try
+			Dim sfs As New FileStream(strPath, FileMode.Open)
+			Dim myProps As New Object
+
+			Try
+				Dim bf As New BinaryFormatter
+				myProps = bf.Deserialize(sfs)
+				sfs.Close()
+
+				Return myProps
+			Catch ifue As SerializationException
+				Return myProps
+			End Try
+
+		Catch
+			' Something happened, so return nothing
+			Return Nothing
+		End Try
+	End Function 'Deserialize
+
+End Module

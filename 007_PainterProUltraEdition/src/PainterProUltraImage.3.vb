@@ -1,0 +1,4 @@
+Partial Class PainterProUltraImage
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class PainterProUltraImage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PhaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InversionEffectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvertColouringToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvertCertainColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeGrayscaleSkippingColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeSepiaSkippingColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvertColouringSkippingColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WashoutEffectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WashoutImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WashoutCertainColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WashoutImageSkippingCertainColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WhiteBlackEmboseEffectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeImageWhiteBlackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeCertainColoursWhiteBlackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MakeWhiteBlackSkippingCertainColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CartoonEffectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IWantItThereToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColourModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GradientModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PainterProOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WelcomeToPainterProToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator47 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreditsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyrightInformationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RegisterPainterProToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CartooniseImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CartooniseCertainColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CartooniseSkippingColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EffectsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Color2Display As System.Windows.Forms.PictureBox
+    Friend WithEvents Color1Display As System.Windows.Forms.PictureBox
+    Friend WithEvents BrushModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PencilToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BrushToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SprayCanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColourThiefToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HatchingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GradientToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
