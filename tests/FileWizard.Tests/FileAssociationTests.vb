@@ -1,0 +1,60 @@
+Imports System.IO
+Imports Microsoft.Win32
+
+Public Class FileAssociationTests
+    Private Const Products As String = "Software\Rennerex's Business\Octagonal Office Ultra\"
+
+    Private Shared Sub RunFileWizard(ParamArray args As String())
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FileWizard.exe")
+        Dim info As New ProcessStartInfo("mono", Chr(34) & exe & Chr(34) & " " & String.Join(" ", args))
+        info.UseShellExecute = False
+        info.RedirectStandardError = True
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p As Process = Process.Start(info)
+            Assert.True(p.WaitForExit(60000), "FileWizard did not end")
+            Assert.Equal("0", p.StandardError.ReadToEnd() & p.ExitCode)
+        End Using
+    End Sub
+
+    Private Shared Function OpenCommand(extension As String) As String
+        Dim ext As RegistryKey = Registry.ClassesRoot.OpenSubKey("." & extension)
+        If ext Is Nothing Then Return Nothing
+        Dim command As RegistryKey = Registry.ClassesRoot.OpenSubKey(CStr(ext.GetValue("")) & "\shell\open\command")
+        If command Is Nothing Then Return Nothing
+        Return CStr(command.GetValue(""))
+    End Function
+
+    <Fact>
+    Public Sub SilentRunAssociatesOnlyInstalledProducts()
+        For Each ext As String In {"BIF", "BBA", "EVLEDEX", "RUX", "CSV", "TMX", "JPG"}
+            Registry.ClassesRoot.DeleteSubKeyTree("." & ext, False)
+            Registry.ClassesRoot.DeleteSubKeyTree(ext, False)
+        Next
+        For Each product As String In {"VUEBB", "Tutorial Master"}
+            Registry.CurrentUser.DeleteSubKeyTree(Products & product, False)
+        Next
+        Registry.CurrentUser.CreateSubKey(Products & "Painter Pro Ultra Edition").SetValue("exepath location", "/opt/painter.exe")
+        Registry.CurrentUser.CreateSubKey(Products & "Record Checker Ultra Edition").SetValue("exepath location", "/opt/records.exe")
+
+        RunFileWizard("-silent")
+
+        For Each ext As String In {"BIF", "BBA", "EVLEDEX"}
+            Assert.Equal("/opt/painter.exe ""%l"" ", OpenCommand(ext))
+        Next
+        Assert.Equal("/opt/records.exe ""%l"" ", OpenCommand("RUX"))
+        ' optional types only with -o, and Tutorial Master has no path
+        Assert.Null(OpenCommand("CSV"))
+        Assert.Null(OpenCommand("JPG"))
+        Assert.Null(OpenCommand("TMX"))
+    End Sub
+
+    <Fact>
+    Public Sub OptionalSwitchAlsoAssociatesCommonTypes()
+        Registry.ClassesRoot.DeleteSubKeyTree(".CSV", False)
+        Registry.CurrentUser.CreateSubKey(Products & "Record Checker Ultra Edition").SetValue("exepath location", "/opt/records.exe")
+
+        RunFileWizard("-silent", "-o")
+
+        Assert.Equal("/opt/records.exe ""%l"" ", OpenCommand("CSV"))
+    End Sub
+End Class
