@@ -20,7 +20,7 @@ Imports System.Runtime.InteropServices
         Dim Column() As String
         For i = 0 To TotalString.Count - 1
             Rows = Split(CStr(TotalString(i)), "|")
-            For j = 0 To Rows.Length - 1
+            For j = 0 To Rows.Length - 2
                 Column = Split(Rows(j), ", ")
                 Select Case Rows(j)
                     Case "r"
@@ -34,7 +34,6 @@ Imports System.Runtime.InteropServices
         Return dummybitmap
     End Function
     Public Sub SaveBBAFile(ByVal Filename As String, ByVal ImageIn As Bitmap)
-        MsgBox("")
         Dim c As New ColorConverter(ImageIn)
         My.Computer.FileSystem.WriteAllText(Filename, c.SaveBBA, False)
     End Sub
@@ -135,14 +134,14 @@ Friend Class ColorConverter
         Dim size As Point = PixelSize
 
         ' Process the image's data.
-        Dim pixel_size As Integer = Marshal.SizeOf(GetType(PixelData))
+        Dim pixel_size As Integer = 4
         Dim preader As New PixelData()
-        Dim row_width As Integer = size.Y * pixel_size
+        Dim row_width As Integer = size.X * pixel_size
         Dim pixels(0 To row_width - 1) As Byte
         LockBitmap()
 
         Dim pRow As IntPtr = pBase
-        Dim wid As Integer = size.X
+        Dim wid As Integer = size.Y
         Dim pix As Integer = 0
         Dim TotalString As String = Nothing
         Dim PrevString As String = Nothing
@@ -152,7 +151,7 @@ Friend Class ColorConverter
             For col = 0 To row_width - 1 Step 4
                 Dim PixelString As String = CStr(pixels(col)) & ", " & CStr(pixels(col + 1)) & ", " & CStr(pixels(col + 2)) & ", " & CStr(pixels(col + 3)) & "|"
                 If PixelString = PrevString Then
-                    CurString = "r"
+                    CurString = "r|"
                 Else
                     CurString = PixelString
                 End If
@@ -168,7 +167,7 @@ Friend Class ColorConverter
             Next
 
             Marshal.Copy(pixels, 0, pRow, row_width)
-            pRow = CType(pRow.ToInt32 + row_width, IntPtr)
+            pRow = CType(pRow.ToInt64 + m_BitmapData.Stride, IntPtr)
             wid -= 1
         Loop
         UnLockBitmap()

@@ -629,7 +629,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Path = part.Uri.OriginalString.Substring(1)
 
             Select Case Path
-                Case "data.ser"
+                Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
                     outStream.Read(barr, 0, barr.Length)
@@ -753,7 +753,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                             Author = pd.Author
                             Summary = pd.Summary
                             DocumentBackgroundColour = pd.BackColour
-                            UsePageNumbers = pd.DisplayPageNumbers
+                            UsePageNumbers = pd.UsePageNumbers
                             QuicWord1 = pd.Quicword1
                             QuicWord2 = pd.Quicword2
                             QuicWord3 = pd.Quicword3
@@ -915,7 +915,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                     'Corrupt the file hopefully to prevent other programs from being able to view it and this then takes out of the corruption so it can be opened by zenlator business
                     Call ZenlatorBusiness.CorruptBBFile(Path)
 
-                    ReturnUDCContents(UniqueDataChannelNumber, UniqueDataChannelPin)
+                    ReturnedObject = ReturnUDCContents(UniqueDataChannelNumber, UniqueDataChannelPin)
 
             End Select
 
@@ -1499,7 +1499,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                         'Corrupt the file hopefully to prevent other programs from being able to view it and this then takes out of the corruption so it can be opened by zenlator business
                         Call ZenlatorBusiness.CorruptBBFile(Path)
 
-                        Return False
+                        Return True
                     Else
 
                         'close the file
@@ -1509,7 +1509,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                         Call ZenlatorBusiness.CorruptBBFile(Path)
 
 
-                        Return True
+                        Return False
                     End If
 
             End Select
@@ -1578,7 +1578,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                         'Corrupt the file hopefully to prevent other programs from being able to view it and this then takes out of the corruption so it can be opened by zenlator business
                         Call ZenlatorBusiness.CorruptBBFile(Path)
 
-                        Return False
+                        Return True
                     Else
 
                         'close the file
@@ -1587,7 +1587,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                         'Corrupt the file hopefully to prevent other programs from being able to view it and this then takes out of the corruption so it can be opened by zenlator business
                         Call ZenlatorBusiness.CorruptBBFile(Path)
 
-                        Return True
+                        Return False
                     End If
 
             End Select
@@ -1604,12 +1604,12 @@ Imports Microsoft.VisualBasic.ApplicationServices
 
 
     '''<sumary>
-    ''' Returns the BBFileTags property for a file converted to a Boolean.
+    ''' Returns the BBFileTags property for a file.
     ''' </summary>
     ''' <param name="Path">The file path to the file</param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function ReturnBBFileTags(ByVal Path As String) As Boolean
+    Public Function ReturnBBFileTags(ByVal Path As String) As String
 
         'Corrupt the file hopefully to prevent other programs from being able to view it and this then takes out of the corruption so it can be opened by zenlator business
         Call ZenlatorBusiness.FixCorruptedFile(Path)
@@ -1654,7 +1654,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                     'Corrupt the file hopefully to prevent other programs from being able to view it and this then takes out of the corruption so it can be opened by zenlator business
                     Call ZenlatorBusiness.CorruptBBFile(Path)
 
-                    Return CBool(pd.BBFileTags)
+                    Return pd.BBFileTags
 
             End Select
 

@@ -20,7 +20,7 @@
 
     Friend Property Checksum() As String
         Get
-            Return mRichTextData
+            Return mChecksum
         End Get
         Set(ByVal value As String)
             mChecksum = value

@@ -393,7 +393,7 @@ Imports System.Drawing
             tmp = tmp.Substring(1)
 
             Select Case tmp
-                Case "data.ser"
+                Case "serial.prilanex"
                     Dim stream As IO.Stream = tmpP.GetStream()
                     ReDim buffer(CInt(stream.Length - 1))
                     stream.Read(buffer, 0, buffer.Length)
@@ -466,7 +466,7 @@ Imports System.Drawing
                             Author = pd.Author
                             Summary = pd.Summary
                             DocumentBackgroundColour = pd.BackColour
-                            UsePageNumbers = pd.DisplayPageNumbers
+                            UsePageNumbers = pd.UsePageNumbers
                             QuicWord1 = pd.Quicword1
                             QuicWord2 = pd.Quicword2
                             QuicWord3 = pd.Quicword3
@@ -823,12 +823,12 @@ Imports System.Drawing
                     If pd.Password1 = Password1 Then
                         pkgIn.Close()
                         CorruptBBFile(Path)
-                        TestWUXPassword = False
+                        TestWUXPassword = True
                         Exit Function
                     Else
                         pkgIn.Close()
                         CorruptBBFile(Path)
-                        TestWUXPassword = True
+                        TestWUXPassword = False
                         Exit Function
                     End If
             End Select
@@ -838,7 +838,7 @@ Imports System.Drawing
         Next
     End Function
 
-    Public Function ReturnBBFileTags(ByVal Path As String) As Boolean
+    Public Function ReturnBBFileTags(ByVal Path As String) As String
         FixCorruptedFile(Path)
         Delay(100)
 

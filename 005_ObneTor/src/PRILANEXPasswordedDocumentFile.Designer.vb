@@ -33,17 +33,18 @@ Partial Class PRILANEXPasswordedDocumentFile
         '
         'lblInfo
         '
+        Me.lblInfo.AutoEllipsis = True
         Me.lblInfo.Location = New System.Drawing.Point(83, 10)
         Me.lblInfo.Name = "lblInfo"
-        Me.lblInfo.Size = New System.Drawing.Size(385, 58)
+        Me.lblInfo.Size = New System.Drawing.Size(385, 83)
         Me.lblInfo.TabIndex = 2
-        Me.lblInfo.Text = "Tier encryption has been found on this file. " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "The owner of this f" & _
-            "ile passworded it to protect it. You must insert the password to view it, " & _
-            "otherwise contact the owner to obtain a password."
+        Me.lblInfo.Text = "Tiered encryption has been found on this file. " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "The owner of this file passwo" & _
+            "rded it to protect it. You must insert the password to view it, otherwise contac" & _
+            "t the owner to obtain a password."
         '
         'PasswordInput
         '
-        Me.PasswordInput.Location = New System.Drawing.Point(86, 73)
+        Me.PasswordInput.Location = New System.Drawing.Point(86, 102)
         Me.PasswordInput.Name = "PasswordInput"
         Me.PasswordInput.PasswordChar = Global.Microsoft.VisualBasic.ChrW(9679)
         Me.PasswordInput.Size = New System.Drawing.Size(290, 20)
@@ -52,7 +53,7 @@ Partial Class PRILANEXPasswordedDocumentFile
         'cmdSubmit
         '
         Me.cmdSubmit.ForeColor = System.Drawing.Color.Black
-        Me.cmdSubmit.Location = New System.Drawing.Point(382, 70)
+        Me.cmdSubmit.Location = New System.Drawing.Point(382, 100)
         Me.cmdSubmit.Name = "cmdSubmit"
         Me.cmdSubmit.Size = New System.Drawing.Size(75, 23)
         Me.cmdSubmit.TabIndex = 1
@@ -73,7 +74,7 @@ Partial Class PRILANEXPasswordedDocumentFile
         '
         Me.cmdClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.cmdClose.ForeColor = System.Drawing.Color.Black
-        Me.cmdClose.Location = New System.Drawing.Point(382, 99)
+        Me.cmdClose.Location = New System.Drawing.Point(382, 127)
         Me.cmdClose.Name = "cmdClose"
         Me.cmdClose.Size = New System.Drawing.Size(75, 23)
         Me.cmdClose.TabIndex = 3
@@ -87,7 +88,7 @@ Partial Class PRILANEXPasswordedDocumentFile
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(490, 129)
+        Me.ClientSize = New System.Drawing.Size(490, 156)
         Me.Controls.Add(Me.cmdClose)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.cmdSubmit)
@@ -112,4 +113,5 @@ Partial Class PRILANEXPasswordedDocumentFile
     Friend WithEvents cmdSubmit As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents cmdClose As System.Windows.Forms.Button
+
 End Class

@@ -1,6 +1,6 @@
 Option Strict On
 Option Explicit On
-Friend Class PRILANEXPasswordedDocumentFile
+Public Class PRILANEXPasswordedDocumentFile
     Public Property ShowClose() As Boolean
         Get
             Return Me.cmdClose.Visible

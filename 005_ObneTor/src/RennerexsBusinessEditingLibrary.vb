@@ -380,6 +380,7 @@ End Class
         pd = New BBETutorialMasterSerials
         pd.ContentType = ContentType
         pd.tutorialContents = TutorialData
+        My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Temp & "\Rennerex's Business\Tutorial Master\Write")
         While My.Computer.FileSystem.FileExists(My.Computer.FileSystem.SpecialDirectories.Temp & "\Rennerex's Business\Tutorial Master\Write\" & "Page" & PageCount & ".serials")
             PageCount += 1
         End While

@@ -3,7 +3,29 @@ Option Explicit On
 Imports System.Management
 Imports System.Net
 Imports System.Net.Mail
-Friend Class SYVERELNetworking
+Public Class SYVERELNetworking
+
+    ''' <summary>
+    ''' Returns true if there is an internet connection
+    ''' </summary>
+    ''' <returns>True for a connection, false for no connection</returns>
+    ''' <remarks>Attempts to go to Google to get a response. A very simple and reliable way of scanning for an internet connection.</remarks>
+    Public Shared Function IsConnectedToInternet() As Boolean
+        ' Any exception from the request counts as no connection, including a DNS failure, a
+        ' timeout or an HTTP error status.
+        Dim client As WebRequest
+        Dim response As WebResponse
+        Dim myUri As New Uri("http://www.google.co.uk/")
+        client = WebRequest.Create(myUri)
+        Try
+            response = client.GetResponse()
+            response.Close()
+            client = Nothing
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
     Public Function MacAddress() As String
         Try
 

@@ -7,6 +7,7 @@ Friend Module SYVERELSerialize
 		Try
 			Dim sfs As New FileStream(strPath, FileMode.OpenOrCreate)
 			Dim bf As New BinaryFormatter
+			bf.SurrogateSelector = BBMPageSettingsSurrogate.Selector
 			bf.Serialize(sfs, CType(myProps, Object))
 			sfs.Close()
 		Catch ex As Exception
@@ -21,6 +22,7 @@ Friend Module SYVERELSerialize
 
 			Try
 				Dim bf As New BinaryFormatter
+				bf.SurrogateSelector = BBMPageSettingsSurrogate.Selector
 				myProps = bf.Deserialize(sfs)
 				sfs.Close()
 

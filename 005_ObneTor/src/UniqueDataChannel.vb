@@ -1,4 +1,4 @@
-Public Structure UniqueDataChannel
+<Serializable()> Public Structure UniqueDataChannel
     Public Property Name() As String
     Public Property Value() As Object
     Public Property PinPass() As String
