@@ -298,6 +298,18 @@ Public Class EVLEDEXBottomBar
     Dim PointClicked As System.Drawing.Point
     Dim cPoint As System.Drawing.Point
 
+    ''' <summary>
+    ''' Starts dragging the linked window from the control under the mouse: PointClicked is where the
+    ''' bar was grabbed and cPoint where the bar sits on the window, as the MouseMove handler reads them.
+    ''' </summary>
+    Private Sub MdownSub(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button <> MouseButtons.Left OrElse LinkedForm Is Nothing Then Exit Sub
+        PointClicked = Me.PointToClient(CType(sender, Control).PointToScreen(e.Location))
+        Dim barOnScreen As Point = Me.PointToScreen(Point.Empty)
+        cPoint = New Point(barOnScreen.X - LinkedForm.Location.X, barOnScreen.Y - LinkedForm.Location.Y)
+        Dragging = True
+    End Sub
+
     Private Sub mainMDITabControl_Tabs_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblCopyright.MouseMove, panelContainer.MouseMove, picRotatingOrb.MouseMove
 
         ' With no LinkedForm set, mouse moves over the bar do nothing.

@@ -35,8 +35,8 @@ Friend Class EVLEDEXImageCollectorPicture
                     Dim objBIF As New ObneTor.BBEBIFSerials
                     ' Sizes is the full-resolution size, read before the thumbnail shrinks the
                     ' image.
-                    Sizes = objBIF.LoadBIF(ImageName, , , , ReadOnlyImage).Size
-                    ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(objBIF.LoadBIF(ImageName, , , , ReadOnlyImage).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
+                    Sizes = objBIF.LoadBIF(ImageName, Nothing, Nothing, Nothing, ReadOnlyImage).Size
+                    ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(objBIF.LoadBIF(ImageName, Nothing, Nothing, Nothing, ReadOnlyImage).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
                 ElseIf ImageName.EndsWith(".bba") = True Then
                     Dim objBBA As New ObneTor.BBEBBASerials
                     Sizes = objBBA.OpenBBAFile(ImageName).Size

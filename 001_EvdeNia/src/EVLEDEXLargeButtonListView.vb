@@ -89,6 +89,18 @@ Imports System.Drawing.Drawing2D
         End Set
     End Property
 
+    ''' <summary>
+    ''' What a tile reports through EventHandled.
+    ''' </summary>
+    Public Enum EventHandlerNum
+        DoubleClicked = 0
+        clicked = 1
+        selected = 2
+        mouseclicked = 3
+        keyup = 4
+        keydown = 5
+    End Enum
+
     Friend Property EventHandled() As Integer
         Get
             Return mEvent

@@ -2,6 +2,18 @@ Public Class EVLEDEXMetroUITopBar
     Private Dragging As Boolean
     Private PointClicked As Point
     Private cPoint As Point
+
+    ''' <summary>
+    ''' Starts dragging the linked window from the control under the mouse: PointClicked is where the
+    ''' bar was grabbed and cPoint where the bar sits on the window, as the MouseMove handler reads them.
+    ''' </summary>
+    Private Sub MdownSub(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button <> MouseButtons.Left OrElse LinkedForm Is Nothing Then Exit Sub
+        PointClicked = Me.PointToClient(CType(sender, Control).PointToScreen(e.Location))
+        Dim barOnScreen As Point = Me.PointToScreen(Point.Empty)
+        cPoint = New Point(barOnScreen.X - LinkedForm.Location.X, barOnScreen.Y - LinkedForm.Location.Y)
+        Dragging = True
+    End Sub
     Private WithEvents mLinkedForm As Form
     Public Sub New()
         InitializeComponent()
@@ -108,9 +120,9 @@ Public Class EVLEDEXMetroUITopBar
 
         tmpPoint = Me.PointToScreen(New Point(e.X, e.Y)) 'Get the new position of the form
         ' The height difference is the bar's border, which is zero when it has no border. Example:
-        ' cursor at screen (500, 300) with saved point (40, 10) gives (540, 310) before cPoint is
+        ' cursor at screen (500, 300) with saved point (40, 10) gives (460, 290) before cPoint is
         ' subtracted.
-        tmpPoint.Offset(newPT.X, newPT.Y - (Me.Height - Me.ClientRectangle.Height)) 'Offset it by the offset between the upper left corner of the
+        tmpPoint.Offset(-newPT.X, -newPT.Y - (Me.Height - Me.ClientRectangle.Height)) 'Offset it by the offset between the upper left corner of the
         Dim newOffset As New Point
         newOffset = New Point(tmpPoint.X - cPoint.X, tmpPoint.Y - cPoint.Y)
         LinkedForm.Location = newOffset 'New offset so we can resetlocation the form

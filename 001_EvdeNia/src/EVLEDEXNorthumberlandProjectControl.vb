@@ -40,7 +40,7 @@ Public Class EVLEDEXNorthumberlandProjectControl
     ''' <summary>
     ''' Passed unchanged to SaveDataProjectUltraFile when the project is written.
     ''' </summary>
-    Public Property CompressionType As SYVERELCompression.CompressionType
+    Public Property CompressionType As SYVERELCompressions.CompressionType
 
 
     <Browsable(False)> _

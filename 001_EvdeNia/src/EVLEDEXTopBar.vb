@@ -269,6 +269,18 @@ Public Class EVLEDEXTopBar
     Dim Dragging As Boolean
     Dim PointClicked As New Point
     Dim cPoint As Point
+
+    ''' <summary>
+    ''' Starts dragging the linked window from the control under the mouse: PointClicked is where the
+    ''' bar was grabbed and cPoint where the bar sits on the window, as the MouseMove handler reads them.
+    ''' </summary>
+    Private Sub MdownSub(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button <> MouseButtons.Left OrElse LinkedForm Is Nothing Then Exit Sub
+        PointClicked = Me.PointToClient(CType(sender, Control).PointToScreen(e.Location))
+        Dim barOnScreen As Point = Me.PointToScreen(Point.Empty)
+        cPoint = New Point(barOnScreen.X - LinkedForm.Location.X, barOnScreen.Y - LinkedForm.Location.Y)
+        Dragging = True
+    End Sub
     ''' <summary>
     ''' Drags the linked window while Dragging is set and the pointer moves over the title area. A
     ''' maximised window is first restored to normal size so that the new Location takes effect.

@@ -6,6 +6,9 @@ Imports System.Drawing.Imaging
 ''' </summary>
 Friend Class PropertyTag
   Private _prop As PropertyItem
+  ''' <summary>The ids of the camera model and of the date and time the picture was taken.</summary>
+  Public Const EquipModel As Integer = PropertyTagId.EquipModel
+  Public Const DateTime As Integer = PropertyTagId.DateTime
   Private Shared _encoding As New System.Text.ASCIIEncoding()
 
   Public Sub New(ByVal aPropertyItem As PropertyItem)

@@ -348,3 +348,10 @@ Friend Class SYVERELAeroGlass
 
 End Class
     
+
+''' <summary>
+''' SYVERELAeroGlass under the name the dialogs use.
+''' </summary>
+Friend Class SYVERELInterfaces
+    Inherits SYVERELAeroGlass
+End Class

@@ -1,6 +1,5 @@
 Imports System.data
 Imports System.Data.SqlClient
-Imports Interop.SHDocVw
 Imports System.xml
 Imports System.Windows.Forms
 

@@ -3,7 +3,7 @@
 Option Strict On
 Option Explicit On
 Imports Microsoft.Win32
-Friend Class SYVERELRegistryActions
+Public Class SYVERELRegistryActions
     Public Enum RegistryType
         CurrentUser
         CurrentConfig
@@ -12,6 +12,10 @@ Friend Class SYVERELRegistryActions
         Performance
         DynamicData
         ClassesRoot
+        LocalMachine_Software_32Bit
+        ''' <summary>The user's own settings (HKEY_CURRENT_USER).</summary>
+        SystemDefault = CurrentUser
+        HKCU = CurrentUser
     End Enum
     Public Shared Function CheckIfRegistryKeyExists(ParentKey As RegistryKey, Subkey As String) As Boolean
         Dim ReturnAble As RegistryKey = ParentKey.OpenSubKey(Subkey, True)
@@ -35,6 +39,8 @@ Friend Class SYVERELRegistryActions
                 regEdit.WriteIt(Registry.PerformanceData, SubKey, ValueName, Value)
             Case RegistryType.DynamicData
                 regEdit.WriteIt(Registry.DynData, SubKey, ValueName, Value)
+            Case RegistryType.LocalMachine_Software_32Bit
+                regEdit.WriteIt(LocalMachine32, SubKey, ValueName, Value)
             Case Else
                 regEdit.WriteIt(Registry.ClassesRoot, SubKey, ValueName, Value)
         End Select
@@ -53,6 +59,8 @@ Friend Class SYVERELRegistryActions
                 WriteIt(Registry.PerformanceData, SubKey, ValueName, Value)
             Case RegistryType.DynamicData
                 WriteIt(Registry.DynData, SubKey, ValueName, Value)
+            Case RegistryType.LocalMachine_Software_32Bit
+                WriteIt(LocalMachine32, SubKey, ValueName, Value)
             Case Else
                 WriteIt(Registry.ClassesRoot, SubKey, ValueName, Value)
         End Select
@@ -87,6 +95,8 @@ Friend Class SYVERELRegistryActions
                 Ret = regEdit.ReadIt(Registry.PerformanceData, SubKey, ValueName)
             Case RegistryType.DynamicData
                 Ret = regEdit.ReadIt(Registry.DynData, SubKey, ValueName)
+            Case RegistryType.LocalMachine_Software_32Bit
+                Ret = regEdit.ReadIt(LocalMachine32, SubKey, ValueName)
             Case Else
                 Ret = regEdit.ReadIt(Registry.ClassesRoot, SubKey, ValueName)
         End Select
@@ -107,6 +117,8 @@ Friend Class SYVERELRegistryActions
                 Return ReadIt(Registry.PerformanceData, SubKey, ValueName)
             Case RegistryType.DynamicData
                 Return ReadIt(Registry.DynData, SubKey, ValueName)
+            Case RegistryType.LocalMachine_Software_32Bit
+                Return ReadIt(LocalMachine32, SubKey, ValueName)
             Case Else
                 Return ReadIt(Registry.ClassesRoot, SubKey, ValueName)
         End Select
@@ -129,12 +141,12 @@ Friend Class SYVERELRegistryActions
             Return RVR
         Catch ex As Exception
 
-            Return "Error"
+            Return Nothing
         End Try
     End Function
     Public Function ReturnRegistryTypeAsKey(RegistryType As RegistryType) As RegistryKey
         Select Case RegistryType
-            Case ObneTor.SYVERELRegistryActions.RegistryType.CurrentUser
+            Case RegistryType.CurrentUser
                 Return Registry.CurrentUser
             Case RegistryType.CurrentConfig
                 Return Registry.CurrentConfig
@@ -146,8 +158,42 @@ Friend Class SYVERELRegistryActions
                 Return Registry.PerformanceData
             Case RegistryType.DynamicData
                 Return Registry.DynData
+            Case RegistryType.LocalMachine_Software_32Bit
+                Return LocalMachine32
             Case Else
                 Return Registry.ClassesRoot
         End Select
     End Function
+
+    ''' <summary>The 32-bit view of HKEY_LOCAL_MACHINE.</summary>
+    Private Shared ReadOnly Property LocalMachine32 As RegistryKey
+        Get
+            Return RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Registry32)
+        End Get
+    End Property
+
+    Public Shared Function CheckIfRegistryKeyExists(KeyClass As RegistryType, Subkey As String) As Boolean
+        Return New SYVERELRegistryActions().ReturnRegistryTypeAsKey(KeyClass).OpenSubKey(Subkey) IsNot Nothing
+    End Function
+
+    ''' <summary>Reads a value written by BooleanWriteRegistry; a missing value reads as False.</summary>
+    Public Function BooleanReadRegistry(KeyClass As RegistryType, SubKey As String, ValueName As String) As Boolean
+        Return CStr(ReadRegistry(KeyClass, SubKey, ValueName)) = CStr(True)
+    End Function
+
+    Public Sub BooleanWriteRegistry(KeyClass As RegistryType, SubKey As String, ValueName As String, Value As Boolean)
+        WriteRegistry(KeyClass, SubKey, ValueName, CStr(Value))
+    End Sub
+
+    ''' <summary>The names of the values under a key; none where the key is missing.</summary>
+    Public Function GetValueNames(KeyClass As RegistryType, SubKey As String) As List(Of String)
+        Dim key As RegistryKey = ReturnRegistryTypeAsKey(KeyClass).OpenSubKey(SubKey)
+        If key Is Nothing Then Return New List(Of String)
+        Return key.GetValueNames.ToList
+    End Function
+
+    Public Sub DeleteRegistryValue(KeyClass As RegistryType, SubKey As String, ValueName As String)
+        Dim key As RegistryKey = ReturnRegistryTypeAsKey(KeyClass).OpenSubKey(SubKey, True)
+        If key IsNot Nothing Then key.DeleteValue(ValueName, False)
+    End Sub
 End Class

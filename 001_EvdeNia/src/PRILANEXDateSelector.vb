@@ -1,7 +1,7 @@
 ''' <summary>
 ''' A date selector form.
 ''' </summary>
-Class PRILANEXDateSelector
+Public Class PRILANEXDateSelector
 
     ''' <summary>
     ''' Used to return the date.

@@ -1,0 +1,5 @@
+''' <summary>
+''' Shows the credits text (BBCreditsDialog).
+''' </summary>
+Friend Class PRILANEXCredits
+End Class

@@ -1,0 +1,62 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PRILANEXHelp
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.HelpDocument = New EvdeNia.EVLEDEXCobraRichTextBox()
+        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
+        Me.SuspendLayout()
+        '
+        'HelpDocument
+        '
+        Me.HelpDocument.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.HelpDocument.ReadOnly = True
+        Me.HelpDocument.Size = New System.Drawing.Size(700, 520)
+        Me.HelpDocument.TabIndex = 1
+        Me.HelpDocument.Visible = False
+        Me.HelpDocument.Name = "HelpDocument"
+        '
+        'WebBrowser1
+        '
+        Me.WebBrowser1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.WebBrowser1.MinimumSize = New System.Drawing.Size(20, 20)
+        Me.WebBrowser1.Size = New System.Drawing.Size(700, 520)
+        Me.WebBrowser1.TabIndex = 0
+        Me.WebBrowser1.Name = "WebBrowser1"
+        '
+        'PRILANEXHelp
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(700, 520)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Help"
+        Me.Controls.Add(Me.WebBrowser1)
+        Me.Controls.Add(Me.HelpDocument)
+        Me.Name = "PRILANEXHelp"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents HelpDocument As EvdeNia.EVLEDEXCobraRichTextBox
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+
+End Class
