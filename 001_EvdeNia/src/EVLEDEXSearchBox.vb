@@ -130,7 +130,10 @@ Public Class EVLEDEXSearchBox
             ' Finds the next match after the selection, going round to the start.
             Dim found As Integer = LinkedDocument.Find(terms, Math.Min(LinkedDocument.SelectionStart + LinkedDocument.SelectionLength, LinkedDocument.TextLength), RichTextBoxFinds.None)
             If found < 0 Then found = LinkedDocument.Find(terms, 0, RichTextBoxFinds.None)
-            If found >= 0 Then LinkedDocument.ScrollToCaret()
+            If found >= 0 Then
+                LinkedDocument.Select(found, terms.Length)
+                LinkedDocument.ScrollToCaret()
+            End If
             If FocusOnDocument Then LinkedDocument.Focus()
         End If
         If SearchLocationPart <> Nothing Then

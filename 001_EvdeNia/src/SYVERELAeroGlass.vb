@@ -39,6 +39,8 @@ Friend Class SYVERELAeroGlass
     ''' context at drawRectangle.
     ''' </summary>
     Public Sub DrawTextOnGlass(ByVal handle As IntPtr, ByVal text As String, ByVal font As Font, ByVal drawRectangle As Rectangle, ByVal glowSize As Integer)
+        ' As with MakeWindowGlass, there is no glass to draw on while composition is off.
+        If Not IsWindowsAeroEnabled() Then Exit Sub
 
         Dim hDIBBitmap As IntPtr = IntPtr.Zero
         Dim hDC As IntPtr = SYVERELAeroGlass.GetDC(handle)

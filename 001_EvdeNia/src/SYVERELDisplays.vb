@@ -283,7 +283,7 @@ Public Class SYVERELDisplays
         End If
         Dim Lst As New List(Of SYVERELStructures.BBSDualString)
         If D.ShowDialog = Windows.Forms.DialogResult.OK Then
-            For I As Integer = 0 To D.EvledexLargeButtonListView1.GetItemCount
+            For I As Integer = 0 To D.EvledexLargeButtonListView1.GetItemCount - 1
                 Dim L As New SYVERELStructures.BBSLargeListViewItem
                 L = D.EvledexLargeButtonListView1.GetItem(I)
                 Dim Me2 As New SYVERELStructures.BBSDualString

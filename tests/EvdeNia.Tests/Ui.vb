@@ -1,0 +1,29 @@
+Imports System.Reflection
+
+' The tests drive forms and controls: dialogs are answered through their own buttons once shown.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Module Ui
+    ''' <summary>Answers the first shown form of type T, while the caller's ShowDialog waits for it.</summary>
+    Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Exit Sub
+                                   timer.Stop()
+                                   answer(f)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Raises a control's protected OnX event method, as Windows does for user input.</summary>
+    Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
+        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
+    End Sub
+
+    Function NewFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "EvdeNiaTests" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+End Module
