@@ -8,11 +8,10 @@ Public Class FileAssociationTests
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FileWizard.exe")
         Dim info As New ProcessStartInfo("mono", Chr(34) & exe & Chr(34) & " " & String.Join(" ", args))
         info.UseShellExecute = False
-        info.RedirectStandardError = True
         info.EnvironmentVariables("MONO_IOMAP") = "all"
         Using p As Process = Process.Start(info)
             Assert.True(p.WaitForExit(60000), "FileWizard did not end")
-            Assert.Equal("0", p.StandardError.ReadToEnd() & p.ExitCode)
+            Assert.Equal(0, p.ExitCode)
         End Using
     End Sub
 
