@@ -17,6 +17,10 @@ Partial Friend Class PRILANEXControlForm
     ''' Every menu handler writes into this box, so it has to be assigned before any command is
     ''' used.
     ''' </summary>
+    ''' <summary>
+    ''' Every menu handler writes at this document's caret through SelectedText, so any selected text
+    ''' is replaced by the new statement.
+    ''' </summary>
     Property Document As EVLEDEXCobraRichTextBox
     Property SelectedDropDownColour As Color
     Property DropDownColour As Color

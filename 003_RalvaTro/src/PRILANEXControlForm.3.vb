@@ -4,12 +4,6 @@ Imports EvdeNia.SYVERELMelriDex
 Partial Class PRILANEXControlForm
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' WithEvents lets handlers attach to this box with Handles. Every menu handler writes at its
-    ''' caret through SelectedText, so any selected text is replaced by the new statement.
-    ''' </summary>
-    Public WithEvents Document As EvdeNia.EVLEDEXCobraRichTextBox
-
 #Region "Event Handles"
 
     ''' <summary>

@@ -76,7 +76,9 @@ Partial Class PRILANEXControlForm
 
     Private Sub CommandsToolStripMenuItem_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles CommandsToolStripMenuItem.DropDownOpened
         CommandsToolStripMenuItem.ForeColor = SelectedDropDownColour
-        ' GetFiles throws if this Commands folder does not exist.
+        ' The list is made afresh at every opening, from the Commands folder (made if missing).
+        MoreCommandsToolStripMenuItem.DropDownItems.Clear()
+        My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Rennerex's Business\MelriDex 2011\Commands")
         For Each file As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\Rennerex's Business\MelriDex 2011\Commands", FileIO.SearchOption.SearchTopLevelOnly, "*.txt")
             Dim item As New ToolStripMenuItem()
             item.Name = file
