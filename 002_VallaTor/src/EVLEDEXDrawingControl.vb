@@ -1005,7 +1005,7 @@ Public ReadOnly Property PreviewImage() As Image
 
         GraphicsGrayscale.DrawImage(DrawBitmap, 0, 0, Rec, GraphicsUnit.Pixel)
 
-        DrawGraphics.DrawImage(SYVERELImageEffectsFaster.MakeGrayscaleFaster(GrayscaleBit), e)
+        DrawGraphics.DrawImage(SYVERELImageEffects.MakeGrayscale(GrayscaleBit), e)
 
         MainImage.Image = DrawBitmap
 
@@ -1023,7 +1023,7 @@ Public ReadOnly Property PreviewImage() As Image
 
         GraphicsEmbose.DrawImage(DrawBitmap, 0, 0, Rec, GraphicsUnit.Pixel)
 
-        DrawGraphics.DrawImage(SYVERELImageEffectsFaster.MakeEmbosedFaster(EmboseBit), e)
+        DrawGraphics.DrawImage(SYVERELImageEffects.WhiteBlackEmbose(EmboseBit), e)
 
         MainImage.Image = DrawBitmap
 

@@ -26,7 +26,7 @@ Friend Class EVLEDEXPopUpMenuItem
     ''' </summary>
     Friend Sub PerformClicks()
 
-        If Not LinkedPopupMenu.SelectedItem Is Me Then
+        If Not LinkedPopupMenu.lSelectedItem Is Me Then
             Try
                 LinkedPopupMenu.lSelectedItem.RenderUseless()
             Catch ex As Exception
@@ -43,7 +43,7 @@ Friend Class EVLEDEXPopUpMenuItem
 
 
     Private Sub EvledexSleekLargeButton1_Button_Click() Handles EvledexSleekLargeButton1.Button_Click
-        If Not LinkedPopupMenu.SelectedItem Is Me Then
+        If Not LinkedPopupMenu.lSelectedItem Is Me Then
             Try
                 LinkedPopupMenu.lSelectedItem.RenderUseless()
             Catch ex As Exception
@@ -68,7 +68,7 @@ Friend Class EVLEDEXPopUpMenuItem
     Private Sub EVLEDEXPopUpMenu_Resize() Handles LinkedPopupMenu.Resize
         Me.Width = LinkedPopupMenu.ContainerPanel.Width
 
-        If LinkedPopupMenu.SelectedItem Is Me Then
+        If LinkedPopupMenu.lSelectedItem Is Me Then
             Me.Height = LinkedPopupMenu.ContainerPanel.Height - 3 - ((LinkedPopupMenu.ContainerPanel.Controls.Count - 1) * 61)
         End If
 

@@ -19,13 +19,13 @@ Friend Class EVLEDEXSlideControl
         Dim BBESlideAwaySlideExtensionObject As New BBESlideAwaySlideExtension
         Dim SlideList1 As New List(Of Object)
         ' Each entry is one space-separated line: type name, width, height, x, y, then for buttons
-        ' the text and an ARGB integer.
+        ' the text (which may hold spaces) and an ARGB integer, for list boxes the ARGB integer.
         BBESlideAwaySlideExtensionObject.OpenSlide(Filename, SlideList1, BackgroundImage)
         ' Loaded controls are added to those already present, since nothing is cleared first.
         For Each LineArray As String In SlideList1
             Dim Split1() As String = LineArray.Split(" "c)
             Dim SlideControl As Control
-            ' Only button lines are rebuilt; lines with other type names are skipped.
+            ' Button and list box lines are rebuilt; lines with other type names are skipped.
             Select Case LCase(Split1(0))
                 Case "system.windows.forms.button"
                     SlideControl = ReturnStringAsControl(Split1(0))
@@ -33,8 +33,14 @@ Friend Class EVLEDEXSlideControl
                     Dim SlideLocation = New System.Drawing.Point(CInt(Split1(3)), CInt(Split1(4)))
                     SlideControl.Size = SlideSize
                     SlideControl.Location = SlideLocation
-                    SlideControl.Text = Split1(5)
-                    SlideControl.BackColor = Color.FromArgb(CInt(Split1(6)))
+                    SlideControl.Text = String.Join(" ", Split1, 5, Split1.Length - 6)
+                    SlideControl.BackColor = Color.FromArgb(CInt(Split1(Split1.Length - 1)))
+                    Controls.Add(SlideControl)
+                Case "system.windows.forms.listbox"
+                    SlideControl = ReturnStringAsControl(Split1(0))
+                    SlideControl.Size = New System.Drawing.Size(CInt(Split1(1)), CInt(Split1(2)))
+                    SlideControl.Location = New System.Drawing.Point(CInt(Split1(3)), CInt(Split1(4)))
+                    SlideControl.BackColor = Color.FromArgb(CInt(Split1(5)))
                     Controls.Add(SlideControl)
             End Select
         Next

@@ -1,0 +1,64 @@
+Public Class CanvasTests
+    Private Shared Function NewCanvas(host As Form) As EVLEDEXDrawingControl
+        Dim canvas As New EVLEDEXDrawingControl
+        host.Controls.Add(canvas)
+        host.Show()
+        canvas.NewImage(New Size(100, 80))
+        Return canvas
+    End Function
+
+    Private Shared Function Pixel(canvas As EVLEDEXDrawingControl, x As Integer, y As Integer) As Integer
+        Return CType(canvas.GetMainImage, Bitmap).GetPixel(x, y).ToArgb
+    End Function
+
+    <Fact>
+    Public Sub PencilShapeFillAndUndoChangeTheImage()
+        Using host As New Form With {.Size = New Size(300, 300)}
+            Dim canvas As EVLEDEXDrawingControl = NewCanvas(host)
+            canvas.PrimaryColor = Color.Red
+            canvas.SecondaryColor = Color.Blue
+
+            ' The pencil draws 12 pixels left of and below the pointer (the pen's grip).
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(22, 8), New Point(42, 8), New Point(62, 8))
+            Assert.Equal(Color.Red.ToArgb, Pixel(canvas, 30, 20))
+            Assert.NotEqual(Color.Red.ToArgb, Pixel(canvas, 30, 40))
+            Dim modes As New List(Of Integer)
+            AddHandler canvas.DrawingMouseUp, Sub() modes.Add(1)
+
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.Shape
+            canvas.ShapeStyle = EVLEDEXDrawingControl.ShapeType.Rectangle
+            canvas.ElipsisWidth = 2
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(10, 40), New Point(30, 60), New Point(50, 70))
+            Assert.Equal(Color.Blue.ToArgb, Pixel(canvas, 30, 55))
+            Assert.Equal(Color.Red.ToArgb, Pixel(canvas, 10, 55))
+            Assert.Equal({1}, modes.ToArray)
+
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.PaintBucket
+            Drag(canvas.MainImage, MouseButtons.Right, New Point(90, 5))
+            Assert.Equal(Color.Blue.ToArgb, Pixel(canvas, 95, 75))
+            Assert.Equal(Color.Red.ToArgb, Pixel(canvas, 30, 20))
+
+            canvas.UndoAction()
+            Assert.Equal(0, Color.FromArgb(Pixel(canvas, 95, 75)).A)
+            Assert.Equal(Color.Blue.ToArgb, Pixel(canvas, 30, 55))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CanvasSavesAndOpensBifAndPng()
+        Dim folder As String = NewFolder()
+        Using host As New Form With {.Size = New Size(300, 300)}
+            Dim canvas As EVLEDEXDrawingControl = NewCanvas(host)
+            canvas.FillEllipse(New SolidBrush(Color.Green), New Rectangle(10, 10, 30, 30))
+            canvas.SaveFile(IO.Path.Combine(folder, "a.bif"))
+            canvas.SaveFile(IO.Path.Combine(folder, "a.png"))
+
+            For Each name As String In {"a.bif", "a.png"}
+                Dim again As EVLEDEXDrawingControl = NewCanvas(host)
+                again.OpenFile(IO.Path.Combine(folder, name))
+                Assert.Equal(New Size(100, 80), again.GetMainImage.Size)
+                Assert.Equal(Color.Green.ToArgb, Pixel(again, 25, 25))
+            Next
+        End Using
+    End Sub
+End Class
