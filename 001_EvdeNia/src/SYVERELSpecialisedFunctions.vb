@@ -177,12 +177,13 @@ Public Class SYVERELSpecialisedFunctions
             Dim Name As String = Nothing
 
             Dim index As Integer = 0
-            ' The loop walks back from the last character to the last backslash and builds the
-            ' bare file name. The stored path must contain a "\" or the index runs below zero.
+            ' The loop walks back from the last character to the last directory separator and
+            ' builds the bare file name. The stored path must contain one or the index runs below
+            ' zero.
             index = recent1.Length - 1
 
             'Retrieve Image File Name And Icon
-            Do Until recent1(index) = "\"
+            Do Until recent1(index) = IO.Path.DirectorySeparatorChar
                 Name = recent1(index) + Name
                 index -= 1
             Loop
@@ -213,7 +214,7 @@ Public Class SYVERELSpecialisedFunctions
             index = recent2.Length - 1
 
             'Retrieve Image File Name And Icon
-            Do Until recent2(index) = "\"
+            Do Until recent2(index) = IO.Path.DirectorySeparatorChar
                 Name = recent2(index) + Name
                 index -= 1
             Loop
@@ -238,7 +239,7 @@ Public Class SYVERELSpecialisedFunctions
             index = recent3.Length - 1
 
             'Retrieve Image File Name And Icon
-            Do Until recent3(index) = "\"
+            Do Until recent3(index) = IO.Path.DirectorySeparatorChar
                 Name = recent3(index) + Name
                 index -= 1
             Loop
@@ -263,7 +264,7 @@ Public Class SYVERELSpecialisedFunctions
             index = recent4.Length - 1
 
             'Retrieve Image File Name And Icon
-            Do Until recent4(index) = "\"
+            Do Until recent4(index) = IO.Path.DirectorySeparatorChar
                 Name = recent4(index) + Name
                 index -= 1
             Loop

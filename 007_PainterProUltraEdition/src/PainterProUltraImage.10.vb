@@ -219,23 +219,23 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     Private Sub ElipsisToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ElipsisToolStripMenuItem.Click
-        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.Ellipsis
+        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.Elipsis
     End Sub
 
     Private Sub DiagonalBrushType1ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DiagonalBrushType1ToolStripMenuItem.Click
-        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.DiagonalType1
+        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.DiagonalLine1
     End Sub
 
     Private Sub DiagonalBrushType2ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DiagonalBrushType2ToolStripMenuItem.Click
-        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.DiagonalType2
+        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.DiagonalLine2
     End Sub
 
     Private Sub VerticalBrushToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles VerticalBrushToolStripMenuItem.Click
-        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.Vertical
+        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.VerticalLine
     End Sub
 
     Private Sub HorizontalBrushToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HorizontalBrushToolStripMenuItem.Click
-        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.Horizontal
+        DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.HorizontalLine
     End Sub
 
     Private Sub MainImageContainer_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles MainImageContainer.MouseEnter
@@ -460,11 +460,11 @@ Partial Public Class PainterProUltraImage
 
 
     Private Sub GrayscaleBrushToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GrayscaleBrushToolStripMenuItem.Click
-        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.GrayscaleDraw
+        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.Grayscale
     End Sub
 
     Private Sub EmboseBrushToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EmboseBrushToolStripMenuItem.Click
-        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.EmbossDraw
+        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.Embose
     End Sub
 
     Private Sub PencilModeCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PencilModeCmd.Click

@@ -48,13 +48,6 @@ Partial Public Class PainterProUltraImage
   ''' Menu handlers only forward to the mode methods. Per-tool setup belongs in those methods, or
   ''' the toolbar buttons that share them would skip it.
   ''' </summary>
-  Private Sub GradientModeToolStripMenuItem_Click( _
-                ByVal sender As System.Object, _
-                ByVal e As System.EventArgs) _
-            Handles GradientModeToolStripMenuItem.Click
-    GradientMode()
-  End Sub
-
   Private Sub BrushModeToolStripMenuItem_Click( _
                  ByVal sender As System.Object, _
                  ByVal e As System.EventArgs) _

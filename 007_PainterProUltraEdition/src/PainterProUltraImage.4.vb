@@ -93,7 +93,7 @@ Partial Public Class PainterProUltraImage
         End If
 
         'setup rulers
-        If regAc.ReadRegistry(SYVERELRegistryActions.RegistryType.LocalMachine_Software_32Bit, "Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition", "showRulers") = "False" Then
+        If regAc.ReadRegistry(SYVERELRegistryActions.RegistryType.LocalMachine, "Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition", "showRulers") = "False" Then
 
             ' Rulers are hidden only when the stored value is exactly "False". A missing value, or
             ' any other text, shows them.
@@ -214,7 +214,7 @@ Partial Public Class PainterProUltraImage
         'user selects the appropriate tool
 
         NoShapePanel()
-        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Paintbrush
+        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Brush
 
     End Sub
 
@@ -240,7 +240,7 @@ Partial Public Class PainterProUltraImage
 
         NoShapePanel()
 
-        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Spray
+        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.SprayCan
 
     End Sub
 
@@ -254,7 +254,7 @@ Partial Public Class PainterProUltraImage
 
         NoShapePanel()
 
-        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Colourpicker
+        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.ColorThief
 
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class PainterProUltraImage
         'user selects the appropriate tool
 
         NoShapePanel()
-        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Select
+        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Selection
 
     End Sub
 
@@ -279,7 +279,7 @@ Partial Public Class PainterProUltraImage
         'panels will automatically turn visible when
         'user selects the appropriate tool
         NoShapePanel()
-        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Text
+        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.TextInput
 
     End Sub
 

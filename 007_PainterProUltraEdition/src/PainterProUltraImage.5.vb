@@ -17,7 +17,7 @@ Partial Public Class PainterProUltraImage
                 ' catch runs and the previous mode and panel stay as they were. Cancelling the
                 ' dialog changes nothing.
                 DrawingControl.TextureToUse = Image.FromFile(ofd.FileName)
-                DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.PaintTexture
+                DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.Texture
                 NoShapePanel()
             Catch ex As Exception
                 MsgBox("This texture is unsupported", MsgBoxStyle.Exclamation)
@@ -26,7 +26,7 @@ Partial Public Class PainterProUltraImage
     End Sub
     Public Sub LassoMode()
         NoShapePanel()
-        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.LassoSelect
+        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.Lasso
     End Sub
     Public Sub ShapeMode()
         ShapePanel()
@@ -34,11 +34,11 @@ Partial Public Class PainterProUltraImage
     End Sub
     Private Sub PathingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PathingToolStripMenuItem.Click
         NoShapePanel()
-        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.Pathing
+        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.GraphicsPathMode
     End Sub
     Private Sub RalvaTroDetectorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RalvaTroDetectorToolStripMenuItem.Click, BRDetectorCmd.Click
         NoShapePanel()
-        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.MelriDex
+        DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.RalvaTroDetector
     End Sub
     ''' <summary>
     ''' This layout shows Panel2 only. NoShapePanel is its exact inverse.

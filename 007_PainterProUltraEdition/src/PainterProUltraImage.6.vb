@@ -269,9 +269,9 @@ Partial Public Class PainterProUltraImage
             "BBSA-BBA" & vbNewLine &
             "BBSA-EVLEDEX"
         Try
-            ' My.Application.Deployment throws when the program is not running as a ClickOnce
-            ' deployment, so the catch supplies a fixed four-part version instead.
-            lVersion = My.Application.Deployment.CurrentVersion.Major & "." & My.Application.Deployment.CurrentVersion.Minor & "." & My.Application.Deployment.CurrentVersion.Build & "." & My.Application.Deployment.CurrentVersion.Revision
+            ' DeployedVersion throws when the program is not running as a ClickOnce deployment, so
+            ' the catch supplies a fixed four-part version instead.
+            lVersion = PainterProUltraMain.DeployedVersion().Major & "." & PainterProUltraMain.DeployedVersion().Minor & "." & PainterProUltraMain.DeployedVersion().Build & "." & PainterProUltraMain.DeployedVersion().Revision
         Catch ex As Exception
             lVersion = "1.2.1.6000"
         End Try
@@ -333,11 +333,11 @@ Partial Public Class PainterProUltraImage
         ' With a crop present, the effect goes only into the cropped area. Otherwise the whole
         ' image is replaced.
         If DrawingControl.ReturnCroppedBitmap Is Nothing Then
-            DrawingControl.SetMainImage(CartoonModeFaster(DrawingControl.GetMainImage), False)
+            DrawingControl.SetMainImage(SYVERELImageEffects.CartoonMode(DrawingControl.GetMainImage), False)
         Else
             ' Only the cropped bitmap is processed and drawn back onto the crop, so the rest of
             ' the image keeps its pixels.
-            DrawingControl.DrawImageOnCrop(CartoonModeFaster(DrawingControl.ReturnCroppedBitmap))
+            DrawingControl.DrawImageOnCrop(SYVERELImageEffects.CartoonMode(DrawingControl.ReturnCroppedBitmap))
         End If
         ' DirectCast throws unless sender is a ToolStripMenuItem. This only happens after the
         ' image has already changed.
@@ -388,9 +388,9 @@ Partial Public Class PainterProUltraImage
         DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
         If DrawingControl.ReturnCroppedBitmap Is Nothing Then
-            DrawingControl.SetMainImage(MakeGrayscaleFaster(DrawingControl.GetMainImage), False)
+            DrawingControl.SetMainImage(SYVERELImageEffects.MakeGrayscale(DrawingControl.GetMainImage), False)
         Else
-            DrawingControl.DrawImageOnCrop(MakeGrayscaleFaster(DrawingControl.ReturnCroppedBitmap))
+            DrawingControl.DrawImageOnCrop(SYVERELImageEffects.MakeGrayscale(DrawingControl.ReturnCroppedBitmap))
         End If
         mLastCommand = DirectCast(sender, System.Windows.Forms.ToolStripMenuItem)
     End Sub

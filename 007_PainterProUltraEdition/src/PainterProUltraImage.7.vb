@@ -25,9 +25,9 @@ Partial Public Class PainterProUltraImage
         ' replaced, through DrawImageOnCrop.
         If Me.DrawingControl.ReturnCroppedBitmap() Is Nothing Then
             ' CType throws InvalidCastException if the main image is not a Bitmap.
-            Me.DrawingControl.SetMainImage(SYVERELImageEffectsFaster.MakeSepiaFaster(CType(Me.DrawingControl.GetMainImage(), Bitmap)), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageEffects.MakeSepia(CType(Me.DrawingControl.GetMainImage(), Bitmap)), False)
         Else
-            Me.DrawingControl.DrawImageOnCrop(SYVERELImageEffectsFaster.MakeSepiaFaster(CType(Me.DrawingControl.ReturnCroppedBitmap, Bitmap)))
+            Me.DrawingControl.DrawImageOnCrop(SYVERELImageEffects.MakeSepia(CType(Me.DrawingControl.ReturnCroppedBitmap, Bitmap)))
         End If
         mLastCommand = sender
     End Sub
@@ -77,9 +77,9 @@ Partial Public Class PainterProUltraImage
         mCommandList.Add(sender.Name)
 
         If Me.DrawingControl.ReturnCroppedBitmap() Is Nothing Then
-            Me.DrawingControl.SetMainImage(SYVERELImageEffectsFaster.InvertColouringFaster(CType(Me.DrawingControl.GetMainImage(), Bitmap)), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageEffects.InvertColouring(CType(Me.DrawingControl.GetMainImage(), Bitmap)), False)
         Else
-            Me.DrawingControl.DrawImageOnCrop(SYVERELImageEffectsFaster.InvertColouringFaster(CType(Me.DrawingControl.ReturnCroppedBitmap, Bitmap)))
+            Me.DrawingControl.DrawImageOnCrop(SYVERELImageEffects.InvertColouring(CType(Me.DrawingControl.ReturnCroppedBitmap, Bitmap)))
         End If
         mLastCommand = sender
     End Sub
@@ -173,13 +173,13 @@ Partial Public Class PainterProUltraImage
         Me.DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
         ' The starting value is always overwritten by the Select Case below.
-        Dim chosenColourType As SYVERELStylesAndTypes.ColourType = SYVERELStylesAndTypes.ColourType.ColourTypeRed
+        Dim chosenColourType As SYVERELStylesAndTypes.ColourType = SYVERELStylesAndTypes.ColourType.Red
         ' Any answer other than "Red" or "Green" selects blue, so an effect is always applied once
         ' the box closes. The undo step is already recorded before the box appears.
         Select Case SYVERELDisplays.BBComboInputBox("Please select a colour to set the effect with.", Me.mColour1, Me.mColour2, Colours, "Input Box", False, False, 0, FormStartPosition.CenterScreen)
-            Case "Red" : chosenColourType = SYVERELStylesAndTypes.ColourType.ColourTypeRed
-            Case "Green" : chosenColourType = SYVERELStylesAndTypes.ColourType.ColourTypeGreen
-            Case Else : chosenColourType = SYVERELStylesAndTypes.ColourType.ColourTypeBlue
+            Case "Red" : chosenColourType = SYVERELStylesAndTypes.ColourType.Red
+            Case "Green" : chosenColourType = SYVERELStylesAndTypes.ColourType.Green
+            Case Else : chosenColourType = SYVERELStylesAndTypes.ColourType.Blue
         End Select
 
         If Me.DrawingControl.ReturnCroppedBitmap() Is Nothing Then
@@ -208,13 +208,13 @@ Partial Public Class PainterProUltraImage
         Me.DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
 
-        Dim chosenColourType As SYVERELStylesAndTypes.ColourType = SYVERELStylesAndTypes.ColourType.ColourTypeCyan
+        Dim chosenColourType As SYVERELStylesAndTypes.ColourType = SYVERELStylesAndTypes.ColourType.Cyan
         ' Any answer other than "Cyan" or "Yellow" selects magenta. As with the RGB effect, the
         ' undo step comes before the box.
         Select Case SYVERELDisplays.BBComboInputBox("Please select a colour to set the effect with.", Me.mColour1, Me.mColour2, Colours, "Input Box", False, False, 0, FormStartPosition.CenterScreen)
-            Case "Cyan" : chosenColourType = SYVERELStylesAndTypes.ColourType.ColourTypeCyan
-            Case "Yellow" : chosenColourType = SYVERELStylesAndTypes.ColourType.ColourTypeYellow
-            Case Else : chosenColourType = SYVERELStylesAndTypes.ColourType.ColourTypeMagenta
+            Case "Cyan" : chosenColourType = SYVERELStylesAndTypes.ColourType.Cyan
+            Case "Yellow" : chosenColourType = SYVERELStylesAndTypes.ColourType.Yellow
+            Case Else : chosenColourType = SYVERELStylesAndTypes.ColourType.Magenta
         End Select
 
         If Me.DrawingControl.ReturnCroppedBitmap() Is Nothing Then
@@ -240,9 +240,9 @@ Partial Public Class PainterProUltraImage
         mCommandList.Add(sender.Name)
 
         If Me.DrawingControl.ReturnCroppedBitmap() Is Nothing Then
-            Me.DrawingControl.SetMainImage(SYVERELImageEffectsFaster.MakeEmbosedFaster(CType(Me.DrawingControl.GetMainImage(), Bitmap)), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageEffects.WhiteBlackEmbose(CType(Me.DrawingControl.GetMainImage(), Bitmap)), False)
         Else
-            Me.DrawingControl.DrawImageOnCrop(SYVERELImageEffectsFaster.MakeEmbosedFaster(CType(Me.DrawingControl.ReturnCroppedBitmap, Bitmap)))
+            Me.DrawingControl.DrawImageOnCrop(SYVERELImageEffects.WhiteBlackEmbose(CType(Me.DrawingControl.ReturnCroppedBitmap, Bitmap)))
         End If
         mLastCommand = sender
     End Sub
@@ -342,35 +342,35 @@ Partial Public Class PainterProUltraImage
             DrawingControl.AddToUndo()
             ' The primary colour and the colour chosen in the dialog are passed to ShapeIt in that
             ' order.
-            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.ShapeTypeArrow, Me.DrawingControl.PrimaryColor, cd.Color), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.Arrow, Me.DrawingControl.PrimaryColor, cd.Color), False)
         End If
     End Sub
     Private Sub CircleToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CircleToolStripMenuItem1.Click
         Dim cd As New ColorDialog
         If cd.ShowDialog = DialogResult.OK Then
             DrawingControl.AddToUndo()
-            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.ShapeTypeCircle, Me.DrawingControl.PrimaryColor, cd.Color), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.Circle, Me.DrawingControl.PrimaryColor, cd.Color), False)
         End If
     End Sub
     Private Sub RectangleToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RectangleToolStripMenuItem1.Click
         Dim cd As New ColorDialog
         If cd.ShowDialog = DialogResult.OK Then
             DrawingControl.AddToUndo()
-            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.ShapeTypeRectangle, Me.DrawingControl.PrimaryColor, cd.Color), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.Rectangle, Me.DrawingControl.PrimaryColor, cd.Color), False)
         End If
     End Sub
     Private Sub StarToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StarToolStripMenuItem1.Click
         Dim cd As New ColorDialog
         If cd.ShowDialog = DialogResult.OK Then
             DrawingControl.AddToUndo()
-            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.ShapeTypeStar, Me.DrawingControl.PrimaryColor, cd.Color), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.Star, Me.DrawingControl.PrimaryColor, cd.Color), False)
         End If
     End Sub
     Private Sub TriangleToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TriangleToolStripMenuItem1.Click
         Dim cd As New ColorDialog
         If cd.ShowDialog = DialogResult.OK Then
             DrawingControl.AddToUndo()
-            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.ShapeTypeTriangle, Me.DrawingControl.PrimaryColor, cd.Color), False)
+            Me.DrawingControl.SetMainImage(SYVERELImageFunctions.ShapeIt(Me.DrawingControl.GetMainImage, SYVERELImageFunctions.ShapeType.Triangle, Me.DrawingControl.PrimaryColor, cd.Color), False)
         End If
     End Sub
 

@@ -261,7 +261,7 @@ Partial Public Class PainterProUltraImage
         mCommandList.Add(sender.Name)
         ' The diagonal is fixed to run from top left to bottom right. Users cannot choose another
         ' direction here.
-        DrawingControl.SetMainImage(SYVERELImageFunctions.AddDiagonalShine(DrawingControl.GetMainImage, SYVERELStylesAndTypes.DiagonalGradientType.TopLeftToBottomRight), False)
+        DrawingControl.SetMainImage(SYVERELImageFunctions.AddDiagonalShine(DrawingControl.GetMainImage, SYVERELStylesAndTypes.DiagonalGradientType.Forwards), False)
         mLastCommand = DirectCast(sender, ToolStripMenuItem)
 
     End Sub

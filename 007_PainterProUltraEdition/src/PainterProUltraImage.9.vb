@@ -102,12 +102,12 @@ Partial Public Class PainterProUltraImage
     Private Sub ResizeImageWithMouseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResizeImageWithMouseToolStripMenuItem.Click
         If MessageBox.Show("Would you like to use the dynamic resize function?", "Painter Pro", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
             Try
-                DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.ResizeImageOn
+                DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.ResizeDynamicallyMode
             Catch ex As Exception
             End Try
         Else
             Try
-                DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.ResizeImageOff
+                DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.ResizeMode
             Catch ex As Exception
             End Try
         End If
@@ -356,7 +356,7 @@ Partial Public Class PainterProUltraImage
                 mGraphics = Graphics.FromImage(DrawingControl.GetMainImage())
                 DrawingControl.DrawImageAtCenter(Image.FromFile(mFile.FileName))
                 If SYVERELDisplays.BBMsgBox("Would you like to add a shine?", mColour1, mColour2, "Message", False, True, False, Nothing, False, FormStartPosition.CenterScreen) = DialogResult.OK Then
-                    DrawingControl.SetMainImage(SYVERELImageFunctions.AddDiagonalShine(DrawingControl.GetMainImage(), SYVERELStylesAndTypes.DiagonalGradientType.ForwardDiagonal), False)
+                    DrawingControl.SetMainImage(SYVERELImageFunctions.AddDiagonalShine(DrawingControl.GetMainImage(), SYVERELStylesAndTypes.DiagonalGradientType.Forwards), False)
                 End If
             End If
         End If
@@ -410,7 +410,7 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     Private Sub FillToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillToolStripMenuItem.Click
-        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.Fill
+        DrawingControl.Mode = EVLEDEXDrawingControl.ModeType.PaintBucket
     End Sub
 
     Private Sub ClearCurrentCommandListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearCurrentCommandListToolStripMenuItem.Click

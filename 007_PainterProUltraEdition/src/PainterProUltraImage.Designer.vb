@@ -240,7 +240,7 @@ Partial Class PainterProUltraImage
         Me.TagToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FindAllImagesWithATagToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TimeSaveToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZenlatorBusinessToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RennerexsBusinessToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CreateOrbToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SpecialIconToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CaptionSystemToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -638,7 +638,7 @@ Partial Class PainterProUltraImage
         Me.DrawingControl.AddBasicContextButtons = True
         Me.DrawingControl.AlwaysReadOnly = False
         Me.DrawingControl.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(53, Byte), Integer), CType(CType(88, Byte), Integer))
-        Me.DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.Pencil
+        Me.DrawingControl.BrushMode = VallaTor.EVLEDEXDrawingControl.BrushModeType.Elipsis
         Me.DrawingControl.DocumentMacros = Nothing
         Me.DrawingControl.DoubleClickPaste = False
         Me.DrawingControl.DrawCircleGradient = True
@@ -649,7 +649,7 @@ Partial Class PainterProUltraImage
         Me.DrawingControl.FontType = New System.Drawing.Font("Arial", 10.0!)
         Me.DrawingControl.GradientDrawMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
         Me.DrawingControl.Hatching = System.Drawing.Drawing2D.HatchStyle.Horizontal
-        Me.DrawingControl.HatchingBackground = VallaTor.EVLEDEXDrawingControl.HatchingBackgroundType.Transparent
+        Me.DrawingControl.HatchingBackground = VallaTor.EVLEDEXDrawingControl.HatchingBackgroundType.Hatching
         Me.DrawingControl.Image = CType(resources.GetObject("DrawingControl.Image"), System.Drawing.Image)
         Me.DrawingControl.JoinBrushPoints = False
         Me.DrawingControl.LineEndCap = System.Drawing.Drawing2D.LineCap.NoAnchor
@@ -661,7 +661,7 @@ Partial Class PainterProUltraImage
         Me.DrawingControl.LinkedVerticalScroll = Nothing
         Me.DrawingControl.Location = New System.Drawing.Point(0, 0)
         Me.DrawingControl.Margin = New System.Windows.Forms.Padding(6, 6, 6, 6)
-        Me.DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.CustomBrush
+        Me.DrawingControl.Mode = VallaTor.EVLEDEXDrawingControl.ModeType.Pencil
         Me.DrawingControl.Name = "DrawingControl"
         Me.DrawingControl.OriginalStoredImage = CType(resources.GetObject("DrawingControl.OriginalStoredImage"), System.Drawing.Image)
         Me.DrawingControl.PrimaryColor = System.Drawing.Color.Black

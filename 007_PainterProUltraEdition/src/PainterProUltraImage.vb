@@ -162,10 +162,10 @@ Partial Public Class PainterProUltraImage
     ''' </summary>
     Private ColorChoice As Boolean
     ''' <summary>
-    ''' Stays Nothing until a List is assigned. Nothing here stops the same Color from being added
-    ''' twice, so a colour picked twice appears twice.
+    ''' Nothing here stops the same Color from being added twice, so a colour picked twice appears
+    ''' twice.
     ''' </summary>
-    Private SelectedColours As List(Of Color)
+    Private SelectedColours As New List(Of Color)
     ''' <summary>
     ''' Before assignment this holds the enum's zero value, LinearGradientMode.Horizontal, so a
     ''' gradient drawn before any choice runs left to right.
@@ -177,11 +177,9 @@ Partial Public Class PainterProUltraImage
     ''' </summary>
     Private mLastCommand As ToolStripMenuItem
     ''' <summary>
-    ''' Stays Nothing until a List is assigned, so calling Add or Clear on it before then throws a
-    ''' NullReferenceException. Code that saves or runs the command list should also treat a Nothing
-    ''' list like an empty one.
+    ''' The commands run on this image, in order, for saving and replaying the command list.
     ''' </summary>
-    Private mCommandList As List(Of String)
+    Private mCommandList As New List(Of String)
     ''' <summary>
     ''' Before assignment this holds the default Color, which equals Color.Empty. Its ARGB value is
     ''' 0, so alpha is 0 and drawing with it leaves the image unchanged.

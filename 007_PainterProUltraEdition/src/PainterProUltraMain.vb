@@ -66,6 +66,14 @@ Public Class PainterProUltraMain
         End If
     End Function
 
+    ''' <summary>
+    ''' The ClickOnce version of the program. Throws when it is not ClickOnce deployed, or where
+    ''' ClickOnce is absent (a missing type then fails this call, not the caller's whole method).
+    ''' </summary>
+    Friend Shared Function DeployedVersion() As Version
+        Return System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion
+    End Function
+
     Private Sub PainterProUltraMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'When the form loads....
 
@@ -83,7 +91,7 @@ Public Class PainterProUltraMain
         ' written first, so it is still stored then.
         Try
             SYVERELRegistryActions.WriteRegistry(EvdeNia.SYVERELRegistryActions.RegistryType.SystemDefault, "Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition\", "version", Application.ProductVersion)
-            SYVERELRegistryActions.WriteRegistry(EvdeNia.SYVERELRegistryActions.RegistryType.SystemDefault, "Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition\", "exe version", System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.Revision)
+            SYVERELRegistryActions.WriteRegistry(EvdeNia.SYVERELRegistryActions.RegistryType.SystemDefault, "Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition\", "exe version", DeployedVersion().Revision)
         Catch MySimpleException As Exception
 
         End Try
@@ -93,7 +101,7 @@ Public Class PainterProUltraMain
         Dim Version As Integer = Nothing
 
         Try
-            Version = System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.Revision
+            Version = DeployedVersion().Revision
         Catch MySimpleException As Exception
 
         End Try
@@ -227,7 +235,7 @@ Public Class PainterProUltraMain
     End Sub
 
     Private Sub cmdInsertAnID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInsertAnID.Click
-        Dim NetworkingObject As New EvdeNia.SYVERELNetworking
+        Dim NetworkingObject As New ObneTor.SYVERELNetworking
         Dim CustomName As String = EvdeNia.SYVERELDisplays.BBTextInputBox("Please insert a custom name for Painter Pro to show", Me.ForeColor, Me.BackColor)
         Dim CustomID As String = EvdeNia.SYVERELDisplays.BBTextInputBox("Now Please insert the custom ID code", Me.ForeColor, Me.BackColor)
     End Sub
