@@ -42,6 +42,15 @@ Public Class SYVERELFloorPlan
     End Function
 
     Function DrawStraightStairCase(ByVal ImageIn As Bitmap, ByVal Point As Point, ByVal ColourIn As Color) As Image
+        ' A straight flight 40 wide and 100 long: its outline and a tread every 10 px, as the walls
+        ' are drawn, so it lines up with a wall piece.
+        Dim CurrentGraphic As Graphics = Graphics.FromImage(ImageIn)
+        CurrentGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
+        Dim Pen As New Pen(ColourIn)
+        CurrentGraphic.DrawRectangle(Pen, New Rectangle(Point.X + 1, Point.Y + 1, 37, 97))
+        For Tread As Integer = 10 To 90 Step 10
+            CurrentGraphic.DrawLine(Pen, Point.X + 1, Point.Y + Tread, Point.X + 38, Point.Y + Tread)
+        Next
         Return ImageIn
     End Function
 

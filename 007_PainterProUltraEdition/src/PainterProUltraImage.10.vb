@@ -86,8 +86,8 @@ Partial Public Class PainterProUltraImage
                 MakeWhiteBlackSkippingCertainColoursToolStripMenuItem.PerformClick()
             Case "MirroringToolStripMenuItem"
                 MirroringToolStripMenuItem.PerformClick()
-            Case "ReflectionToolStripMenuItem"
-                ReflectionToolStripMenuItem.PerformClick()
+            Case "PhaseToolStripMenuItem"
+                PhaseToolStripMenuItem.PerformClick()
             Case "ClipBottomToolStripMenuItem"
                 ClipBottomToolStripMenuItem.PerformClick()
             Case "RoundCornersToolStripMenuItem"
@@ -98,6 +98,8 @@ Partial Public Class PainterProUltraImage
                 SoftenEdgesToolStripMenuItem.PerformClick()
             Case "CirculateToolStripMenuItem"
                 CirculateToolStripMenuItem.PerformClick()
+            Case "CirculateWithFrameToolStripMenuItem"
+                CirculateWithFrameToolStripMenuItem.PerformClick()
             Case "GradientFrameToolStripMenuItem"
                 GradientFrameToolStripMenuItem.PerformClick()
             Case "GlowToolStripMenuItem"
@@ -165,12 +167,12 @@ Partial Public Class PainterProUltraImage
         If Not ColorChoice Then
             RedSlider.MainValue = DrawingControl.PrimaryColor.R
             GreenSlider.MainValue = DrawingControl.PrimaryColor.G
-            GreenSlider.MainValue = DrawingControl.PrimaryColor.B
+            BlueSlider.MainValue = DrawingControl.PrimaryColor.B
             AlphaSlider.MainValue = DrawingControl.PrimaryColor.A
         Else
             RedSlider.MainValue = DrawingControl.SecondaryColor.R
             GreenSlider.MainValue = DrawingControl.SecondaryColor.G
-            GreenSlider.MainValue = DrawingControl.SecondaryColor.B
+            BlueSlider.MainValue = DrawingControl.SecondaryColor.B
             AlphaSlider.MainValue = DrawingControl.SecondaryColor.A
         End If
     End Sub
@@ -417,7 +419,8 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     Private Sub StairCaseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StairCaseToolStripMenuItem.Click
-
+        Dim FloorMaker As New SYVERELFloorPlan
+        DrawingControl.Paste(FloorMaker.DrawStraightStairCase(New Bitmap(40, 100), New Point(0, 0), DrawingControl.PrimaryColor))
     End Sub
 
     Private Sub EvledexColourPickerControl1_ColourChoiceMade(ByVal ColourChosen As System.Drawing.Color) Handles EvledexColourPickerControl1.ColourChoiceMade

@@ -51,8 +51,15 @@ Partial Public Class PainterProUltraImage
   Private Sub BrushModeToolStripMenuItem_Click( _
                  ByVal sender As System.Object, _
                  ByVal e As System.EventArgs) _
-             Handles BrushModeToolStripMenuItem.Click
+             Handles BrushToolStripMenuItem.Click
     BrushMode()
+  End Sub
+
+  Private Sub GradientToolStripMenuItem_Click( _
+                 ByVal sender As System.Object, _
+                 ByVal e As System.EventArgs) _
+             Handles GradientToolStripMenuItem.Click
+    GradientMode()
   End Sub
 
   Private Sub PencilToolStripMenuItem_Click( _

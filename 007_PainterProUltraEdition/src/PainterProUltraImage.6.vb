@@ -29,26 +29,26 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     ''' <summary>
-    ''' The menu suffixes do not follow the ratios. Item2 is 1.33 and Item1 is 1.25.
+    ''' The menu suffixes do not follow the ratios. Item2 (5:4) is 1.25 and Item1 (4:3) is 1.33.
     ''' </summary>
     Private Sub OnWidthToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnWidthToolStripMenuItem2.Click
-        DrawingControl.AddToUndo()
-        DrawingControl.SetMainImage(SetAspectRatioOnWidth(DrawingControl.GetMainImage, 1.33), False)
-    End Sub
-
-    Private Sub OnHeightToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnHeightToolStripMenuItem2.Click
-        DrawingControl.AddToUndo()
-        DrawingControl.SetMainImage(SetAspectRatioOnHeight(DrawingControl.GetMainImage, 1.33), False)
-    End Sub
-
-    Private Sub OnWidthToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnWidthToolStripMenuItem1.Click
         DrawingControl.AddToUndo()
         DrawingControl.SetMainImage(SetAspectRatioOnWidth(DrawingControl.GetMainImage, 1.25), False)
     End Sub
 
-    Private Sub OnHeightToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnHeightToolStripMenuItem1.Click
+    Private Sub OnHeightToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnHeightToolStripMenuItem2.Click
         DrawingControl.AddToUndo()
         DrawingControl.SetMainImage(SetAspectRatioOnHeight(DrawingControl.GetMainImage, 1.25), False)
+    End Sub
+
+    Private Sub OnWidthToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnWidthToolStripMenuItem1.Click
+        DrawingControl.AddToUndo()
+        DrawingControl.SetMainImage(SetAspectRatioOnWidth(DrawingControl.GetMainImage, 1.33), False)
+    End Sub
+
+    Private Sub OnHeightToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OnHeightToolStripMenuItem1.Click
+        DrawingControl.AddToUndo()
+        DrawingControl.SetMainImage(SetAspectRatioOnHeight(DrawingControl.GetMainImage, 1.33), False)
     End Sub
 
     Private Sub FillSelectionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FillSelectionToolStripMenuItem.Click

@@ -441,4 +441,9 @@ Partial Public Class PainterProUltraImage
 
     End Sub
 
+    Private Sub cmdClearAllLayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearAllLayers.Click
+        DrawingLayers.ClearLayers()
+
+    End Sub
+
 End Class

@@ -376,12 +376,32 @@ Partial Public Class PainterProUltraImage
         SYVERELDisplays.BBThemeCreator(mColour1, mColour2)
     End Sub
 
+    ''' <summary>
+    ''' Attaches a MelriDex script file to the image: a .brp project is rich text, a .brs script
+    ''' plain text.
+    ''' </summary>
     Private Sub ImportMelriDexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportMelriDexToolStripMenuItem.Click
-
+        Dim mOpenFile As New OpenFileDialog
+        mOpenFile.Filter = "MelriDex scripts (*.brp, *.brs)|*.brp; *.brs"
+        If mOpenFile.ShowDialog() = DialogResult.OK Then
+            Dim mScript As New RichTextBox
+            mScript.LoadFile(mOpenFile.FileName, If(LCase(mOpenFile.FileName).EndsWith(".brp"), RichTextBoxStreamType.RichText, RichTextBoxStreamType.PlainText))
+            DrawingControl.AttachScript(mScript.Text)
+        End If
     End Sub
 
+    ''' <summary>
+    ''' Runs the image's script and shows the lines that failed.
+    ''' </summary>
     Private Sub TestScriptToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestScriptToolStripMenuItem.Click
-
+        Dim mOutput As String = Nothing
+        Dim mInterpreter As New RalvaTroInterpreter
+        mInterpreter.RunMacroInProceduralMode(DrawingControl.DocumentMacros, mOutput, Nothing)
+        If mOutput = Nothing Then
+            MsgBox("The script ran without errors.", MsgBoxStyle.Information)
+        Else
+            MsgBox("These lines of the script failed:" & vbNewLine & mOutput, MsgBoxStyle.Exclamation)
+        End If
     End Sub
 
     Private Sub DebugToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DebugToolStripMenuItem.Click

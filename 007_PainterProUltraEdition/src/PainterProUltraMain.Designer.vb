@@ -401,7 +401,7 @@ Partial Class PainterProUltraMain
         Me.EvledexRevolutionaryRadioButton4.TabIndex = 0
         Me.EvledexRevolutionaryRadioButton4.Text = "UltraSpeed Compression"
         Me.EvledexRevolutionaryRadioButton4.UseVisualStyleBackColor = True
-        Me.EvledexRevolutionaryRadioButton4.ValueToWriteOnCheck = "3"
+        Me.EvledexRevolutionaryRadioButton4.ValueToWriteOnCheck = "4"
         '
         'SidebarWithGlassPanel
         '

@@ -248,6 +248,14 @@ Public Class PainterProUltraMain
 
     End Sub
 
+    Private Sub cmdDeleteOracleFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteOracleFile.Click
+
+        Dim OracleConfigurationsForSoftware As New EvdeNia.SYVERELOracleConfigurations()
+
+        OracleConfigurationsForSoftware.DeleteGenericOracleConfigurationFile(Me.MainMDITabControl.RegistryLocation)
+
+    End Sub
+
     Private Sub cmdAssociateFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAssociateFiles.Click
         EvdeNia.SYVERELRennerexsBusiness.FileAssociation()
 

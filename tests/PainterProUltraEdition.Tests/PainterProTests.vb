@@ -4,17 +4,6 @@ Imports Microsoft.Win32
 Public Class PainterProTests
     Private Const Key As String = "HKEY_CURRENT_USER\Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition"
 
-    Private Shared Function NewPicture(width As Integer, height As Integer, colour As Color) As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), "painterpro" & Guid.NewGuid.ToString("N") & ".png")
-        Using picture As New Bitmap(width, height)
-            Using g As Graphics = Graphics.FromImage(picture)
-                g.Clear(colour)
-            End Using
-            picture.Save(file, Imaging.ImageFormat.Png)
-        End Using
-        Return file
-    End Function
-
     ' Mono keeps a registry key it has read in memory for the rest of the domain, so what another
     ' process writes is read in a new domain each time.
     Private Shared Function ReadFromDisk(name As String) As String
@@ -59,6 +48,7 @@ Public Class PainterProTests
     Public Sub NewChildWithAFileAddsAnImageTabShowingIt()
         Dim picture As String = NewPicture(50, 40, Color.Blue)
         Using main As New PainterProUltraMain
+            ShowMainWindow(main)
             Dim tabs As Integer = main.MainMDITabControl.TabPages.Count
 
             main.NewChild(picture)
