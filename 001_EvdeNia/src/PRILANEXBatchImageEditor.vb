@@ -59,15 +59,15 @@ Friend Class PRILANEXBatchImageEditor
                         Dim curbmp As New Bitmap(File)
 
                         ' Figure out what rotation to use
-                        If chckRotate90Left.Checked = True Then curbmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                        If chckRotate90Left.Checked = True Then curbmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
                         ' The rotation buttons share RotatePanel, so at most one of these three
                         ' rotations runs.
-                        If chckRotate90Right.Checked = True Then curbmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                        If chckRotate90Right.Checked = True Then curbmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
                         If chckRotate180.Checked = True Then curbmp.RotateFlip(RotateFlipType.Rotate180FlipNone)
 
                         ' Figure out what colour toning to use
                         If chckGrayscale.Checked = True Then curbmp = SYVERELImageEffects.MakeGrayscale(curbmp, False)
-                        If chckSepia.Checked = True Then curbmp = SYVERELImageEffects.MakeGrayscale(curbmp, False)
+                        If chckSepia.Checked = True Then curbmp = SYVERELImageEffects.MakeSepia(curbmp, False)
 
                         ' Figure out what effects to use
                         If chckInvertColour.Checked = True Then curbmp = SYVERELImageEffects.InvertColouring(curbmp, False)

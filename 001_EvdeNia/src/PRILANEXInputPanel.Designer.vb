@@ -303,7 +303,7 @@ Partial Class PRILANEXInputPanel
         '
         'cmdDelete
         '
-        Me.cmdDelete.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.cmdDelete.DialogResult = System.Windows.Forms.DialogResult.None
         Me.cmdDelete.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdDelete.ForeColor = System.Drawing.Color.Black
         Me.cmdDelete.Location = New System.Drawing.Point(610, 133)

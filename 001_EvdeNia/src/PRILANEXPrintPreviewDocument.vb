@@ -520,7 +520,7 @@ Class PRILANEXPrintPreviewDocument
 
     Private Sub BindingNavigatorMoveLastItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorMoveLastItem.Click
         Try
-            PrintPreview.StartPage = PageCount
+            PrintPreview.StartPage = PageCount - 1
 
             pgCountlbl.Text = PrintPreview.StartPage + 1 & "/" & PageCount
 

@@ -23,7 +23,7 @@ Public Class SYVERELDisplays
     ''' </list>
     ''' </remarks>
     Public Shared Function BBAboutDialog(ByVal ApplicationTitle As String, ByVal ForeColour As Color, ByVal BackColour As Color, ByVal Copyright As String, ByVal Version As String, ByVal IconIn As Icon, ByVal DaysLeft As String, ByVal Registered As Boolean, ByVal License As String, ByVal StandardsCompliance As String, Optional ByVal TopMost As Boolean = False) As Boolean
-        BBAboutDialog(ApplicationTitle, ForeColour, BackColour, Copyright, Version, IconIn.ToBitmap, DaysLeft, Registered, License, StandardsCompliance, TopMost)
+        Return BBAboutDialog(ApplicationTitle, ForeColour, BackColour, Copyright, Version, IconIn.ToBitmap, DaysLeft, Registered, License, StandardsCompliance, TopMost)
     End Function
 
     ''' <summary>Displays the about dialog for an application.</summary>
