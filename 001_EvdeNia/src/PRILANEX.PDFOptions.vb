@@ -18,6 +18,20 @@ Friend Class PRILANEXGradientMode
     End Sub
 
     Private Sub PRILANEXGradientMode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Checks the button of the mode passed in. Each button's CheckedChanged also runs when it
+        ' is unchecked, so gMode is put back afterwards.
+        Dim PassedMode As LinearGradientMode = gMode
+        Select Case PassedMode
+            Case LinearGradientMode.Horizontal
+                radioHorizontal.Checked = True
+            Case LinearGradientMode.BackwardDiagonal
+                radioDiag1.Checked = True
+            Case LinearGradientMode.ForwardDiagonal
+                radioDiag2.Checked = True
+            Case Else
+                radioTopToBottom.Checked = True
+        End Select
+        gMode = PassedMode
         ' Draws the preview for gMode before the form first appears.
         RefreshGradient()
 

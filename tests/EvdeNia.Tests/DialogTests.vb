@@ -28,4 +28,21 @@ Public Class DialogTests
         Dim result As List(Of SYVERELStructures.BBSDualString) = SYVERELDisplays.BBListCreatorDialog(initial)
         Assert.Equal({"adn=and", "teh=the"}, result.Select(Function(d) d.String1 & "=" & d.String2).OrderBy(Function(s) s).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub GradientDialogStartsOnTheModePassedAndReturnsThePick()
+        Dim shownChecked As Boolean
+        WhenShown(Of PRILANEXGradientMode)(Sub(box)
+                                              shownChecked = box.radioHorizontal.Checked
+                                              box.OK_Button.PerformClick()
+                                          End Sub)
+        Assert.Equal(Drawing2D.LinearGradientMode.Horizontal, SYVERELDisplays.BBGradientDialog(Drawing2D.LinearGradientMode.Horizontal))
+        Assert.True(shownChecked)
+
+        WhenShown(Of PRILANEXGradientMode)(Sub(box)
+                                              box.radioDiag2.Checked = True
+                                              box.OK_Button.PerformClick()
+                                          End Sub)
+        Assert.Equal(Drawing2D.LinearGradientMode.ForwardDiagonal, SYVERELDisplays.BBGradientDialog())
+    End Sub
 End Class
