@@ -20,7 +20,7 @@ Friend Class BBCRSS2012Tile
 
 
     End Sub
-    Private Sub MeTile_MouseHover(sender As Object, e As EventArgs)
+    Private Sub MeTile_MouseHover(sender As Object, e As EventArgs) Handles Me.MouseEnter, picFavicon.MouseEnter, lblTitleName.MouseEnter, DescriptionLbl.MouseEnter
         LinkedRSSPanel.mSelected = Me
         ' The gradient is built once, at the tile's size at that moment. Later resizes reuse it.
         If bImage Is Nothing Then

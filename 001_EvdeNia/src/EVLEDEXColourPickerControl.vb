@@ -18,7 +18,7 @@ Public Class EVLEDEXColourPickerControl
         Size = New Size(260, 260)
     End Sub
 
-    ''' <summary>The colour chosen; setting it also sets the hue of the square.</summary>
+    ''' <summary>The colour chosen; setting it also sets the hue of the square and makes the choice.</summary>
     Public Property SelectedColour As Color
         Get
             Return mSelectedColour
@@ -27,6 +27,7 @@ Public Class EVLEDEXColourPickerControl
             mSelectedColour = value
             mHue = value.GetHue
             Invalidate()
+            RaiseEvent ColourChoiceMade(value)
         End Set
     End Property
 

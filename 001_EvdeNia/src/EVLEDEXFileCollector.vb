@@ -1,4 +1,4 @@
-Imports System.Drawing.Drawing2D
+﻿Imports System.Drawing.Drawing2D
 Imports System.IO
 
 ''' <summary>
@@ -392,7 +392,7 @@ Public Class EVLEDEXFileCollector
             If LinkedNavigationTextBox Is Nothing Then
 
             Else
-                LinkedNavigationTextBox.Text = Location
+                LinkedNavigationTextBox.AddressLocation = Location
 
             End If
 
@@ -428,7 +428,7 @@ Public Class EVLEDEXFileCollector
         If e.KeyCode = Keys.Left Then
             If My.Computer.Keyboard.AltKeyDown = True Then
 
-                UpDirectory()
+                RaiseEvent GoingUp(My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent.FullName)
 
                 RaiseEvent DirectoryChanged(CurrentLocation)
             End If

@@ -38,13 +38,13 @@ Partial Public Class EVLEDEXLargeButtonListViewItem
         LinkedContainer.ContainerPanel.Focus()
         LinkedContainer.EventHandled = EVLEDEXLargeButtonListView.EventHandlerNum.selected
     End Sub
-    Private Sub DoubleClicked(ByVal sender As Object, ByVal e As EventArgs) Handles lblItemName.DoubleClick, picItemPicture.DoubleClick, lblItemDescription.DoubleClick, MainTableLayoutPanel.Click, LblTableLayoutPanel.Click, Me.DoubleClick
+    Private Sub DoubleClicked(ByVal sender As Object, ByVal e As EventArgs) Handles lblItemName.DoubleClick, picItemPicture.DoubleClick, lblItemDescription.DoubleClick, MainTableLayoutPanel.DoubleClick, LblTableLayoutPanel.DoubleClick, Me.DoubleClick
 
         LinkedContainer.EventHandled = EVLEDEXLargeButtonListView.EventHandlerNum.DoubleClicked
 
     End Sub
 
-    Private Sub Clicked(ByVal sender As Object, ByVal e As MouseEventArgs) Handles lblItemName.Click, picItemPicture.Click, lblItemDescription.Click, LblTableLayoutPanel.Click, MainTableLayoutPanel.Click, Me.Click
+    Private Sub Clicked(ByVal sender As Object, ByVal e As EventArgs) Handles lblItemName.Click, picItemPicture.Click, lblItemDescription.Click, LblTableLayoutPanel.Click, MainTableLayoutPanel.Click, Me.Click
         LinkedContainer.EventHandled = EVLEDEXLargeButtonListView.EventHandlerNum.clicked
     End Sub
 

@@ -47,11 +47,11 @@ Friend Class PRILANEXBatchImageEditor
                         Dim filenametosave As String = Nothing
                         ' Get the name of the file
                         ctr = File.Length - 1
-                        ' Walks back from the last character to the final backslash, so
+                        ' Walks back from the last character to the final separator, so
                         ' filenametosave keeps the name with its extension, e.g. "C:\Pics\a.jpg"
                         ' gives "a.jpg". GetFiles returns paths that include the folder, so a
-                        ' backslash is found before ctr runs out.
-                        Do While File.Chars(ctr) <> "\"
+                        ' separator is found before ctr runs out.
+                        Do While File.Chars(ctr) <> IO.Path.DirectorySeparatorChar
                             filenametosave = File.Chars(ctr) & filenametosave
                             ctr = ctr - 1
                         Loop
@@ -82,7 +82,7 @@ Friend Class PRILANEXBatchImageEditor
                         If chckReflection.Checked = True Then curbmp = SYVERELImageEffects.ImageReflect(curbmp, 100, False)
 
                         ' save the current bmp file
-                        curbmp.Save(DirectoryBox.Text & "\Batch Edited\" & filenametosave)
+                        curbmp.Save(IO.Path.Combine(DirectoryBox.Text, "Batch Edited", filenametosave))
                         ' Re-enable the form
                         Me.Enabled = True
                         ' Increment the progress bar

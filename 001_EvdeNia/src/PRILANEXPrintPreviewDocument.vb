@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' This preview form lays out Document across pages and adds an optional watermark, header, footer
 ''' and page numbers on each page.
 ''' </summary>
@@ -597,6 +597,7 @@ Class PRILANEXPrintPreviewDocument
     End Sub
 
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click
+        PrintDocument1 = PreparePrintDocument()
 
         PrintDocument1.PrinterSettings.FromPage = PrintPreview.StartPage
         PrintDocument1.PrinterSettings.ToPage = PrintPreview.StartPage

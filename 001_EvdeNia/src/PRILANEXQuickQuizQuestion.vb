@@ -1,4 +1,4 @@
-Friend Class PRILANEXQuickQuizQuestion
+﻿Friend Class PRILANEXQuickQuizQuestion
     Public Property QuizFile As String
     Public Property QuizQuestionList As String
     Public Property QuizQuestion As Integer
@@ -52,12 +52,25 @@ Friend Class PRILANEXQuickQuizQuestion
     Private Sub startTimer_Tick(sender As System.Object, e As System.EventArgs) Handles startTimer.Tick
         startTimer.Enabled = False
 
-        Dim Questions As New List(Of ObneTor.BBSQuizQuestion)
-        Dim qExtension As New ObneTor.BBEQuickQuizUltraExtension
+        Dim iQuestion As ObneTor.BBSQuizQuestion
+        If QuizFile Is Nothing Then
+            ' QuizQuestionList: Question, Answer#Answer#Answer#correct
+            Dim Parts() As String = QuizQuestionList.Split(New Char() {","c}, 2)
+            Dim Items As New List(Of String)(Parts(1).Trim.Split("#"c))
+            iQuestion.QuestionString = Parts(0)
+            iQuestion.Answer = Items(Items.Count - 1)
+            Items.RemoveAt(Items.Count - 1)
+            iQuestion.OptionsList = Items
+        Else
+            Dim Questions As New List(Of ObneTor.BBSQuizQuestion)
+            Dim qExtension As New ObneTor.BBEQuickQuizUltraExtension
 
-        Questions = qExtension.OpenStandardQuizFile(QuizFile, Text)
-        ' QuizQuestion is a zero-based index into the loaded list.
-        Dim iQuestion As ObneTor.BBSQuizQuestion = Questions(QuizQuestion)
+            Questions = qExtension.OpenStandardQuizFile(QuizFile, Text)
+            ' QuizQuestion is a zero-based index into the loaded list.
+            iQuestion = Questions(QuizQuestion)
+        End If
+        questionLbl.Text = iQuestion.QuestionString
+        Answer = iQuestion.Answer
 
         For Each item In iQuestion.OptionsList
             Dim rButton As New RadioButton

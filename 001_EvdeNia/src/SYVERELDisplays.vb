@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports System.Security.Permissions
 Imports System.Drawing
 Imports System
@@ -139,6 +139,7 @@ Public Class SYVERELDisplays
     Public Shared Function BBEditImageDialog(ByVal ForeColour As Color, ByVal BackColour As Color, ByVal ImageIn As Image) As Image
         Dim MD As New PRILANEXEditImage()
         MD.DrawBitmap = ImageIn
+        MD.SizeOfContainer = MD.PreviewImage.Size
         MD.BackColor = BackColour
         MD.ForeColor = ForeColour
         Dim img As Image
@@ -198,7 +199,7 @@ Public Class SYVERELDisplays
         frmB.StartPosition = Location
         frmB.SetFilterToolStripMenuItem.Enabled = AllowFilterChange
         Dim S As String
-        For Each S In Split(Filters, "|")
+        For Each S In Filters.Split(New Char() {"|"c}, StringSplitOptions.RemoveEmptyEntries)
             frmB.Filters.Add(S)
         Next
         If frmB.ShowDialog = DialogResult.OK Then

@@ -8,6 +8,9 @@ Imports System.Drawing.Drawing2D
 Public Class SYVERELDrawShapes
     Public Shared Function DrawArcShape(ByVal DrawBitmap As Bitmap, ByVal Width As Integer, ByVal Point1 As Point, ByVal Point2 As Point, ByVal Colour As Brush, ByVal Quality As SmoothingMode) As Image
         Dim g As Graphics = Graphics.FromImage(DrawBitmap)
+        g.SmoothingMode = Quality
+        ' The arc is the upper half of the ellipse in the box between the two points.
+        g.DrawArc(New Pen(Colour, Width), Math.Min(Point1.X, Point2.X), Math.Min(Point1.Y, Point2.Y), Math.Max(Math.Abs(Point2.X - Point1.X), 1), Math.Max(Math.Abs(Point2.Y - Point1.Y), 1), 180, 180)
         Return DrawBitmap
     End Function
     Public Shared Function DrawArrowShape(ByVal DrawBitmap As Bitmap, ByVal Width As Integer, ByVal Point As Point, ByVal Point2 As Point, ByVal OuterColour As Brush, ByVal InnerColour As Brush, ByVal Quality As SmoothingMode) As Image

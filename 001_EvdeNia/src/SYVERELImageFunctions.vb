@@ -853,23 +853,16 @@ Public Class SYVERELImageFunctions
 
     Public Shared Function DoublePixelsInImage(ByVal DrawBitmap As Bitmap) As Bitmap
         Dim Bitmapp As New Bitmap(DrawBitmap.Width * 2, DrawBitmap.Height * 2)
-        Dim Ypos As Integer
-        Dim Xpos As Integer
-        Dim Ypos2 As Integer
-        Dim Xpos2 As Integer
-        While Ypos <> DrawBitmap.Height - 1
-            Ypos2 = 0
-            Xpos2 = 0
-            While Ypos2 <> DrawBitmap.Height - 1
-                Dim PixelCol As Color = AveragePixels(DrawBitmap, New Point(Ypos, Ypos2))
-                Bitmapp.SetPixel(Ypos, Ypos2, DrawBitmap.GetPixel(Ypos, Ypos2))
-                Bitmapp.SetPixel(Xpos, Xpos2, Nothing)
-                Ypos2 = Ypos2 + 1
-                Xpos2 = Xpos2 + 2
-            End While
-            Ypos = Ypos + 1
-            Xpos = Xpos + 2
-        End While
+        ' Each pixel becomes a 2 x 2 block at twice its position.
+        For Ypos As Integer = 0 To DrawBitmap.Height - 1
+            For Xpos As Integer = 0 To DrawBitmap.Width - 1
+                Dim PixelCol As Color = DrawBitmap.GetPixel(Xpos, Ypos)
+                Bitmapp.SetPixel(Xpos * 2, Ypos * 2, PixelCol)
+                Bitmapp.SetPixel(Xpos * 2 + 1, Ypos * 2, PixelCol)
+                Bitmapp.SetPixel(Xpos * 2, Ypos * 2 + 1, PixelCol)
+                Bitmapp.SetPixel(Xpos * 2 + 1, Ypos * 2 + 1, PixelCol)
+            Next
+        Next
         Return Bitmapp
     End Function
 
@@ -1716,6 +1709,12 @@ Public Class SYVERELImageFunctions
                 WorkBitmap = SYVERELDrawShapes.DrawStarShape(WorkBitmap, 8, Point1, Point2, New SolidBrush(PrimaryColour), New SolidBrush(InvertColour(BackColour)), SmoothingMode.AntiAlias)
             Case SYVERELImageFunctions.ShapeType.Triangle
                 WorkBitmap = SYVERELDrawShapes.DrawTriangleShape(WorkBitmap, 8, Point1, Point2, New SolidBrush(PrimaryColour), New SolidBrush(InvertColour(BackColour)), SmoothingMode.AntiAlias)
+            Case SYVERELImageFunctions.ShapeType.RoundRectangle
+                WorkBitmap = SYVERELDrawShapes.DrawRoundedRectangleShape(WorkBitmap, 8, Point1, Point2, New SolidBrush(PrimaryColour), New SolidBrush(InvertColour(BackColour)), SmoothingMode.AntiAlias)
+            Case SYVERELImageFunctions.ShapeType.Line
+                WorkBitmap = SYVERELDrawShapes.DrawLineShape(WorkBitmap, New Pen(PrimaryColour, 8), Point1, Point2)
+            Case SYVERELImageFunctions.ShapeType.Curve
+                WorkBitmap = SYVERELDrawShapes.DrawCurveShape(WorkBitmap, New Pen(PrimaryColour, 8), Point1, New Point(Point2.X, Point1.Y), Point2)
         End Select
         TransparentLst = New List(Of Color)
         TransparentLst.Add(InvertColour(BackColour))
@@ -1815,7 +1814,7 @@ Public Class SYVERELImageFunctions
         Dim CurrentDirectiony2 As Decimal = 1.5
         Dim NewPoint2 As Point
         Dim NewColour, OldColour, ExistingColour As Color
-        Dim OldPen, NewPen As Pen
+        Dim OldPen, NewPen As New Pen(Color.Black)
         While TopLeft.X < BottomRight.X And TopLeft.Y < BottomRight.Y
             If TopLeft.X > Bitmapp.Width - 1 Or TopLeft.Y > Bitmapp.Height - 1 Or TopLeft.X < 0 Or TopLeft.Y < 0 Then
                 Return Bitmapp
