@@ -80,6 +80,6 @@ Public Class EVLEDEXMyContactCard
     Private Sub txtWeb1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles txtWeb1.LinkClicked, txtWeb2.LinkClicked
         'if you click one of the links it will open that link in the basic browser of the
         'class library
-        SYVERELDisplays.BBBasicWebBrowserForm(CStr(sender.Text))
+        SYVERELDisplays.BBBasicWebBrowserForm(CStr(sender.Text)).Show()
     End Sub
 End Class

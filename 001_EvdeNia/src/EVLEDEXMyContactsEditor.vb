@@ -186,7 +186,7 @@ Public Class EVLEDEXMyContactsEditor
             Emails.Add(EmailCombo.Items(i).ToString)
         Next
         'Begins the saving procedure, calling the BBEMyContactsExtension class and the "SaveMyContact" sub to write the file to disk.
-        c.SaveMyContact(Filename, txtForename.Text, txtSurname.Text, bxGender.Text, bxDOB.Text, txtAddress.Text, txtPostCode.Text, txtCity.Text, Emails, Phones, txtFax.Text, picImage.Image, txtWeb1.Text, txtWeb2.Text)
+        c.SaveMyContact(Filename, txtForename.Text, txtSurname.Text, bxGender.Text, bxDOB.Value, txtAddress.Text, txtPostCode.Text, txtCity.Text, Emails, Phones, txtFax.Text, picImage.Image, txtWeb1.Text, txtWeb2.Text)
     End Sub
 
     ''' <summary>
@@ -304,6 +304,11 @@ Public Class EVLEDEXMyContactsEditor
         Open()
     End Sub
 
+    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click
+        'Closes the form that holds the editor
+        FindForm().Close()
+    End Sub
+
     ''' <summary>
     ''' Sends an email to the email address chosen in the "email" combobox.
     ''' </summary>
@@ -370,7 +375,7 @@ Public Class EVLEDEXMyContactsEditor
         Next
 
         'Saves the contact file to disk, which allows the main dialog to read the file and display it to the user
-        c.SaveMyContact(tempFile, txtForename.Text, txtSurname.Text, bxGender.Text, bxDOB.Text, txtAddress.Text, txtPostCode.Text, txtCity.Text, Emails, Phones, txtFax.Text, picImage.Image, txtWeb1.Text, txtWeb2.Text)
+        c.SaveMyContact(tempFile, txtForename.Text, txtSurname.Text, bxGender.Text, bxDOB.Value, txtAddress.Text, txtPostCode.Text, txtCity.Text, Emails, Phones, txtFax.Text, picImage.Image, txtWeb1.Text, txtWeb2.Text)
 
         'Sets the path to the temp folder and opens the contact
         contactSelector.Path = My.Computer.FileSystem.SpecialDirectories.Temp.ToString + "\"

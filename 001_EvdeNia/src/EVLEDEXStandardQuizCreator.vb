@@ -39,8 +39,8 @@ Public Class EVLEDEXStandardQuizCreator
         currentQuestion.Answer = OptionComboBox.Text
         currentQuestion.OptionsList = options
         currentQuestion.QuestionString = txtQuestion.Text
-        ' With 3 stored questions, positions 2 and 3 append and only 0 and 1 replace in place.
-        If questionPos >= questionList.Count - 1 Then
+        ' With 3 stored questions, position 3 (a new question) appends and 0 to 2 replace in place.
+        If questionPos >= questionList.Count Then
             questionList.Add(currentQuestion)
         Else ' Replaces the current question
             questionList(questionPos) = currentQuestion

@@ -107,6 +107,7 @@ Imports ObneTor
             QuestionText.Text = QuestionList.Item(Position).QuestionString
 
             Answer = QuestionList.Item(Position).Answer
+            lblPosition.Text = Position + 1 & "/" & QuestionList.Count
         End If
 
         ' With an empty list this is already true after loading, so the button reads Finish and no
@@ -137,6 +138,7 @@ Imports ObneTor
         If Position < QuestionList.Count Then
             CheckAnswer()
             NextQuestion()
+            If Position >= QuestionList.Count Then RaiseEvent FinishedQuiz()
         End If
     End Sub
 End Class

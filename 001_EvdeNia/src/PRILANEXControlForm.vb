@@ -341,7 +341,7 @@ Friend Class PRILANEXControlForm
         RecentThemesToolStripMenuItem.Visible = ToolStripSeparator53.Visible
         Dim rf As New SYVERELRegistryActions
         Dim currentTheme As String = ""
-        currentTheme = rf.ReadRegistry(rf.RegistryType.CurrentUser, RegistryLocation, "Theme")
+        currentTheme = rf.ReadRegistry(RegistryType, RegistryLocation, "Theme")
         ' Both sharing options take their checked state from the stored flags each time this runs,
         ' replacing whatever a click left behind.
         UseThisThemeOnAllSupportedSoftwareToolStripMenuItem.Checked = rf.BooleanReadRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "useTheme")
@@ -357,7 +357,7 @@ Friend Class PRILANEXControlForm
         If UseThisThemeOnAllSupportedSoftwareToolStripMenuItem.Checked Then
             currentTheme = rf.ReadRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "Theme")
         Else
-            currentTheme = rf.ReadRegistry(rf.RegistryType.CurrentUser, RegistryLocation, "Theme")
+            currentTheme = rf.ReadRegistry(RegistryType, RegistryLocation, "Theme")
         End If
 
         ' All items are cleared first, so a value that matches no built-in code leaves nothing
@@ -535,6 +535,7 @@ Friend Class PRILANEXControlForm
             rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "theme", "6")
         End If
         UpdateTheme()
+        RecentThemesUpdater()
     End Sub
 
     'Handlers

@@ -7,6 +7,8 @@ Friend Class PRILANEXMyContactSelector
     Property Path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments.ToString & _
                                             "\Rennerex's Business\My Contacts\"
     Private Sub PRILANEXMyContactSelector_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The folder is made on the first run; the contacts creator saves into it.
+        My.Computer.FileSystem.CreateDirectory(Path)
         For Each afile As String In My.Computer.FileSystem.GetFiles(Path, FileIO.SearchOption.SearchTopLevelOnly, "*.bbcontact")
             Dim FileName As String
             FileName = Nothing

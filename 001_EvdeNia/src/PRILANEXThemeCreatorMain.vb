@@ -80,7 +80,10 @@ Friend Class PRILANEXThemeCreatorMain
             ' Nothing if the call leaves it unchanged.
             Dim imgTopBg As Image = New Bitmap(1, 1)
             Dim imgBottomBg As Image = New Bitmap(1, 1)
-            ThemeLoader.OpenThemeFile(OpenDialog.FileName, txtThemeName.Text, imgTopBg, imgBottomBg, ForeColour, HoverColour, BackgroundColour, Me.BackgroundImageLayout, TopColourPic.BackColor, BottomColourPic.BackColor)
+            Dim imgLayout As Windows.Forms.ImageLayout
+            ThemeLoader.OpenThemeFile(OpenDialog.FileName, txtThemeName.Text, imgTopBg, imgBottomBg, ForeColour, HoverColour, BackgroundColour, imgLayout, TopColourPic.BackColor, BottomColourPic.BackColor)
+            ' The combo items name Stretch and Tile as "Stretched" and "Tiled".
+            SelectionBox.SelectedItem = If(imgLayout = ImageLayout.Stretch, "Stretched", If(imgLayout = ImageLayout.Tile, "Tiled", imgLayout.ToString))
             EvledexTopBar1.BackgroundImage = imgTopBg
             EvledexBottomBar1.BackgroundImage = imgBottomBg
 

@@ -88,7 +88,7 @@ Friend Class PRILANEXWingMailApplication
                 End If
                 ' Registry updates, list refresh and closing happen only when BBSendEmail returns
                 ' True. On failure the form stays open with its contents.
-                If SYVERELCommunication.BBSendEmail(True, senderID, txtPassword.Text, selectorClient.SelectedItem, txtTo.Text, txtSubject.Text, txtContents.Text, txtAttachment.Text, messagePriority) = True Then
+                If SYVERELCommunication.BBSendEmail(True, senderID, txtPassword.Text, selectorClient.Text, txtTo.Text, txtSubject.Text, txtContents.Text, txtAttachment.Text, messagePriority) = True Then
                     SYVERELRegistryActions.RegistryWrite(SYVERELRegistryActions.RegistryType.CurrentUser, "Software\Rennerex's Business\Wing Mail\", "", "") 'This bit is the same as all PRILANEX's - so "from" recents stored as "regsubkey+value"
                     ' The whole From box is remembered, not just this senderID.
                     SaveString = txtFrom.Text
@@ -130,8 +130,8 @@ Friend Class PRILANEXWingMailApplication
                         NewSaveKey = Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail\" & SaveKey).GetValue("Username")
                         txtFrom.Items.Add(NewSaveKey)
                     Next
-                    SYVERELSpecialisedFunctions.RefreshRecents(txtTo.Text, "Software\Rennerex's Business", Me.Recent1ToolStripMenuItem, Me.Recent2ToolStripMenuItem, Me.Recent3ToolStripMenuItem, Me.Recent4ToolStripMenuItem, "Email")
-                    Me.Close()
+                    SYVERELSpecialisedFunctions.RefreshRecents(txtTo.Text, "Software\Rennerex's Business\Wing Mail", Me.Recent1ToolStripMenuItem, Me.Recent2ToolStripMenuItem, Me.Recent3ToolStripMenuItem, Me.Recent4ToolStripMenuItem, "Email")
+                    Me.DialogResult = DialogResult.OK
 
                 End If
             End If
@@ -144,6 +144,11 @@ Friend Class PRILANEXWingMailApplication
     Private Sub cmdSendEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendEmail.Click
         Send()
 
+    End Sub
+
+    Private Sub RecentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recent1ToolStripMenuItem.Click, Recent2ToolStripMenuItem.Click, Recent3ToolStripMenuItem.Click, Recent4ToolStripMenuItem.Click
+        ' A recent item keeps the address it was sent to in ToolTipText.
+        txtTo.Text = sender.ToolTipText
     End Sub
 
     Private Sub PRILANEXWingMailApplication_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load

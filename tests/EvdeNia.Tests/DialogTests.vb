@@ -134,7 +134,7 @@ Public Class PickerAndImageDialogTests
                                                   box.DirectoryBox.Text = folder
                                                   box.chckGrayscale.Checked = True
                                                   box.chckRotate90Left.Checked = True
-                                                  AnswerMessageBox("No")
+                                                  Answer("No")
                                                   box.cmdGo.PerformClick()
                                               End Sub)
         SYVERELDisplays.BBBatchImageEditor()

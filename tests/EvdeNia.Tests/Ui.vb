@@ -16,18 +16,6 @@ Module Ui
         timer.Start()
     End Sub
 
-    ''' <summary>Answers the next message box shown with the button of that text.</summary>
-    Sub AnswerMessageBox(ByVal button As String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
-                                   If box Is Nothing Then Exit Sub
-                                   timer.Stop()
-                                   AllControls(box).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-                               End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>Runs the message loop until the condition holds.</summary>
     Sub WaitFor(ByVal condition As Func(Of Boolean))
         Dim until As Date = Now.AddSeconds(10)
@@ -41,15 +29,6 @@ Module Ui
     Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
         target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
-
-    Function AllControls(ByVal parent As Control) As List(Of Control)
-        Dim found As New List(Of Control)
-        For Each child As Control In parent.Controls
-            found.Add(child)
-            found.AddRange(AllControls(child))
-        Next
-        Return found
-    End Function
 
     Function NewFolder() As String
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "EvdeNiaTests" & Guid.NewGuid.ToString("N"))

@@ -16,32 +16,6 @@ Module Ui
         Raise(target, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
-    ''' <summary>Answers each dialog shown, in turn: a file dialog with a path, an input box with its text, a message box with a button.</summary>
-    Sub Answer(ParamArray replies As String())
-        Dim queue As New Queue(Of String)(replies)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToArray
-                                       If box.GetType.Name = "PRILANEXInputBoxText" Then
-                                           box.Controls.Find("InsertTextHere", True)(0).Text = queue.Dequeue()
-                                           CType(box.Controls.Find("OK_Button", True)(0), Button).PerformClick()
-                                       ElseIf box.GetType.Name = "MessageBoxForm" Then
-                                           Dim reply As String = queue.Dequeue()
-                                           AllControls(box).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = reply).PerformClick()
-                                       ElseIf box.GetType.Name = "DialogForm" AndAlso (box.Text = "Open" OrElse box.Text = "Save As") Then
-                                           Dim controls As List(Of Control) = AllControls(box)
-                                           controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = queue.Dequeue()
-                                           controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").PerformClick()
-                                       Else
-                                           Continue For
-                                       End If
-                                       If queue.Count = 0 Then timer.Stop()
-                                       Exit For
-                                   Next
-                               End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>
     ''' Shows the program's main window as the program starts it with no arguments, on a fresh
     ''' registry key of its own.
@@ -53,15 +27,6 @@ Module Ui
         program.GetType.GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(program, New List(Of String)().AsReadOnly)
         main.Show()
     End Sub
-
-    Function AllControls(parent As Control) As List(Of Control)
-        Dim found As New List(Of Control)
-        For Each child As Control In parent.Controls
-            found.Add(child)
-            found.AddRange(AllControls(child))
-        Next
-        Return found
-    End Function
 
     Function NewPicture(width As Integer, height As Integer, colour As Color, Optional extension As String = ".png") As String
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "painterpro" & Guid.NewGuid.ToString("N") & extension)

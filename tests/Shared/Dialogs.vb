@@ -1,0 +1,39 @@
+' Shared by the test projects: the dialogs a job opens are answered as a user answers them.
+Module Dialogs
+    ''' <summary>Answers each dialog shown, in turn: a file dialog with a path, an input box with its text, a message box with a button.</summary>
+    Sub Answer(ParamArray replies As String())
+        Dim queue As New Queue(Of String)(replies)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToArray
+                                       If box.GetType.Name = "PRILANEXInputBoxText" Then
+                                           box.Controls.Find("InsertTextHere", True)(0).Text = queue.Dequeue()
+                                           CType(box.Controls.Find("OK_Button", True)(0), Button).PerformClick()
+                                       ElseIf box.GetType.Name = "MessageBoxForm" Then
+                                           Dim reply As String = queue.Dequeue()
+                                           AllControls(box).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = reply).PerformClick()
+                                       ElseIf box.GetType.Name = "DialogForm" AndAlso AllControls(box).OfType(Of ComboBox).Any(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown) Then
+                                           ' A file dialog: an empty reply cancels it
+                                           Dim controls As List(Of Control) = AllControls(box)
+                                           Dim reply As String = queue.Dequeue()
+                                           controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = reply
+                                           controls.OfType(Of Button).First(Function(b) If(reply = "", b.Text.Replace("&", "") = "Cancel", b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save")).PerformClick()
+                                       Else
+                                           Continue For
+                                       End If
+                                       If queue.Count = 0 Then timer.Stop()
+                                       Exit For
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Function AllControls(parent As Control) As List(Of Control)
+        Dim found As New List(Of Control)
+        For Each child As Control In parent.Controls
+            found.Add(child)
+            found.AddRange(AllControls(child))
+        Next
+        Return found
+    End Function
+End Module
