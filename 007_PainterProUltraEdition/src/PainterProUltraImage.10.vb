@@ -298,7 +298,7 @@ Partial Public Class PainterProUltraImage
         Dim FileName As String
         ' The temp file name is fixed, so each send overwrites the picture attached by the
         ' previous one.
-        FileName = My.Computer.FileSystem.SpecialDirectories.Temp & "\ppimg.jpg"
+        FileName = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "ppimg.jpg")
         DrawingControl.SaveFile(FileName)
         ' The saved file path is handed over as the attachment.
         BBSendEmail(mColour1, mColour2, "", "", "", Nothing, Nothing, FileName)
