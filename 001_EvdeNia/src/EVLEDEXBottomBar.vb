@@ -227,15 +227,15 @@ Public Class EVLEDEXBottomBar
     End Property
 
 
-    Private Sub CobwebInternetBrowserToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CobwebInternetBrowserToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CobwebInternetBrowserToolStripMenuItem.Click
         BBMBBSoftware.RunCobwebInternetBrowser(Nothing)
     End Sub
 
-    Private Sub DataProjectToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DataProjectToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataProjectUltraEditionToolStripMenuItem.Click
         BBMBBSoftware.RunDataProjectUltraEdition(Nothing)
     End Sub
 
-    Private Sub PainterProProfessionalEditionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PainterProProfessionalEditionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PainterProUltraEditionToolStripMenuItem.Click
         BBMBBSoftware.RunPainterProUltraEdition(Nothing)
     End Sub
 
@@ -243,7 +243,7 @@ Public Class EVLEDEXBottomBar
         BBMBBSoftware.RunWonderwordBlackEdition(Nothing)
     End Sub
 
-    Private Sub WonderwordUltraEditionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WonderwordUltraEditionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WonderwordUltraEditionToolStripMenuItem.Click
         BBMBBSoftware.RunWonderwordUltraEdition(Nothing)
     End Sub
 

@@ -15,6 +15,10 @@ Partial Public Class EVLEDEXCobraBackgroundRTB
     ''' </summary>
     Private updating As System.Int32 = 0
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' Takes IntPtr arguments so SetSelectionStyle can pass a pointer to an unmanaged buffer. It
     ''' binds to the ANSI SendMessage entry point.

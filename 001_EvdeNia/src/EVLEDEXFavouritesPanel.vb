@@ -179,6 +179,7 @@ Public Class EVLEDEXFavouritesPanel
 
 
         ContainerPanel.Controls.Clear()
+        oP.Clear()
 
         SelectedFolder = Folder
 
@@ -237,6 +238,7 @@ Public Class EVLEDEXFavouritesPanel
                 ftile.BorderStyle = Me.TileBorderStyle
 
                 ContainerPanel.Controls.Add(ftile)
+                oP.Add(bfn)
             End If
 
 

@@ -1,6 +1,10 @@
 Public Class EVLEDEXHoverLabel
     Inherits Label
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Public Property HoverColor As Color = System.Drawing.Color.LightBlue
     Public Property NormalForeColor As Color = System.Drawing.Color.Black
 

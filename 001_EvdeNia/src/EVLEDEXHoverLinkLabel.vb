@@ -1,6 +1,10 @@
 Public Class EVLEDEXHoverLinkLabel
     Inherits LinkLabel
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Public Property HoverColor As Color = System.Drawing.Color.LightBlue
     Public Property NormalForeColor As Color = System.Drawing.Color.Black
 

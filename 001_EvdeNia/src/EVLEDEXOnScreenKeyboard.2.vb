@@ -542,7 +542,7 @@ Partial Public Class EVLEDEXOnScreenKeyboard
             Return mDocked
         End Get
         Set(value As Boolean)
-            If value = False Then
+            If value = True Then
                 cmdDock.Text = "UNDOCK"
                 mDocked = True
                 cmdDock.ForeColor = ForeColourSelectedOuterKeys
@@ -570,6 +570,7 @@ Partial Public Class EVLEDEXOnScreenKeyboard
         ' text box.
         Me.SetStyle(System.Windows.Forms.ControlStyles.Selectable, False)
         LoadColours()
+        Activate()
     End Sub
 
 
@@ -672,7 +673,7 @@ Partial Public Class EVLEDEXOnScreenKeyboard
 
     ''' <summary>
     ''' Locking stops the poll so mWindowTitle stays fixed. This toggles the button's colour and
-    ''' text only, and the Locked property is not changed.
+    ''' text, and Locked with them.
     ''' </summary>
     Private Sub cmdLock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLock.Click
         If cmdLock.BackColor = BackColourDefaultOuterKeys Then
@@ -680,11 +681,13 @@ Partial Public Class EVLEDEXOnScreenKeyboard
             cmdLock.BackColor = BackColourSelectedOuterKeys
             storeCurrentWindow.Enabled = False
             cmdLock.Text = "LOCK"
+            Locked = True
         Else
             cmdLock.ForeColor = ForeColourDefaultOuterKeys
             cmdLock.BackColor = BackColourDefaultOuterKeys
             storeCurrentWindow.Enabled = True
             cmdLock.Text = "UNLOCK"
+            Locked = False
         End If
     End Sub
 

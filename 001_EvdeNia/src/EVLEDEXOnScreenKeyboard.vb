@@ -37,7 +37,7 @@ Partial Public Class EVLEDEXOnScreenKeyboard
     ''' WinTitle, so the caller must pass a string already padded to at least MaxLength characters.
     ''' </summary>
     Private Declare Function GetWindowText Lib "user32.dll" Alias "GetWindowTextA" (ByVal hWnd As IntPtr, ByVal WinTitle As String, ByVal MaxLength As Integer) As Integer
-    Private Declare Function GetWindowTextLength Lib "user32.dll" Alias "GetWindowTextLengthA" (ByVal hwnd As Long) As Integer
+    Private Declare Function GetWindowTextLength Lib "user32.dll" Alias "GetWindowTextLengthA" (ByVal hwnd As IntPtr) As Integer
 
 
     Dim lKey As String

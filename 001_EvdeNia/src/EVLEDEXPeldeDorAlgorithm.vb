@@ -97,7 +97,7 @@ Class EVLEDEXPeldeDorAlgorithm
                     temp = "v"
                 ElseIf holder = "2000212" Then
                     temp = "W"
-                ElseIf holder = "2000213" Then
+                ElseIf holder = "2000222" Then
                     temp = "w"
                 ElseIf holder = "2000224" Then
                     temp = "X"
@@ -105,7 +105,7 @@ Class EVLEDEXPeldeDorAlgorithm
                     temp = "x"
                 ElseIf holder = "2000234" Then
                     temp = "Y"
-                ElseIf holder = "2000214" Then
+                ElseIf holder = "2000244" Then
                     temp = "y"
                 ElseIf holder = "2001211" Then
                     temp = "Z"
@@ -237,7 +237,7 @@ Class EVLEDEXPeldeDorAlgorithm
                 Case "W"
                     value = "2000212"
                 Case "w"
-                    value = "2000213"
+                    value = "2000222"
                 Case "X"
                     value = "2000224"
                 Case "x"
@@ -245,7 +245,7 @@ Class EVLEDEXPeldeDorAlgorithm
                 Case "Y"
                     value = "2000234"
                 Case "y"
-                    value = "2000214"
+                    value = "2000244"
                 Case "Z"
                     value = "2001211"
                 Case "z"

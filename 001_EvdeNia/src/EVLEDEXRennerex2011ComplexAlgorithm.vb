@@ -10,7 +10,7 @@ Public Class EVLEDEXRennerex2011ComplexAlgorithm
         Dim EncryptArray As Byte()
         Dim ASCIIEncodingObject As New System.Text.ASCIIEncoding
         EncryptArray = ASCIIEncodingObject.GetBytes(StringIn)
-        Return EncryptArray.ToString
+        Return ASCIIEncodingObject.GetString(EncryptArray)
     End Function
 
 End Class

@@ -62,5 +62,14 @@ Public Class EVLEDEXSaveableTreeList
     End Sub
 
     Public Sub SaveTreeViewToText(ByVal Filename As String)
+        ' Writes the lines OpenTreeViewFromText reads: each node's Name, its children's indented by a tab.
+        Dim sw As New IO.StreamWriter(Filename)
+        For Each MyNode As TreeNode In Me.Nodes
+            sw.WriteLine(MyNode.Name)
+            For Each Child As TreeNode In MyNode.Nodes
+                sw.WriteLine(vbTab & Child.Name)
+            Next
+        Next
+        sw.Close()
     End Sub
 End Class

@@ -73,6 +73,7 @@ Public Class EVLEDEXScrollingLabel
         End If
         ' Text and font are applied on every tick, so a new LabelText shows on the next tick.
         scrlLabel.Text = TextIn
+        MyFont = Font
         scrlLabel.Font = MyFont
     End Sub
 End Class

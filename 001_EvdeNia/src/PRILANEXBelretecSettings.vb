@@ -123,7 +123,7 @@ Friend Class PRILANEXBelretecSettings
         Me.Close()
     End Sub
 
-    Private Sub txtSECompany_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSECompany_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSECompany.KeyUp
         If e.KeyCode = Keys.Enter Then
             cmdAddToCompanies.PerformClick()
         End If
@@ -168,10 +168,11 @@ Friend Class PRILANEXBelretecSettings
 
     Private Sub cmdRemoveSE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveSE.Click
 
+        Dim RemovedIndex As Integer = txtSECompany.SelectedIndex
         txtSECompany.Items.Remove(txtSECompany.SelectedItem)
 
         Dim objSYVERELRegistryActions As New SYVERELRegistryActions
-        objSYVERELRegistryActions.DeleteRegistryValue(SYVERELRegistryActions.RegistryType.CurrentUser, RegistryLocation, comboSelectSM.SelectedItem & "Company" & comboSelectSM.SelectedIndex)
+        objSYVERELRegistryActions.DeleteRegistryValue(SYVERELRegistryActions.RegistryType.CurrentUser, RegistryLocation, comboSelectSM.SelectedItem & "Company" & RemovedIndex)
 
     End Sub
 End Class

@@ -18,12 +18,12 @@ Public Class SYVERELColouring
         If b < 0 Then b = b + 80
         RandomColour2 = Color.FromArgb(255, r, g, b)
     End Sub
-    ''' <summary>Returns two random colours from a predetermined set of 7</summary>
+    ''' <summary>Returns two random colours from a predetermined set of 8</summary>
     ''' <param name="RandomColour1">The first ByRef colour.</param>
     ''' <param name="RandomColour2">The second ByRef colour.</param>
     Public Shared Sub ReturnRandomBBColour(ByRef RandomColour1 As Color, ByRef RandomColour2 As Color)
         Dim r As New Random
-        Select Case r.Next(1, 8)
+        Select Case r.Next(1, 9)
             Case 1
                 RandomColour1 = Color.Red
                 RandomColour2 = Color.OrangeRed
