@@ -403,6 +403,8 @@ Public Class EVLEDEXCobraBookmarkViewer
                             charpos = charpos - 1
                         End While
                         sub1.Text = test.Substring(0, charpos - 2)
+                        ' A grandchild goes under the latest child of the latest heading.
+                        Nodes(x - 1).LastNode.Nodes.Add(sub1)
                         LastNode = sub1
                     ElseIf TextLine.StartsWith(CStr(Chr(9))) Then
 

@@ -915,14 +915,14 @@ Public Class EVLEDEXCobraRichTextBox
         pView.mPageStampText = PageStampText
         pView.Document = Me
         Try
-            pView.HeaderRTB = LinkedHeader
+            pView.HeaderRTB = New EVLEDEXCobraRichTextBox With {.Rtf = LinkedHeader.Rtf}
             pView.mHeaderFont = LinkedHeader.Font
             PrintDocument1.DocumentName = LinkedHeader.Text
         Catch ex As Exception
 
         End Try
         Try
-            pView.FooterRTB = LinkedFooter
+            pView.FooterRTB = New EVLEDEXCobraRichTextBox With {.Rtf = LinkedFooter.Rtf}
             pView.mFooterFont = LinkedFooter.Font
         Catch ex As Exception
 
@@ -1198,7 +1198,7 @@ Public Class EVLEDEXCobraRichTextBox
         If useInterpreter = 0 Then
 
 
-            If BBMBBSoftware.CheckMelriDex2011EditorInstalled() Then
+            If BBMBBSoftware.CheckMelriDex2011InterpreterInstalled() Then
                 If SYVERELDisplays.BBMsgBox("The procedure can be run using the Script Interpreter which has been found on this system. Doing this will run the script as a seperate process, which will allow it to run faster. It may also be easier to stop." & vbCrLf & vbCrLf & "Would you like to run it in the interpreter?", DialogForeColour, DialogBackColour, "MelriDex Script Interpreter", True, True, False, Nothing, False, FormStartPosition.CenterScreen) = Windows.Forms.DialogResult.OK Then
                     useInterpreter = 1
                     SaveFile("tempbr.txt", RichTextBoxStreamType.PlainText)
@@ -1369,10 +1369,13 @@ Public Class EVLEDEXCobraRichTextBox
                 Loop
                 If Val(CharacterPosition) > Val(FinalValue) Then
                     line += readLine.Substring(0, lT) + "[" + CStr(Val(FinalValue)) + "]" + vbCrLf
+                Else
+                    line += readLine.Substring(0, lT) + "[" + CStr(Val(FinalValue) + ValueToIncrement) + "]" + vbCrLf
                 End If
             End If
         Loop Until readLine Is Nothing
         Rea.Close()
+        DocumentBookmarks = line
     End Sub
 
     Public Sub InsertEditImage(ByVal EditImage As Image)
@@ -1849,7 +1852,7 @@ Public Class EVLEDEXCobraRichTextBox
 
         If LCase(subValue) = ".wbx" Then
             Dim file As New ObneTor.BBEWBXSerials
-            Dim oString As String = Nothing
+            Dim oString As String = ""
             Dim oHFString As String = Nothing
             Dim oFFString As String = Nothing
             Dim eHFString As String = Nothing

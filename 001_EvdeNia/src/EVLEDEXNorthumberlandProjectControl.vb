@@ -229,7 +229,7 @@ item:
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & syverel.ReturnFilenameWithoutExtension(f.Name) & "\DPVid\")
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & syverel.ReturnFilenameWithoutExtension(f.Name) & "\DPImg\")
 
-            For Each file In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.Temp & "\DPOut\" & syverel.ReturnFilenameWithoutExtension(f.Name))
+            For Each file In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & syverel.ReturnFilenameWithoutExtension(f.Name) & "\DPOut\")
                 My.Computer.FileSystem.DeleteFile(file)
             Next
 
@@ -243,8 +243,11 @@ item:
                 i += 1
                 Dim welccm As New PRILANEXDataProjectWelcomePage
                 Dim welci As New PRILANEXNewImagePage
-                ' Only PRILANEXDataProjectPage tabs are written as .dpf files. The DirectCast below
-                ' would throw for the other two form types.
+                ' Only PRILANEXDataProjectPage tabs are written as .dpf files; image pages go to DPImg
+                ' under their title. The DirectCast below would throw for the other two form types.
+                If p.Form.GetType.ToString = welci.GetType.ToString Then
+                    p.Form.BackgroundImage.Save(IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, syverel.ReturnFilenameWithoutExtension(f.Name), "DPImg", p.Form.Text & ".png"), Imaging.ImageFormat.Png)
+                End If
                 If p.Form.GetType.ToString = welccm.GetType.ToString Or p.Form.GetType.ToString = welci.GetType.ToString Then
                     GoTo control
                 End If
@@ -316,7 +319,6 @@ control:
         ' for the project file is added last and selected. A welcome tab made from Welcome.dpw is
         ' closed by the next text page.
         For Each file As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & syverel.ReturnFilenameWithoutExtension(f.Name) & "\DPOut\")
-            MsgBox(file)
             If file.EndsWith("Welcome.dpw") Then
                 NewWelcomePage(file)
             Else

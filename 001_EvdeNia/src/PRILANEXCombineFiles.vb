@@ -11,7 +11,7 @@ Public Class PRILANEXCombineFiles
         Dialog.Multiselect = False
         Dialog.Filter = "Rich text format (*.rtf)|*.rtf|Wonderword Ultra Extension (*.wux)|*.wux"
         If Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim item As SYVERELStructures.BBSLargeListViewItem
+            Dim item As New SYVERELStructures.BBSLargeListViewItem
             ' HiddenStrings(0) holds the full path that cmdSave reads back.
             item.HiddenStrings.Add(Dialog.FileName)
             item.Name = My.Computer.FileSystem.GetFileInfo(Dialog.FileName).Name

@@ -396,8 +396,8 @@ Friend Class PRILANEXDataProjectPage
 
     Private _OwnerControl As EVLEDEXNorthumberlandProjectControl
     ''' <summary>
-    ''' The image goes into Temp\DPImg under the same name-reuse rule as videos. A missing source
-    ''' file is ignored.
+    ''' The image goes into Temp\DPImg under the same name-reuse rule as videos, and a command that
+    ''' runs the copy is inserted. A missing source file is ignored.
     ''' </summary>
     Public Sub InsertImageLink(ByVal Filename As String)
         If My.Computer.FileSystem.FileExists(Filename) = True Then
@@ -407,7 +407,8 @@ Friend Class PRILANEXDataProjectPage
             Else
                 My.Computer.FileSystem.CopyFile(Filename, My.Computer.FileSystem.SpecialDirectories.Temp & "\DPImg\" & inf.Name)
             End If
-
+            ' As for videos, the inserted command points at the temporary copy.
+            Document.InsertMSI("run [" & My.Computer.FileSystem.SpecialDirectories.Temp & "\DPImg\" & inf.Name)
         Else
 
         End If

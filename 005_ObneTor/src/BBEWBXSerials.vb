@@ -1045,6 +1045,8 @@ Imports Microsoft.VisualBasic.ApplicationServices
         pd.PageStampText = PageStampText
         pd.RalvaTro = RalvaTro
         pd.DocumentMacros = DocumentMacros
+        pd.DocumentBookmarks = DocumentBookMarks
+        pd.SpeechBook = IsSoundBook
         pd.BBFileTags = My.User.Name & vbNewLine & Today.ToString
         pd.DocumentPageSetting = PageSetting
         pd.UniqueDataChannels = UDCList

@@ -609,6 +609,8 @@ Imports System.Drawing
             .PageStampText = PageStampText
             .RalvaTro = RalvaTro
             .DocumentMacros = DocumentMacros
+            .DocumentBookmarks = DocumentBookMarks
+            .SpeechBook = IsSoundBook
             .BBFileTags = My.User.Name + vbNewLine + Today.ToString
             .DocumentPageSettings = PageSetting
             .DocumentPreviewImage = DocumentPreview
@@ -691,6 +693,8 @@ Imports System.Drawing
             .PageStampText = PageStampText
             .RalvaTro = RalvaTro
             .DocumentMacros = DocumentMacros
+            .DocumentBookmarks = DocumentBookMarks
+            .SpeechBook = IsSoundBook
             .BBFileTags = My.User.Name + vbNewLine + Today.ToString
             .DocumentPageSettings = PageSetting
             .DocumentPreviewImage = DocumentPreview

@@ -57,7 +57,7 @@ Public Module SYVERELStructures
         Public Property Name As String
         Public Property Description As String
         Public Property Image As Image
-        Public Property HiddenStrings As List(Of String)
+        Public Property HiddenStrings As New List(Of String)
         Public Property HoverBackgroundImage As Image
         ''' <summary>The tile (an EvdeNia EVLEDEXLargeButtonListViewItem) that shows this item.</summary>
         <NonSerialized()> Private mLinkedButton As Windows.Forms.UserControl
