@@ -2841,8 +2841,8 @@ Public Class EVLEDEXCobraRichTextBox
 
                         CharPosition = Val(FinalValue)
                         lTotal = BookMark.Length
+                        ' The bookmark's text is selected and replaced by its link in one step.
                         .Select(CharPosition, lTotal)
-                        .SelectedText = ""
 
                         .InsertLink(BookMark, .SelectionStart)
                     End If

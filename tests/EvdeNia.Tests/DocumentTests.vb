@@ -34,9 +34,8 @@ Public Class DocumentTests
             doc.SaveBBFile(file)
             Dim opened As EVLEDEXCobraRichTextBox = Placed(New EVLEDEXCobraRichTextBox)
             opened.OpenBBFile(file)
-            Assert.StartsWith("Chapter", opened.Text)
-            Assert.Contains("gins here", opened.Text)
-            opened.Select(opened.Text.IndexOf("gins"), 0)
+            Assert.StartsWith("Chapter one begins here", opened.Text)
+            opened.Select(14, 0)
             Assert.True(opened.SelectionFont.Bold, name)
             If Not name.EndsWith(".rtf") Then Assert.Equal(bookmarks, opened.DocumentBookmarks)
         Next
@@ -50,7 +49,7 @@ Public Class DocumentTests
         Dim unlocked As EVLEDEXCobraRichTextBox = Placed(New EVLEDEXCobraRichTextBox)
         AnswerPassword("opensesame")
         unlocked.OpenBBFile(locked)
-        Assert.Contains("gins here", unlocked.Text)
+        Assert.StartsWith("Chapter one begins here", unlocked.Text)
     End Sub
 
     <Fact>
