@@ -1081,23 +1081,26 @@ Public Class EVLEDEXCobraRichTextBox
     End Sub
 
     Public Overloads Sub ReplaceAll(ByVal MatchCase As Boolean, ByVal WholeWord As Boolean, ByVal FindText As String, ByVal ReplaceText As String)
+        Dim Found As Integer
         For lol As Integer = 0 To Me.TextLength
             If MatchCase Then
                 If WholeWord Then
-                    Me.Find(FindText, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
+                    Found = Me.Find(FindText, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
                 Else
-                    Me.Find(FindText, RichTextBoxFinds.MatchCase)
+                    Found = Me.Find(FindText, RichTextBoxFinds.MatchCase)
                 End If
             Else
                 If WholeWord Then
-                    Me.Find(FindText, RichTextBoxFinds.WholeWord)
+                    Found = Me.Find(FindText, RichTextBoxFinds.WholeWord)
                 Else
-                    Me.Find(FindText)
+                    Found = Me.Find(FindText)
                 End If
             End If
-            If Me.SelectionLength = 0 Then
+            If Found < 0 Then
                 Exit Sub
             Else
+                ' The match is selected from the index Find returns, since Mono's Find does not select it.
+                Me.Select(Found, FindText.Length)
                 Me.SelectedText = ReplaceText
                 ModifiedDocument = True
             End If

@@ -53,6 +53,14 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub ReplaceAllChangesEveryMatch()
+        Dim doc As EVLEDEXCobraRichTextBox = Placed(New EVLEDEXCobraRichTextBox)
+        doc.Text = "Add [1, 2];Add [3, 4]"
+        doc.ReplaceAll(False, False, "Add", "Sub")
+        Assert.Equal("Sub [1, 2];Sub [3, 4]", doc.Text.TrimEnd)
+    End Sub
+
+    <Fact>
     Public Sub AMacroLinkRunsItsMacroThroughTheInterpreter()
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\EvdeNiaTests", False)
         Dim doc As EVLEDEXCobraRichTextBox = Placed(New EVLEDEXCobraRichTextBox)
