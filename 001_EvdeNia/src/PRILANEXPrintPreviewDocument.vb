@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' This preview form lays out Document across pages and adds an optional watermark, header, footer
 ''' and page numbers on each page.
 ''' </summary>

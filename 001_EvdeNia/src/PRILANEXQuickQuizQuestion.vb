@@ -1,4 +1,4 @@
-﻿Friend Class PRILANEXQuickQuizQuestion
+Friend Class PRILANEXQuickQuizQuestion
     Public Property QuizFile As String
     Public Property QuizQuestionList As String
     Public Property QuizQuestion As Integer
