@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The tests drive forms and controls: dialogs are answered through their own buttons once shown.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -23,11 +21,6 @@ Module Ui
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
-    End Sub
-
-    ''' <summary>Raises a control's protected OnX event method, as Windows does for user input.</summary>
-    Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 
     Function NewFolder() As String

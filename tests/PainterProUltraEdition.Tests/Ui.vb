@@ -5,10 +5,6 @@ Imports System.Reflection
 ' The tests drive the image window as a user does: menu items, the mouse on the canvas, and the
 ' dialogs answered through their own boxes and buttons once shown.
 Module Ui
-    Private Sub Raise(target As Control, name As String, e As EventArgs)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
-    End Sub
-
     ''' <summary>Clicks a control at a point, as a user's mouse does.</summary>
     Sub Click(target As Control, x As Integer, y As Integer)
         Raise(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))

@@ -1,5 +1,11 @@
-' Shared by the test projects: the dialogs a job opens are answered as a user answers them.
+' Shared by the test projects: the dialogs a job opens are answered as a user answers them, and input reaches a
+' control as Windows hands it on.
 Module Dialogs
+    ''' <summary>Raises a control's protected OnX event method, as Windows does for user input.</summary>
+    Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
+        target.GetType.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {e})
+    End Sub
+
     ''' <summary>Answers each dialog shown, in turn: a file dialog with a path, an input box with its text, a message box with a button.</summary>
     Sub Answer(ParamArray replies As String())
         Dim queue As New Queue(Of String)(replies)

@@ -1,12 +1,6 @@
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Module Mouse
-    Private Sub Raise(target As Control, name As String, e As EventArgs)
-        target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
-    End Sub
-
     ''' <summary>Presses, drags through the points and releases on a control, as a user's mouse does; one point is a click.</summary>
     Sub Drag(target As Control, button As MouseButtons, ParamArray points As Point())
         Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, points(0).X, points(0).Y, 0))
