@@ -32,10 +32,9 @@ Partial Public Class EVLEDEXDrawingControl
         Return New Rectangle(p.X - width \ 2, p.Y - width \ 2, width, width)
     End Function
 
-    Private Sub DrawingRoutine(ByVal e As MouseEventArgs)
+    ''' <summary>isClick is True from MouseClick; a MouseMove draws only while a button is held.</summary>
+    Private Sub DrawingRoutine(ByVal e As MouseEventArgs, Optional ByVal isClick As Boolean = False)
         If ReadOnlyImage OrElse AlwaysReadOnly Then Exit Sub
-        ' A click arrives after its MouseUp; a move draws only while a button is held.
-        Dim isClick As Boolean = Not mouseIsDown
         If e.Button = MouseButtons.None OrElse e.Button = MouseButtons.Middle Then Exit Sub
 
         Select Case Mode

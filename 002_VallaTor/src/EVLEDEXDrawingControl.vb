@@ -1365,13 +1365,14 @@ Public ReadOnly Property PreviewImage() As Image
                 DrawBitmap = New Bitmap(NIMG.Width, NIMG.Height)
                 DrawGraphics = Graphics.FromImage(DrawBitmap)
                 DrawGraphics.DrawImage(NIMG, 0, 0)
+                SetMainImage(DrawBitmap)
 
             ElseIf Filename.EndsWith(".evledex") Then
 
                 Dim EVLEDEX As New ObneTor.BBEBBCSerials
                 DrawBitmap = EVLEDEX.LoadImage(Bitmap.FromFile(Filename))
 
-                DrawGraphics = Graphics.FromImage(DrawBitmap)
+                SetMainImage(DrawBitmap)
 
             ElseIf Filename.EndsWith(".ico") Then
 
@@ -2148,7 +2149,7 @@ Public ReadOnly Property PreviewImage() As Image
 
         Else
 
-            DrawingRoutine(e)
+            DrawingRoutine(e, True)
 
         End If
 

@@ -260,7 +260,7 @@ Partial Public Class PainterProUltraImage
             ' catch swallows it and nothing is rotated.
             mImage = PainterProUltraMain.MainMDITabControl.SelectedForm
             mImage.DrawingControl.AddToUndo()
-            mImage.DrawingControl.RotateImage(RotateFlipType.Rotate90FlipNone, True)
+            mImage.DrawingControl.RotateImage(RotateFlipType.Rotate270FlipNone, True)
         Catch ex As Exception
 
         End Try
@@ -271,7 +271,7 @@ Partial Public Class PainterProUltraImage
             Dim mImage As PainterProUltraImage
             mImage = PainterProUltraMain.MainMDITabControl.SelectedForm
             mImage.DrawingControl.AddToUndo()
-            mImage.DrawingControl.RotateImage(RotateFlipType.Rotate270FlipNone, True)
+            mImage.DrawingControl.RotateImage(RotateFlipType.Rotate90FlipNone, True)
         Catch ex As Exception
 
         End Try

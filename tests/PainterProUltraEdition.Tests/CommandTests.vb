@@ -37,12 +37,15 @@ Public Class CommandTests
     Public Sub ImageCommandsChangeTheSize()
         Dim image As PainterProUltraImage = OpenImage(NewPicture(60, 40, Color.Blue))
 
+        ' The yellow top-left quarter turns anticlockwise to the bottom left.
+        image.Left90ToolStripMenuItem.PerformClick()
+        Assert.Equal(New Size(40, 60), Shown(image).Size)
+        Assert.Equal(Color.Yellow.ToArgb, Shown(image).GetPixel(2, 57).ToArgb)
+        Assert.Equal(Color.Blue.ToArgb, Shown(image).GetPixel(37, 2).ToArgb)
+
         Answer("30", "20", "No")
         image.ResizeImageToolStripMenuItem.PerformClick()
         Assert.Equal(New Size(30, 20), Shown(image).Size)
-
-        image.Left90ToolStripMenuItem.PerformClick()
-        Assert.Equal(New Size(20, 30), Shown(image).Size)
     End Sub
 
     <Fact>

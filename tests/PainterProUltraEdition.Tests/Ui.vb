@@ -5,11 +5,12 @@ Imports System.Reflection
 ' The tests drive the image window as a user does: menu items, the mouse on the canvas, and the
 ' dialogs answered through their own boxes and buttons once shown.
 Module Ui
-    ''' <summary>Clicks a control at a point, as a user's mouse does.</summary>
+    ''' <summary>Clicks a control at a point, in the order Windows Forms raises the events.</summary>
     Sub Click(target As Control, x As Integer, y As Integer)
         Raise(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Raise(target, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Raise(target, "OnClick", EventArgs.Empty)
         Raise(target, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Raise(target, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     ''' <summary>

@@ -41,23 +41,30 @@ Public Class CanvasTests
             canvas.UndoAction()
             Assert.Equal(0, Color.FromArgb(Pixel(canvas, 95, 75)).A)
             Assert.Equal(Color.Blue.ToArgb, Pixel(canvas, 30, 55))
+
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.TextInput
+            AnswerInputBoxes("WW")
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(60, 5))
+            Assert.Contains(Enumerable.Range(60, 20), Function(x) Color.FromArgb(Pixel(canvas, x, 12)).A > 0)
         End Using
     End Sub
 
     <Fact>
-    Public Sub CanvasSavesAndOpensBifAndPng()
+    Public Sub CanvasSavesAndOpensBifPngAndGif()
         Dim folder As String = NewFolder()
         Using host As New Form With {.Size = New Size(300, 300)}
             Dim canvas As EVLEDEXDrawingControl = NewCanvas(host)
             canvas.FillEllipse(New SolidBrush(Color.Green), New Rectangle(10, 10, 30, 30))
             canvas.SaveFile(IO.Path.Combine(folder, "a.bif"))
             canvas.SaveFile(IO.Path.Combine(folder, "a.png"))
+            canvas.GetMainImage.Save(IO.Path.Combine(folder, "a.gif"), Imaging.ImageFormat.Gif)
 
-            For Each name As String In {"a.bif", "a.png"}
+            For Each name As String In {"a.bif", "a.png", "a.gif"}
                 Dim again As EVLEDEXDrawingControl = NewCanvas(host)
                 again.OpenFile(IO.Path.Combine(folder, name))
-                Assert.Equal(New Size(100, 80), again.GetMainImage.Size)
-                Assert.Equal(Color.Green.ToArgb, Pixel(again, 25, 25))
+                ' What the canvas shows, at the picture's size.
+                Assert.Equal(New Size(100, 80), again.MainImage.Image.Size)
+                Assert.Equal(Color.Green.ToArgb, CType(again.MainImage.Image, Bitmap).GetPixel(25, 25).ToArgb)
             Next
         End Using
     End Sub

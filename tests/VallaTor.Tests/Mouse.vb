@@ -1,15 +1,16 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Module Mouse
-    ''' <summary>Presses, drags through the points and releases on a control, as a user's mouse does; one point is a click.</summary>
+    ''' <summary>Presses, drags through the points and releases on a control in the order Windows Forms raises them; one point is a click.</summary>
     Sub Drag(target As Control, button As MouseButtons, ParamArray points As Point())
         Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, points(0).X, points(0).Y, 0))
         For Each p As Point In points.Skip(1)
             Raise(target, "OnMouseMove", New MouseEventArgs(button, 0, p.X, p.Y, 0))
         Next
         Dim last As Point = points(points.Length - 1)
-        Raise(target, "OnMouseUp", New MouseEventArgs(button, 1, last.X, last.Y, 0))
+        Raise(target, "OnClick", EventArgs.Empty)
         Raise(target, "OnMouseClick", New MouseEventArgs(button, 1, last.X, last.Y, 0))
+        Raise(target, "OnMouseUp", New MouseEventArgs(button, 1, last.X, last.Y, 0))
     End Sub
 
     ''' <summary>Answers each text input box shown, in turn, with the next reply.</summary>
