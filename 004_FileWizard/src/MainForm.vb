@@ -60,7 +60,7 @@ Public Class MainForm
 
                 Dim tmpStr As String
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\VUEBB", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\VUEBB", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -106,7 +106,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Wonderword Black Edition", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Wonderword Black Edition", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -128,7 +128,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Wonderword Ultra Edition", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Wonderword Ultra Edition", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -160,7 +160,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\MelriDex Editor", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\MelriDex Editor", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -170,7 +170,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Data Project Ultra Edition", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Data Project Ultra Edition", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -180,7 +180,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Painter Pro Ultra Edition", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Painter Pro Ultra Edition", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -204,7 +204,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Quick Quiz 2011", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Quick Quiz 2011", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -218,7 +218,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Tutorial Master", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Tutorial Master", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -228,7 +228,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Cobweb Internet Browser", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Cobweb Internet Browser", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -242,7 +242,7 @@ Public Class MainForm
                 End If
 
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\Record Checker Ultra Edition", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\Record Checker Ultra Edition", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else
@@ -257,7 +257,7 @@ Public Class MainForm
 
                 'Now for VUEBB
                 tmpStr = Nothing
-                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Octagonal Office Ultra\VUEBB", "exepath location")
+                tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\VUEBB", "exepath location")
                 If tmpStr = Nothing Then
                     'It does not exist so just pass
                 Else

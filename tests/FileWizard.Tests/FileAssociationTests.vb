@@ -2,7 +2,14 @@ Imports System.IO
 Imports Microsoft.Win32
 
 Public Class FileAssociationTests
-    Private Const Products As String = "Software\Rennerex's Business\Octagonal Office Ultra\"
+    Private Const Products As String = "Software\Rennerex's Business\Elements Office Ultra\"
+
+    ''' <summary>Records a product's path as the product does; closing the key lets Mono write it to disk for FileWizard.</summary>
+    Private Shared Sub Record(product As String, exe As String)
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(Products & product)
+            key.SetValue("exepath location", exe)
+        End Using
+    End Sub
 
     Private Shared Sub RunFileWizard(ParamArray args As String())
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FileWizard.exe")
@@ -32,8 +39,8 @@ Public Class FileAssociationTests
         For Each product As String In {"VUEBB", "Tutorial Master"}
             Registry.CurrentUser.DeleteSubKeyTree(Products & product, False)
         Next
-        Registry.CurrentUser.CreateSubKey(Products & "Painter Pro Ultra Edition").SetValue("exepath location", "/opt/painter.exe")
-        Registry.CurrentUser.CreateSubKey(Products & "Record Checker Ultra Edition").SetValue("exepath location", "/opt/records.exe")
+        Record("Painter Pro Ultra Edition", "/opt/painter.exe")
+        Record("Record Checker Ultra Edition", "/opt/records.exe")
 
         RunFileWizard("-silent")
 
@@ -50,7 +57,7 @@ Public Class FileAssociationTests
     <Fact>
     Public Sub OptionalSwitchAlsoAssociatesCommonTypes()
         Registry.ClassesRoot.DeleteSubKeyTree(".CSV", False)
-        Registry.CurrentUser.CreateSubKey(Products & "Record Checker Ultra Edition").SetValue("exepath location", "/opt/records.exe")
+        Record("Record Checker Ultra Edition", "/opt/records.exe")
 
         RunFileWizard("-silent", "-o")
 
