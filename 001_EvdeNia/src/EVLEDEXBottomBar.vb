@@ -247,6 +247,34 @@ Public Class EVLEDEXBottomBar
         BBMBBSoftware.RunWonderwordUltraEdition(Nothing)
     End Sub
 
+    Private Sub MelriDex2011ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MelriDex2011ToolStripMenuItem.Click
+        BBMBBSoftware.RunMelriDex2011Editor(Nothing)
+    End Sub
+
+    Private Sub RalvaTroInterpreter2011ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RalvaTroInterpreter2011ToolStripMenuItem.Click
+        BBMBBSoftware.RunMelriDex2011Interpreter(Nothing)
+    End Sub
+
+    Private Sub ComputerSystem2009ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComputerSystem2009ToolStripMenuItem.Click
+        BBMBBSoftware.RunComputerSystem2009(Nothing)
+    End Sub
+
+    Private Sub QuickQuiz2011ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuickQuiz2011ToolStripMenuItem.Click
+        BBMBBSoftware.RunQuickQuiz2011(Nothing)
+    End Sub
+
+    Private Sub TutorialMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TutorialMasterToolStripMenuItem.Click
+        BBMBBSoftware.RunTutorialMaster(Nothing)
+    End Sub
+
+    Private Sub RecordCheckerUltraEditionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecordCheckerUltraEditionToolStripMenuItem.Click
+        BBMBBSoftware.RunRecordCheckerUltraEdition(Nothing)
+    End Sub
+
+    Private Sub VUEBBUltraEditionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VUEBBUltraEditionToolStripMenuItem.Click
+        BBMBBSoftware.RunVUEBB(Nothing)
+    End Sub
+
     ''' <summary>
     ''' Close, Documents and Settings visibility is applied only here, so changing those three flags
     ''' after Load does not change the menu.

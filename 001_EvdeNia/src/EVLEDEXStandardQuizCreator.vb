@@ -127,16 +127,16 @@ Public Class EVLEDEXStandardQuizCreator
             End If
 
             FlowLayoutPanel1.Controls.Clear()
-            ' The question is read at the position before the decrement below.
-            txtQuestion.Text = questionList(questionPos).QuestionString
-            For Each child As String In questionList(questionPos).OptionsList
+            ' The question shown is the one at the position the decrement below moves to.
+            txtQuestion.Text = questionList(questionPos - 1).QuestionString
+            For Each child As String In questionList(questionPos - 1).OptionsList
                 Dim newTextbox As New TextBox
                 newTextbox.Text = child
                 newTextbox.Width = FlowLayoutPanel1.Width - 30
                 OptionComboBox.Items.Add(child)
                 FlowLayoutPanel1.Controls.Add(newTextbox)
             Next
-            OptionComboBox.Text = questionList(questionPos).Answer
+            OptionComboBox.Text = questionList(questionPos - 1).Answer
         End If
         ' Runs in both branches, so calling this at position 0 gives -1.
         questionPos -= 1

@@ -450,7 +450,7 @@ Public Class SYVERELImageFunctions
                     ' to OutputType.
                     Dim FiletoSave As String = x
                     'Saving now.
-                    FiletoSave = f.Directory.FullName & "\Batch Edited\" & f.Name.Replace(f.Extension, Nothing)
+                    FiletoSave = IO.Path.Combine(f.Directory.FullName, "Batch Edited", f.Name.Replace(f.Extension, Nothing))
                     ' Any output type other than BIF, JPG or PNG is saved as BMP.
                     If OutputType = SYVERELStylesAndTypes.FileTypeExtension.BIF Then
                         BIFobj2 = New ObneTor.BBEBIFSerials

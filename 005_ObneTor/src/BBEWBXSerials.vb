@@ -767,9 +767,9 @@ Imports Microsoft.VisualBasic.ApplicationServices
                             PageStampImage = pd.PageStampImage
 
                             If pd.StickyEncryptCode = Nothing Or pd.StickyEncryptCode = "" = True Then
-                                StickyEncryptEnabled = True
-                            Else
                                 StickyEncryptEnabled = False
+                            Else
+                                StickyEncryptEnabled = True
                             End If
 
                             DocumentReadOnly = pd.DocumentReadOnly

@@ -61,7 +61,7 @@ Public Class ApplicationTests
             Dim creator As New EVLEDEXStandardQuizCreator With {.Dock = DockStyle.Fill}
             host.Controls.Add(creator)
             host.Show()
-            For Each question As String() In {New String() {"2+2?", "4", "5"}, New String() {"3+3?", "6", "7"}}
+            For Each question As String() In {New String() {"2+2?", "4", "5"}, New String() {"3+3?", "6", "7"}, New String() {"1+1?", "2", "3"}}
                 creator.txtQuestion.Text = question(0)
                 creator.txtQuestion.cmdButton1.PerformClick()
                 creator.txtQuestion.cmdButton1.PerformClick()
@@ -69,8 +69,14 @@ Public Class ApplicationTests
                 creator.FlowLayoutPanel1.Controls(1).Text = question(2)
                 Raise(creator.OptionComboBox, "OnClick", EventArgs.Empty)
                 creator.OptionComboBox.SelectedItem = question(1)
-                If question(0) = "2+2?" Then creator.txtQuestion.cmdButton2.PerformClick()
+                If question(0) <> "1+1?" Then creator.txtQuestion.cmdButton2.PerformClick()
             Next
+            ' Previous shows the question before, and each one is kept.
+            creator.txtQuestion.cmdButton3.PerformClick()
+            Assert.Equal("3+3?", creator.txtQuestion.Text)
+            creator.txtQuestion.cmdButton3.PerformClick()
+            Assert.Equal("2+2?", creator.txtQuestion.Text)
+            creator.txtQuestion.cmdButton2.PerformClick()
             Answer(file)
             creator.cmdSave.PerformClick()
         End Using
@@ -82,15 +88,36 @@ Public Class ApplicationTests
             Dim finished As Boolean
             AddHandler viewer.FinishedQuiz, Sub() finished = True
             viewer.OpenFile(file)
-            Assert.Equal("1/2", viewer.lblPosition.Text)
-            For Each pick As String In {"4", "7"}
+            Assert.Equal("1/3", viewer.lblPosition.Text)
+            For Each pick As String In {"4", "7", "2"}
                 viewer.FlowLayoutPanel1.Controls.OfType(Of RadioButton).First(Function(r) r.Text = pick).Checked = True
                 Assert.False(finished)
                 viewer.cmdNext.PerformClick()
             Next
-            Assert.Equal("1/2", viewer.lblCorrect.Text)
+            Assert.Equal("2/3", viewer.lblCorrect.Text)
             Assert.True(finished)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub BottomBarProgramItemStartsTheRecordedProgram()
+        Dim folder As String = NewFolder()
+        Dim script As String = IO.Path.Combine(folder, "quiz.sh")
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "touch """ & IO.Path.Combine(folder, "started") & """" & vbLf)
+        Process.Start("chmod", "+x """ & script & """").WaitForExit()
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Rennerex's Business\Elements Office Ultra\Quick Quiz 2011").SetValue("exepath location", script)
+        Using host As New Form
+            Dim bar As New EVLEDEXBottomBar With {.Dock = DockStyle.Bottom}
+            host.Controls.Add(bar)
+            host.Show()
+            bar.QuickQuiz2011ToolStripMenuItem.PerformClick()
+        End Using
+        Dim waited As Integer
+        Do Until IO.File.Exists(IO.Path.Combine(folder, "started")) OrElse waited > 10000
+            Threading.Thread.Sleep(100)
+            waited += 100
+        Loop
+        Assert.True(IO.File.Exists(IO.Path.Combine(folder, "started")))
     End Sub
 
     <Fact>

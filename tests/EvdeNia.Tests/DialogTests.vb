@@ -146,6 +146,12 @@ Public Class PickerAndImageDialogTests
                 Assert.True(Math.Abs(CInt(middle.R) - middle.B) < 8 AndAlso middle.R > 40, middle.ToString)
             End Using
         Next
+
+        ' The library call writes its copies into the same subfolder.
+        Assert.True(SYVERELImageFunctions.BatchEditImage(folder, SYVERELStylesAndTypes.FileTypeExtension.JPG, False, False, False, False, False, False, False, RotateFlipType.RotateNoneFlipNone, False, False, SYVERELStylesAndTypes.FileTypeExtension.PNG))
+        For Each name As String In {"a.png", "b.png"}
+            Assert.True(IO.File.Exists(IO.Path.Combine(folder, "Batch Edited", name)), name)
+        Next
     End Sub
 
     Private Shared Function RedAndBlue() As Bitmap

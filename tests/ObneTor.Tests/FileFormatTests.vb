@@ -42,9 +42,9 @@ Public Class FileFormatTests
                         "bookmarks", "ralvatro", "macros", New PageSettings(), Picture(), channels)
     End Sub
 
-    Private Shared Function OpenWbx(file As String, password As String, ByRef pageNumbers As Boolean) As String
+    Private Shared Function OpenWbx(file As String, password As String, ByRef pageNumbers As Boolean, Optional ByRef sticky As Boolean = False) As String
         Dim text As String = Nothing, s As String = Nothing, colour As Color, single1 As Single, img As Image = Nothing
-        Dim sticky, readOnlyDoc, soundBook As Boolean, settings As PageSettings = Nothing
+        Dim readOnlyDoc, soundBook As Boolean, settings As PageSettings = Nothing
         Dim wbx As New BBEWBXSerials
         wbx.OpenWBXFile(file, password, Nothing, s, s, text, s, s, s, s, s, s, colour, pageNumbers, s, s, s, s, s, s, s, s, single1, s, img,
                         sticky, readOnlyDoc, soundBook, s, s, s, settings)
@@ -76,8 +76,15 @@ Public Class FileFormatTests
         Dim wbx As New BBEWBXSerials
 
         Assert.False(wbx.TestWBXFileForPrimaryPassword(file))
-        Assert.Equal("{\rtf1 mine}", OpenWbx(file, Nothing, False))
+        Dim sticky As Boolean
+        Assert.Equal("{\rtf1 mine}", OpenWbx(file, Nothing, False, sticky))
+        Assert.True(sticky)
         Assert.Equal("kept", DirectCast(wbx.OpenUniqueDataChannel(file, "1234", 0), UniqueDataChannel).Value)
+
+        ' A plain wbx says it carries no code, so the next save leaves it unlocked.
+        SaveWbx(InFolder("plain.wbx"), Nothing, "{\rtf1 x}", False)
+        OpenWbx(InFolder("plain.wbx"), Nothing, False, sticky)
+        Assert.False(sticky)
     End Sub
 
     <Fact>
