@@ -7,10 +7,7 @@ Imports System.Reflection
 Module Ui
     ''' <summary>Clicks a control at a point, in the order Windows Forms raises the events.</summary>
     Sub Click(target As Control, x As Integer, y As Integer)
-        Raise(target, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Raise(target, "OnClick", EventArgs.Empty)
-        Raise(target, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Raise(target, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Drag(target, MouseButtons.Left, New Point(x, y))
     End Sub
 
     ''' <summary>

@@ -6,6 +6,18 @@ Module Dialogs
         target.GetType.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 
+    ''' <summary>Presses, drags through the points and releases on a control in the order Windows Forms raises them; one point is a click.</summary>
+    Sub Drag(target As Control, button As MouseButtons, ParamArray points As Point())
+        Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, points(0).X, points(0).Y, 0))
+        For Each p As Point In points.Skip(1)
+            Raise(target, "OnMouseMove", New MouseEventArgs(button, 0, p.X, p.Y, 0))
+        Next
+        Dim last As Point = points(points.Length - 1)
+        Raise(target, "OnClick", EventArgs.Empty)
+        Raise(target, "OnMouseClick", New MouseEventArgs(button, 1, last.X, last.Y, 0))
+        Raise(target, "OnMouseUp", New MouseEventArgs(button, 1, last.X, last.Y, 0))
+    End Sub
+
     ''' <summary>Answers each dialog shown, in turn: a file dialog with a path, an input box with its text, a message box with a button.</summary>
     Sub Answer(ParamArray replies As String())
         Dim queue As New Queue(Of String)(replies)

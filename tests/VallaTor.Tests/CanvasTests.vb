@@ -43,7 +43,7 @@ Public Class CanvasTests
             Assert.Equal(Color.Blue.ToArgb, Pixel(canvas, 30, 55))
 
             canvas.Mode = EVLEDEXDrawingControl.ModeType.TextInput
-            AnswerInputBoxes("WW")
+            Answer("WW")
             Drag(canvas.MainImage, MouseButtons.Left, New Point(60, 5))
             Assert.Contains(Enumerable.Range(60, 20), Function(x) Color.FromArgb(Pixel(canvas, x, 12)).A > 0)
         End Using

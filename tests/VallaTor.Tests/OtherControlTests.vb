@@ -7,7 +7,7 @@ Public Class OtherControlTests
             host.Show()
             Dim day As New Date(2031, 5, 17)
             calendar.MonthCalendar1.SetDate(day)
-            AnswerInputBoxes("Dentist", "Check up")
+            Answer("Dentist", "Check up")
             calendar.cmdNew.PerformClick()
 
             Dim folder As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "2031", "5", "17")
