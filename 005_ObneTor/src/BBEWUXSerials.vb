@@ -625,6 +625,7 @@ Imports System.Drawing
                 tmpSE.StickyEncryptCode = Nothing
             End If
             tmpSE.CurrentComputerCode = n.MacAddress
+            tmpSE.StickyEncryptEnabled = .StickyEncryptEnabled
         End With
         pd.StickyEncryptData = tmpSE
         pd.DocumentReadOnly = DocumentReadOnly
@@ -761,6 +762,7 @@ Imports System.Drawing
         Dim tmpSE As BBEWUXSerials.StickyEncryptSettings
         tmpSE.StickyEncryptCode = n
         tmpSE.CurrentComputerCode = p.MacAddress
+        tmpSE.StickyEncryptEnabled = True
         pd.StickyEncryptData = tmpSE
         pd.DocumentReadOnly = DocumentReadOnly
 

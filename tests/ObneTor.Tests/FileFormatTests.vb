@@ -104,6 +104,15 @@ Public Class FileFormatTests
         Assert.Equal("{\rtf1 x}", OpenWbx(file, Nothing, False))
     End Sub
 
+    Private Shared Function OpenWux(file As String, password As String, ByRef pageNumbers As Boolean, Optional ByRef sticky As Boolean = False) As String
+        Dim text As String = Nothing, s As String = Nothing, colour As Color, single1 As Single, img As Image = Nothing
+        Dim readOnlyDoc, soundBook As Boolean, settings As PageSettings = Nothing
+        Dim wux As New BBEWUXSerials
+        wux.OpenWUXFile(file, password, s, s, text, s, s, s, s, s, s, colour, pageNumbers, s, s, s, s, s, s, s, s, single1, s, img,
+                        sticky, readOnlyDoc, soundBook, s, s, s, settings)
+        Return text
+    End Function
+
     <Fact>
     Public Sub WuxKeepsItsDocumentAndAsksForItsPassword()
         Dim file As String = InFolder("doc.wux")
@@ -115,13 +124,31 @@ Public Class FileFormatTests
         Assert.True(wux.TestWUXFileForPassword(file))
         Assert.False(wux.TestWUXPassword(file, "nope"))
         Assert.True(wux.TestWUXPassword(file, "pw"))
-        Dim text As String = Nothing, s As String = Nothing, colour As Color, single1 As Single, img As Image = Nothing
-        Dim pageNumbers, sticky, readOnlyDoc, soundBook As Boolean, settings As PageSettings = Nothing
-        wux.OpenWUXFile(file, "pw", s, s, text, s, s, s, s, s, s, colour, pageNumbers, s, s, s, s, s, s, s, s, single1, s, img,
-                        sticky, readOnlyDoc, soundBook, s, s, s, settings)
-        Assert.Equal("{\rtf1 wux}", text)
+        Dim pageNumbers, sticky As Boolean
+        Assert.Equal("{\rtf1 wux}", OpenWux(file, "pw", pageNumbers, sticky))
         Assert.True(pageNumbers)
+        Assert.False(sticky)
         Assert.Equal(New Size(6, 4), wux.GetDocumentPreview(file).Size)
+    End Sub
+
+    <Fact>
+    Public Sub WuxStickyEncryptedHereOrForAnotherComputerOpensHereAndSaysSo()
+        Dim file As String = InFolder("sticky.wux")
+        Dim wux As New BBEWUXSerials
+        wux.SaveWUXFile(file, "", 0, "h", "f", "{\rtf1 mine}", "1", "bm", "d", "c", "a", "s", Color.White, False,
+                        "1", "2", "3", "4", "5", "6", "7", "000", 0, Nothing, "",
+                        New BBEWUXSerials.StickyEncryptSettings With {.StickyEncryptEnabled = True}, False, False, "b", "r", "m", New PageSettings())
+        Dim sticky As Boolean
+        Assert.Equal("{\rtf1 mine}", OpenWux(file, "", False, sticky))
+        Assert.True(sticky)
+
+        ' "mZdp87" stands for the other computer's code "ab"; the file still opens on the computer that wrote it
+        file = InFolder("other.wux")
+        wux.SaveWUXFileToAnotherComputer(file, "", 0, "h", "f", "{\rtf1 theirs}", "1", "bm", "d", "c", "a", "s", Color.White, False,
+                        "1", "2", "3", "4", "5", "6", "7", "000", 0, Nothing, "", "mZdp87", False, False, "b", "r", "m", New PageSettings())
+        sticky = False
+        Assert.Equal("{\rtf1 theirs}", OpenWux(file, "", False, sticky))
+        Assert.True(sticky)
     End Sub
 
     <Fact>
