@@ -14,6 +14,7 @@ Namespace About
             Dim bblogo As Icon = bbAbout.Icon
 
             SYVERELDisplays.BBAboutDialog("About Rennerex's Business Class Library", Color.White, Color.FromArgb(255, 51, 51, 51), "Copyright Rennerex's Business 2010 - 2012", "2.0", bblogo, CStr(30), True, "", My.Resources.About, False)
+            bbAbout.Dispose()
 
         End Sub
 
