@@ -52,8 +52,11 @@ Public Class BBCRGBSliderBoxControl
                 Else
                     Color1 = value
 
-                    ' BMP must already exist here. The level is read back from row 1, e.g. value
+                    ' BMP is built here if it does not exist yet. The level is read back from row 1, e.g. value
                     ' 100 with Red reads pixel (100,1) = (255,100,0,0), giving 100.
+                    If BMP Is Nothing Then
+                        Call SliderBoxControl_Load(Me, System.EventArgs.Empty)
+                    End If
                     Dim bob As Integer
                     Select Case ColorChoice
                         Case ColourType.Red
@@ -150,6 +153,7 @@ Public Class BBCRGBSliderBoxControl
 
     Private Sub SliderBoxControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' BMPBox is fixed at 255x17, so the strip has columns 0 to 254.
+        Dim oldBMP As Bitmap = BMP
         BMP = New Bitmap(BMPBox.Size.Width, BMPBox.Size.Height)
 
         For colorValue = 0 To 254
@@ -174,8 +178,13 @@ Public Class BBCRGBSliderBoxControl
                 colorDown += 1
             End While
         Next
+        Dim oldBackground As Image = Me.BackgroundImage
         Me.BackgroundImage = My.Resources.TransparentZone.GetThumbnailImage(8, 8, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero)
         BMPBox.Image = BMP
+        If oldBMP IsNot Nothing Then
+            oldBMP.Dispose()
+            If oldBackground IsNot Nothing Then oldBackground.Dispose()
+        End If
     End Sub
 
     ''' <summary>
