@@ -25,7 +25,7 @@ Friend Class BBCRSS2012Tile
         ' The gradient is built once, at the tile's size at that moment. Later resizes reuse it.
         If bImage Is Nothing Then
             bImage = New Bitmap(Me.Width, Me.Height)
-            Dim g = Graphics.FromImage(bImage)
+            Using g = Graphics.FromImage(bImage)
             Dim rect As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
             Dim c1, c2 As Color
             If LinkedRSSPanel.GradientMode = Drawing2D.LinearGradientMode.Horizontal Then
@@ -39,6 +39,7 @@ Friend Class BBCRSS2012Tile
                 g.FillRectangle(br, rect)
             End Using
             g.DrawRectangle(Pens.Silver, rect)
+            End Using
         End If
         ' Clears the background of every control in ContainerPanel first, so only this tile shows
         ' the highlight.
