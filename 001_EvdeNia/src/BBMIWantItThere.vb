@@ -9,14 +9,18 @@ Public Class BBMIWantItThere
 #Region "Transparent Image"
 
     Public Shared Function IWantItThereAlphaMode(ByVal DrawBitmap As Bitmap, ByVal ColourToCompare As Color, ByVal BackImage As Image, ByVal HighTolerance As Integer, ByVal LowTolerance As Integer, ByVal UseDynamicResize As Boolean, Optional ByVal ShowProgress As Boolean = False) As Bitmap
-        ' G starts on a blank bitmap of BackImage's size; with UseDynamicResize both are replaced
-        ' by a bitmap of DrawBitmap's size with BackImage stretched over it.
+        ' G starts on a bitmap of BackImage's size with BackImage drawn on it; with UseDynamicResize
+        ' both are replaced by a bitmap of DrawBitmap's size with BackImage stretched over it.
         Dim BackBitmap As New Bitmap(BackImage.Width, BackImage.Height)
         Dim G As Graphics = G.FromImage(BackBitmap)
         If UseDynamicResize Then
+            G.Dispose()
+            BackBitmap.Dispose()
             BackBitmap = New Bitmap(DrawBitmap.Width, DrawBitmap.Height)
-            G = G.FromImage(BackBitmap)
+            G = Graphics.FromImage(BackBitmap)
             G.DrawImage(BackImage, 0, 0, DrawBitmap.Width, DrawBitmap.Height)
+        Else
+            G.DrawImage(BackImage, 0, 0, BackImage.Width, BackImage.Height)
         End If
         G.CompositingMode = Drawing2D.CompositingMode.SourceOver
         Dim LowY As Integer = DrawBitmap.Height - 1
@@ -55,15 +59,20 @@ Public Class BBMIWantItThere
                                           CheckRange(RGBA(2), CurrentPixel.G - LowTolerance, CurrentPixel.G + HighTolerance), _
                                           CheckRange(RGBA(3), CurrentPixel.B - LowTolerance, CurrentPixel.B + HighTolerance)}
                 If RGBAC(0) And RGBAC(1) And RGBAC(2) And RGBAC(3) Then
-                    G.DrawEllipse(New Pen(Color.FromArgb(LowTemp, CurrentPixel)), New Rectangle(aPosX, aPosY, 1, 1))
+                    Using aPen As New Pen(Color.FromArgb(LowTemp, CurrentPixel))
+                        G.DrawEllipse(aPen, New Rectangle(aPosX, aPosY, 1, 1))
+                    End Using
                 Else
-                    G.DrawEllipse(New Pen(Color.FromArgb(LowTemp, CurrentPixel)), New Rectangle(aPosX, aPosY, 1, 1))
+                    Using aPen As New Pen(CurrentPixel)
+                        G.DrawEllipse(aPen, New Rectangle(aPosX, aPosY, 1, 1))
+                    End Using
                 End If
             Next
             ' Value reaches Height - 1 at most, which stays within Maximum = Height.
             IWantItThereProgressBar.MainProgressBar.Value = aPosY
         Next
         IWantItThereProgressBar.Close()
+        G.Dispose()
         Return BackBitmap
     End Function
 
@@ -72,10 +81,11 @@ Public Class BBMIWantItThere
     ''' altered.
     ''' </summary>
     Public Shared Function IWantItThereColourMode(ByVal DrawBitmap As Bitmap, ByVal BackColour As Color, ByVal ColoursToCompare As List(Of Color), ByVal HighTolerance As Integer, ByVal LowTolerance As Integer, Optional ByVal ShowProgress As Boolean = False) As Bitmap
+        Dim IWantItThereProgressBar As PRILANEXProgressBar = Nothing
         Try
             Dim LowY As Integer = DrawBitmap.Height - 1
             Dim LowX As Integer = DrawBitmap.Width - 1
-            Dim IWantItThereProgressBar As New PRILANEXProgressBar
+            IWantItThereProgressBar = New PRILANEXProgressBar
             With IWantItThereProgressBar
                 .Text = "Progress - Imaging"
                 .MainProgressBar.Maximum = DrawBitmap.Height
@@ -109,7 +119,8 @@ Public Class BBMIWantItThere
             IWantItThereProgressBar.Close()
             Return DrawBitmap
         Catch ex As Exception
-            Return DrawBitmap
+            If IWantItThereProgressBar IsNot Nothing Then IWantItThereProgressBar.Close()
+            Throw
         End Try
     End Function
 
@@ -132,6 +143,7 @@ Public Class BBMIWantItThere
             G.DrawImage(BackBitmap, 0, 0)
         End If
         G.DrawImage(DrawBitmap, 0, 0, DrawBitmap.Width, DrawBitmap.Height)
+        G.Dispose()
         Return ABitmap
     End Function
 
@@ -140,14 +152,15 @@ Public Class BBMIWantItThere
 #Region "Advanced Image"
 
     Public Shared Function IWantItThereAdvancedImageMode(ByVal DrawBitmap As Bitmap, ByVal BackBitmap As Bitmap, ByVal ColourToCompare As Color, ByVal HighTolerance As Integer, ByVal LowTolerance As Integer, Optional ByVal ShowProgress As Boolean = False) As Bitmap
+        Dim IWantItThereProgressBar As PRILANEXProgressBar = Nothing
         Try
             ' Pixels are copied from BackBitmap at the same coordinates, so the resized BackBitmap
-            ' must cover DrawBitmap's whole area; otherwise GetPixel throws and the Catch returns
-            ' a partly changed DrawBitmap.
+            ' must cover DrawBitmap's whole area; otherwise GetPixel throws and the Catch closes
+            ' the progress form and passes the exception on.
             BackBitmap = ReturnThumbnail(BackBitmap, DrawBitmap.Width, DrawBitmap.Height)
             Dim LowY As Integer = DrawBitmap.Height - 1
             Dim LowX As Integer = DrawBitmap.Width - 1
-            Dim IWantItThereProgressBar As New PRILANEXProgressBar
+            IWantItThereProgressBar = New PRILANEXProgressBar
             With IWantItThereProgressBar
                 .Text = "Progress - Imaging"
                 .MainProgressBar.Maximum = DrawBitmap.Height
@@ -172,7 +185,8 @@ Public Class BBMIWantItThere
             IWantItThereProgressBar.Close()
             Return DrawBitmap
         Catch ex As Exception
-            Return DrawBitmap
+            If IWantItThereProgressBar IsNot Nothing Then IWantItThereProgressBar.Close()
+            Throw
         End Try
     End Function
 
@@ -197,6 +211,10 @@ Public Class BBMIWantItThere
         ' pixels were made transparent.
         G1.DrawImage(FinalBitmap, 0, 0, DrawBitmap.Width, DrawBitmap.Height)
         G1.DrawImage(DrawBitmap, 0, 0, DrawBitmap.Width, DrawBitmap.Height)
+        G1.Dispose()
+        G.Dispose()
+        LGB.Dispose()
+        FinalBitmap.Dispose()
         Return TempBitmap
     End Function
 
@@ -250,6 +268,7 @@ Public Class BBMIWantItThere
         aPosY -= 1
         aPosX = 0
         Do While aPosX <> LowX
+            aPosY = LowY
             Do While aPosY <> 0
                 Dim RGBA() As Integer = {ColourToCompare.A, ColourToCompare.R, ColourToCompare.G, ColourToCompare.B}
                 Dim CurrentPixel As Color = DrawBitmap.GetPixel(aPosX, aPosY)
@@ -286,9 +305,10 @@ Public Class BBMIWantItThere
             Loop
         Next
         aPosY = LowY
-        ' aPosY is set once before this loop and is not reset per column, so each column starts
-        ' where the previous one stopped.
+        ' aPosY is reset to the bottom row for each column, so every column is scanned from the
+        ' bottom edge.
         For aPosX = 0 To LowX
+            aPosY = LowY
             Do While aPosY <> 0
                 Dim RGBA() As Integer = {ColourToCompare.A, ColourToCompare.R, ColourToCompare.G, ColourToCompare.B}
                 Dim CurrentPixel As Color = DrawBitmap.GetPixel(aPosX, aPosY)
