@@ -36,6 +36,8 @@ Public Class SYVERELObseleteImageFunctions
         ' copy fit on the canvas, which is the part nearest the image's bottom edge.
         clonedBitmap.RotateFlip(RotateFlipType.Rotate180FlipX)
         graphicCanvas.DrawImage(clonedBitmap, 0, DrawBitmap.Height + SpacingBetweenImageAndReflection, clonedBitmap.Width, clonedBitmap.Height)
+        graphicCanvas.Dispose()
+        clonedBitmap.Dispose()
 
         'Optimize for subtle transparency
         Dim TransValue As Integer = 200
@@ -81,11 +83,12 @@ Public Class SYVERELObseleteImageFunctions
         Next
         ProgForm.Close()
 
-        ' Drawing at full size onto a smaller bitmap clips the extra 10 columns and the bottom 20
-        ' rows.
-        Dim newbitmap2 As New Bitmap(reflectionBitmap.Width - 10, reflectionBitmap.Height - 20)
+        ' Drawing at full size onto a narrower bitmap clips the extra 10 columns.
+        Dim newbitmap2 As New Bitmap(reflectionBitmap.Width - 10, reflectionBitmap.Height)
         Dim graphicCanvas2 As Graphics = Graphics.FromImage(newbitmap2)
         graphicCanvas2.DrawImage(reflectionBitmap, 0, 0, reflectionBitmap.Width, reflectionBitmap.Height)
+        graphicCanvas2.Dispose()
+        reflectionBitmap.Dispose()
 
         'smoothing out the edge of the reflection
         If SpacingBetweenImageAndReflection > 0 Then
@@ -141,6 +144,8 @@ Public Class SYVERELObseleteImageFunctions
             Dim area As Rectangle = New Rectangle(0, 0, DrawBitmap.Width, DrawBitmap.Height)
             Dim linearGradient As LinearGradientBrush = New LinearGradientBrush(area, Color1, Color2, LinearGradientMode.Vertical)
             graphicCanvas.FillRectangle(linearGradient, area)
+            linearGradient.Dispose()
+            graphicCanvas.Dispose()
 
             'correctly prepare the two image forms
             If newbitmap.Width > DrawBitmap.Width Then
@@ -182,6 +187,7 @@ Public Class SYVERELObseleteImageFunctions
                     End Try
                 Next
             Next
+            newbitmap.Dispose()
             Return DrawBitmap
         Catch ex As Exception
             ' On failure the same bitmap comes back, possibly partly recoloured.
@@ -290,11 +296,15 @@ Public Class SYVERELPaintrack
                 graphicCanvas.DrawImage(Background, 0, 0, newbitmap.Size.Width, newbitmap.Size.Height)
                 '//place the picture
                 graphicCanvas.DrawImage(TrackImage, New0Point, Point1.Y)
+                graphicCanvas.Dispose()
 
                 ' Grows by ImageResize each step. Example: 32x32 with 4 gives 36x36, then 40x40.
-                rBitmap = New Bitmap(rBitmap.Width + ImageResize, rBitmap.Height + ImageResize)
+                Dim nextBitmap As New Bitmap(rBitmap.Width + ImageResize, rBitmap.Height + ImageResize)
+                rBitmap.Dispose()
+                rBitmap = nextBitmap
                 Dim rGraphics As Graphics = Graphics.FromImage(rBitmap)
                 rGraphics.DrawImage(TrackImage, 0, 0, rBitmap.Width, rBitmap.Height)
+                rGraphics.Dispose()
                 'Return the result
                 Images.Add(newbitmap)
             Next
@@ -317,10 +327,14 @@ Public Class SYVERELPaintrack
                 graphicCanvas.DrawImage(Background, 0, 0, newbitmap.Size.Width, newbitmap.Size.Height)
                 ' X stays fixed at Point1.X; only Y moves.
                 graphicCanvas.DrawImage(TrackImage, Point1.X, New0Point)
+                graphicCanvas.Dispose()
 
-                rBitmap = New Bitmap(rBitmap.Width + ImageResize, rBitmap.Height + ImageResize)
+                Dim nextBitmap As New Bitmap(rBitmap.Width + ImageResize, rBitmap.Height + ImageResize)
+                rBitmap.Dispose()
+                rBitmap = nextBitmap
                 Dim rGraphics As Graphics = Graphics.FromImage(rBitmap)
                 rGraphics.DrawImage(TrackImage, 0, 0, rBitmap.Width, rBitmap.Height)
+                rGraphics.Dispose()
 
                 'Return the result
                 Images.Add(newbitmap)
