@@ -28,6 +28,14 @@ Public Class EVLEDEX2012RSSViewer
             Dim LastHost As String = Nothing
             Dim IsRssCantUpdate As Boolean
             mUpdatedRSS = False
+            For i As Integer = ContainerPanel.Controls.Count - 1 To 0 Step -1
+                Dim oldTile As BBCRSS2012Tile = TryCast(ContainerPanel.Controls(i), BBCRSS2012Tile)
+                If oldTile IsNot Nothing Then
+                    Dim oldIcon As Image = oldTile.picFavicon.Image
+                    oldTile.Dispose()
+                    If oldIcon IsNot Nothing Then oldIcon.Dispose()
+                End If
+            Next
             ContainerPanel.Controls.Clear()
 
             ' With no channels the panel is only emptied and UpdatedRSS stays False.
@@ -72,7 +80,11 @@ Public Class EVLEDEX2012RSSViewer
                                 request = Net.WebRequest.Create(myURI)
                                 Dim response As Net.HttpWebResponse
                                 response = request.GetResponse()
-                                TileIcon = Drawing.Image.FromStream(response.GetResponseStream)
+                                Using response
+                                    Using iconImage As Image = Drawing.Image.FromStream(response.GetResponseStream)
+                                        TileIcon = New Bitmap(iconImage)
+                                    End Using
+                                End Using
                                 newTile.picFavicon.Image = TileIcon
 
                             Else
@@ -111,6 +123,7 @@ Public Class EVLEDEX2012RSSViewer
         Catch ex As Exception
             ' Any failure, including an icon download, keeps the tiles already added and shows the
             ' retry button.
+            If cmdRSSCannotUpdate.Parent Is Nothing Then ContainerPanel.Controls.Add(cmdRSSCannotUpdate)
             cmdRSSCannotUpdate.Visible = True
         End Try
 
