@@ -72,7 +72,12 @@ Public Class EVLEDEXAddressBox
             Dim settingTopColour As Boolean = False
 
             'Clear the controls
+            Dim oldSections(Me.ContainerPanel.Controls.Count - 1) As Control
+            Me.ContainerPanel.Controls.CopyTo(oldSections, 0)
             Me.ContainerPanel.Controls.Clear()
+            For Each oldSection As Control In oldSections
+                oldSection.Dispose()
+            Next
 
             'Loop through each group
             For Each text As String In AddressLocation.Split("\")
@@ -144,6 +149,8 @@ Public Class EVLEDEXAddressBox
         Dim NewSizeOfString As New Bitmap(Me.Size.Width, Me.Size.Height)
         Dim g As Graphics = Graphics.FromImage(NewSizeOfString)
         Dim sizeOfString = g.MeasureString("test", Me.Font).ToSize
+        g.Dispose()
+        NewSizeOfString.Dispose()
         Me.Size = New Size(Me.Width, sizeOfString.Height)
         RefreshAddress()
     End Sub
@@ -153,6 +160,8 @@ Public Class EVLEDEXAddressBox
         Dim NewSizeOfString As New Bitmap(Me.Size.Width, Me.Size.Height)
         Dim g As Graphics = Graphics.FromImage(NewSizeOfString)
         Dim sizeOfString = g.MeasureString("test", Me.Font).ToSize
+        g.Dispose()
+        NewSizeOfString.Dispose()
         Me.Size = New Size(Me.Width, Me.Size.Height)
     End Sub
 
@@ -166,10 +175,16 @@ Public Class EVLEDEXAddressBox
     End Sub
 
     Private Sub cmdPicChooseFolder_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPicChooseFolder.MouseEnter
-        cmdPicChooseFolder.BackgroundImage = My.Resources.Resources.GlowEffectOrange.ToBitmap.GetThumbnailImage(cmdPicChooseFolder.Width, cmdPicChooseFolder.Height, New Image.GetThumbnailImageAbort(AddressOf SYVERELImageFunctions.ThumbnailCallback), IntPtr.Zero)
+        Dim oldImage As Image = cmdPicChooseFolder.BackgroundImage
+        Using glowIcon As Icon = My.Resources.Resources.GlowEffectOrange, glow As Bitmap = glowIcon.ToBitmap
+            cmdPicChooseFolder.BackgroundImage = glow.GetThumbnailImage(cmdPicChooseFolder.Width, cmdPicChooseFolder.Height, New Image.GetThumbnailImageAbort(AddressOf SYVERELImageFunctions.ThumbnailCallback), IntPtr.Zero)
+        End Using
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub cmdPicChooseFolder_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPicChooseFolder.MouseLeave
+        Dim oldImage As Image = cmdPicChooseFolder.BackgroundImage
         cmdPicChooseFolder.BackgroundImage = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 End Class
