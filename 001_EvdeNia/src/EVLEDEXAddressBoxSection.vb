@@ -35,9 +35,11 @@ Class EVLEDEXAddressBoxSection
     ''' </summary>
     Public Sub RefreshInformation()
         Try
-            Dim NewSizeOfString As New Bitmap(Me.Size.Width, Me.Size.Height)
-            Dim g As Graphics = Graphics.FromImage(NewSizeOfString)
-            sizeOfString = g.MeasureString(MyText, MyFont).ToSize
+            Using NewSizeOfString As New Bitmap(Me.Size.Width, Me.Size.Height)
+                Using g As Graphics = Graphics.FromImage(NewSizeOfString)
+                    sizeOfString = g.MeasureString(MyText, MyFont).ToSize
+                End Using
+            End Using
             Me.Size = New Size(sizeOfString.Width + 8, LinkedAddressBox.Height - 2)
             Label1.Font = MyFont
             Label1.Text = MyText
@@ -60,12 +62,18 @@ Class EVLEDEXAddressBoxSection
     End Sub
 
     Private Sub EVLEDEXAddressBoxSection_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Label1.MouseEnter
-        Label1.Image = My.Resources.Resources.GlowEffectOrange.ToBitmap.GetThumbnailImage(Label1.Width, Label1.Height, New Image.GetThumbnailImageAbort(AddressOf SYVERELImageFunctions.ThumbnailCallback), IntPtr.Zero)
+        Dim previousImage As Image = Label1.Image
+        Using glowBitmap As Bitmap = My.Resources.Resources.GlowEffectOrange.ToBitmap
+            Label1.Image = glowBitmap.GetThumbnailImage(Label1.Width, Label1.Height, New Image.GetThumbnailImageAbort(AddressOf SYVERELImageFunctions.ThumbnailCallback), IntPtr.Zero)
+        End Using
+        If previousImage IsNot Nothing Then previousImage.Dispose()
         Me.BorderStyle = BorderStyle.FixedSingle
     End Sub
 
     Private Sub EVLEDEXAddressBoxSection_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Label1.MouseLeave
+        Dim previousImage As Image = Label1.Image
         Label1.Image = Nothing
+        If previousImage IsNot Nothing Then previousImage.Dispose()
         Me.BorderStyle = BorderStyle.None
     End Sub
 End Class
