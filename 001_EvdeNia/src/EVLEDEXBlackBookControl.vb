@@ -70,8 +70,7 @@ Public Class EVLEDEXBlackBookControl
     End Sub
 
     Public Sub Save()
-        ' An empty list never calls SavePasswordFile.
-        If EvledexLargeButtonListView1.mItems.Count > 0 Then
+        ' An empty list is saved too, so entries that were all deleted stay deleted.
             Dim Passwords As New List(Of SYVERELStructures.BBSBlackBookItem)
             For Each item In EvledexLargeButtonListView1.mItems
                 Dim itemToAdd As New SYVERELStructures.BBSBlackBookItem
@@ -83,7 +82,6 @@ Public Class EVLEDEXBlackBookControl
             Next
             Dim extension As New BBEBlackBookExtension
             extension.SavePasswordFile(Passwords)
-        End If
     End Sub
 
     Private Sub EvledexLargeButtonListView1_TopButtonClicked() Handles EvledexLargeButtonListView1.TopButtonClicked
@@ -109,6 +107,7 @@ Public Class EVLEDEXBlackBookControl
         Else
             chosenImage = New Bitmap(1, 1)
         End If
+        OPF.Dispose()
 
         Dim lvi As New SYVERELStructures.BBSLargeListViewItem
         lvi.Name = AccountName

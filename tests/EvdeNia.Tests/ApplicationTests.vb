@@ -52,6 +52,22 @@ Public Class ApplicationTests
                                                Raise(entry.lblItemName, "OnDoubleClick", EventArgs.Empty)
                                            End Sub)
         Assert.Equal("pa55word", SYVERELDisplays.BBBlackBookPasswordSelector())
+
+        ' Deleting the last entry is saved too, so it does not come back.
+        WhenShown(Of PRILANEXBlackBookMain)(Sub(main)
+                                               Dim entry As EVLEDEXLargeButtonListViewItem = AllControls(main).OfType(Of EVLEDEXLargeButtonListViewItem).First(Function(i) i.lblItemName.Text = "Mail")
+                                               Raise(entry.lblItemName, "OnClick", EventArgs.Empty)
+                                               entry.cmdDelete.PerformClick()
+                                               main.Close()
+                                           End Sub)
+        SYVERELDisplays.BBBlackBookPasswordSelector()
+        Dim names As String() = Nothing
+        WhenShown(Of PRILANEXBlackBookMain)(Sub(main)
+                                               names = AllControls(main).OfType(Of EVLEDEXLargeButtonListViewItem).Select(Function(i) i.lblItemName.Text).ToArray
+                                               main.Close()
+                                           End Sub)
+        SYVERELDisplays.BBBlackBookPasswordSelector()
+        Assert.Empty(names)
     End Sub
 
     <Fact>
