@@ -25,7 +25,7 @@ Public Class EVLEDEXBottomBar
     ''' </summary>
     Public Property ShowProgramsOnStartMenu() As Boolean
         Get
-            Return Me.ProgramsToolStripMenuItem.Visible
+            Return Me.ProgramsToolStripMenuItem.Available
         End Get
         Set(ByVal Value As Boolean)
             Me.ProgramsToolStripMenuItem.Visible = Value
