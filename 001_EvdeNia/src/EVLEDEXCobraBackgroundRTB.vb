@@ -302,7 +302,7 @@ Partial Public Class EVLEDEXCobraBackgroundRTB
         ''' 1081 = WM_USER (1024) + 57.
         ''' </summary>
         Friend Const EM_FORMATRANGE As Integer = 1081
-        Friend Const EM_SETEVENTMASK As Int32 = &H431
+        Friend Const EM_SETEVENTMASK As Int32 = &H445
         ''' <summary>
         ''' 1095 = WM_USER (1024) + 71.
         ''' </summary>
