@@ -757,7 +757,7 @@ Public Class EVLEDEXCobraRichTextBox
 
     Public Function GetCurrentLineNumber() As Integer
         Dim shit As Integer
-        For lol As Integer = 0 To Lines.Count
+        For lol As Integer = 0 To Lines.Count - 1
             shit = shit + Lines(lol).Length
             If SelectionStart <= shit Then
                 Return lol
@@ -960,7 +960,7 @@ Public Class EVLEDEXCobraRichTextBox
         End Try
         If FString.StartsWith("http://") Or FValue = ":\" Or LCase(FString).StartsWith("www.") Then
             Try
-                If IgnoreLinkWarnings = True Then
+                If IgnoreLinkWarnings = True AndAlso Not FValue = ":\" Then
                     Process.Start(FString)
                 Else
                     If MsgBox("Warning: A link clicked takes you to a location with the address: " + vbCrLf + vbCrLf + FString + vbCrLf + vbCrLf + "Are you sure you want to proceed to this address?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -1163,7 +1163,7 @@ Public Class EVLEDEXCobraRichTextBox
     Public Sub CorrectCasing()
         Try
             Dim str() As String = Split(SelectedText, ". ")
-            Dim lol As Integer = 0
+            Dim lol As Integer = SelectionStart
 
             For l As Integer = 0 To str.Length - 1
                 Try
@@ -1847,6 +1847,7 @@ Public Class EVLEDEXCobraRichTextBox
             End If
         ElseIf LCase(Filepath) = "paste" Then
             Paste()
+            Return ""
         End If
         NewFile()
 
@@ -2196,14 +2197,18 @@ Public Class EVLEDEXCobraRichTextBox
             End Try
         ElseIf LCase(subValue) = ".wee" Then
             Dim file As New ObneTor.BBEWEESerials
+            Dim weeHeader As String = If(LinkedHeader Is Nothing, Nothing, LinkedHeader.Rtf)
+            Dim weeFooter As String = If(LinkedFooter Is Nothing, Nothing, LinkedFooter.Rtf)
             If file.CheckWEEFileForPassword(Filepath) Then
                 Dim dPasswordBox As New PRILANEXPasswordedDocumentFile
                 If dPasswordBox.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    file.OpenWEEFile(Filepath, LinkedHeader.Rtf, LinkedFooter.Rtf, Me.Rtf, dPasswordBox.PasswordInput.Text)
+                    file.OpenWEEFile(Filepath, weeHeader, weeFooter, Me.Rtf, dPasswordBox.PasswordInput.Text)
                 End If
             Else
-                file.OpenWEEFile(Filepath, LinkedHeader.Rtf, LinkedFooter.Rtf, Me.Rtf, "")
+                file.OpenWEEFile(Filepath, weeHeader, weeFooter, Me.Rtf, "")
             End If
+            If LinkedHeader IsNot Nothing Then LinkedHeader.Rtf = weeHeader
+            If LinkedFooter IsNot Nothing Then LinkedFooter.Rtf = weeFooter
         ElseIf LCase(subValue) = ".wwf" Then
             LoadFile(Filepath, RichTextBoxStreamType.RichText)
         ElseIf LCase(subValue) = ".wpdf" Then
@@ -2295,8 +2300,8 @@ Public Class EVLEDEXCobraRichTextBox
             Catch ex As Exception
 
             End Try
-            Clipboard.SetImage(bmp)
             Dim image_to_paste As Bitmap = New Bitmap(bmp, New Size(ParseWidth, ParseHeight))
+            Clipboard.SetImage(image_to_paste)
             Dim ole_format As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
             If Me.CanPaste(ole_format) Then
                 Me.Paste(ole_format)
@@ -2387,12 +2392,12 @@ Public Class EVLEDEXCobraRichTextBox
         If SelectedText = Nothing Then
             Telling = Text
             SYVERELSpeech.ReadString(Telling, Val(SpeedSelector.SelectedItem), 100)
-            Text = Telling
+            If Not Telling = Text Then Text = Telling
             PauseBtn.Text = "Pause"
         Else
             Telling = SelectedText
             SYVERELSpeech.ReadString(Telling, Val(SpeedSelector.SelectedItem), 100)
-            SelectedText = Telling
+            If Not Telling = SelectedText Then SelectedText = Telling
             PauseBtn.Text = "Pause"
         End If
     End Sub
@@ -2550,7 +2555,7 @@ Public Class EVLEDEXCobraRichTextBox
         End If
 
         Dim pInfo As New SYVERELFileInformation
-        Dim subValue As String = pInfo.ReturnFileExtensionOnly(FilenameIn)
+        Dim subValue As String = LCase(pInfo.ReturnFileExtensionOnly(FilenameIn))
         If subValue = ".wtxt" Then
             SaveFile(FilenameIn, RichTextBoxStreamType.PlainText)
         ElseIf subValue = ".whtml" Then
@@ -2593,7 +2598,7 @@ Public Class EVLEDEXCobraRichTextBox
             Dim passwordSettings As New ObneTor.BBEWUXSerials.StickyEncryptSettings
             passwordSettings.StickyEncryptEnabled = UsesStickyEncrypt
 
-            file.SaveWUXFile(FilenameIn, PasswordType1, 0, ehString, oHFString, Rtf, ZoomFactor, bmString, dString, sString, eaString, swString, BackColor, ShowPageNumbers, BQ1, BQ2, BQ3, BQ4, BQ5, BQ6, BQ7, TypeFormatString, PageStampType, PageStampImage, PageStampText, passwordSettings, IsReadOnly, IsSoundBook, DocumentBookmarks, Me.RalvaTro, DocumentMacros, New Printing.PageSettings, savepic)
+            file.SaveWUXFile(FilenameIn, PasswordType1, 0, ehString, oHFString, Rtf, ZoomFactor, bmString, dString, sString, eaString, swString, BackColor, ShowPageNumbers, BQ1, BQ2, BQ3, BQ4, BQ5, BQ6, BQ7, TypeFormatString, PageStampType, PageStampImage, PageStampText, passwordSettings, IsReadOnly, IsSoundBook, DocumentBookmarks, Me.RalvaTro, DocumentMacros, PageSettingsForDocument, savepic)
         ElseIf subValue = ".brp" Then
             SaveFile(FilenameIn, RichTextBoxStreamType.RichText)
         ElseIf subValue = ".brs" Then
@@ -2706,6 +2711,8 @@ Public Class EVLEDEXCobraRichTextBox
 
                         End Try
                     Next
+                Else
+                    l1 = l1 + 1
                 End If
             Next
             LoadProgBar.Close()
@@ -2715,7 +2722,8 @@ Public Class EVLEDEXCobraRichTextBox
             Me.ScrollToCaret()
             LinkedBookmarkViewer.ExpandAll()
         Catch ex As Exception
-
+            Enabled = True
+            If LinkedBookmarkViewer IsNot Nothing Then LinkedBookmarkViewer.Enabled = True
         End Try
     End Sub
 
@@ -2730,6 +2738,7 @@ Public Class EVLEDEXCobraRichTextBox
             NewFontSize = SelectionFont.Size * 2
         ElseIf SelectionCharOffset = 10 Then
             SelectionCharOffset = -10
+            NewFontSize = SelectionFont.Size
         Else
             SelectionCharOffset = -10
             NewFontSize = SelectionFont.Size / 2
@@ -2752,6 +2761,7 @@ Public Class EVLEDEXCobraRichTextBox
             NewFontSize = SelectionFont.Size * 2
         ElseIf SelectionCharOffset = -10 Then
             SelectionCharOffset = 10
+            NewFontSize = SelectionFont.Size
         Else
             SelectionCharOffset = 10
             NewFontSize = SelectionFont.Size / 2
