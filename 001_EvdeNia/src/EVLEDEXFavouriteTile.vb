@@ -31,7 +31,7 @@ Friend Class EVLEDEXFavouriteTile
         ' colours the tile had at that moment.
         If bImage Is Nothing Then
             bImage = New Bitmap(Me.Width, Me.Height)
-            Dim g As Graphics = Graphics.FromImage(bImage)
+            Using g As Graphics = Graphics.FromImage(bImage)
             Dim r As New Rectangle(0, 0, Me.Width - 1, Me.Height - 1)
             Dim stColor, ndColor As Color
             If LinkedFavouritePanel.GradientMode = Drawing2D.LinearGradientMode.Horizontal Then
@@ -46,12 +46,13 @@ Friend Class EVLEDEXFavouriteTile
                 g.FillRectangle(gradBrush, r)
             End Using
             g.DrawRectangle(Pens.Silver, r)
+            End Using
         End If
-        For Each lb As Control In LinkedFavouritePanel.Controls
+        For Each lb As Control In LinkedFavouritePanel.ContainerPanel.Controls
             lb.BackgroundImage = Nothing
         Next
         Me.BackgroundImage = bImage
-        If LinkedFavouritePanel.EvledexSearchBox1.SearchBoxText.Focused Or LinkedFavouritePanel.EvledexSearchBox1.Focus Then
+        If LinkedFavouritePanel.EvledexSearchBox1.SearchBoxText.Focused OrElse LinkedFavouritePanel.EvledexSearchBox1.Focused Then
             Exit Sub
         Else
             LinkedFavouritePanel.ContainerPanel.Focus()
