@@ -52,11 +52,15 @@ Public Class EVLEDEXGlowPicture
     Private Sub MainPicture_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainPicture.MouseEnter
         ' The glow is drawn over the background and stretched to fit by the StretchImage size
         ' mode. MouseLeave removes it.
-        MainPicture.Image = My.Resources.GlowEffectOrange.ToBitmap
+        Using glowIcon As Icon = My.Resources.GlowEffectOrange
+            MainPicture.Image = glowIcon.ToBitmap
+        End Using
     End Sub
 
     Private Sub MainPicture_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainPicture.MouseLeave
+        Dim oldGlow As Image = MainPicture.Image
         MainPicture.Image = Nothing
+        If oldGlow IsNot Nothing Then oldGlow.Dispose()
     End Sub
 
     Private Sub MainPicture_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainPicture.Click
