@@ -121,13 +121,14 @@ Public Class EVLEDEXHorizontalRuler
                         Dim size As Size = gr.MeasureString(Format(counter, "0"), pixelFont).ToSize
                         'draw a font
                         gr.DrawString(Format(counter, "0"), pixelFont, Brushes.Black, counter - size.Width / 2, 10)
+                        pixelFont.Dispose()
                     End If
                     'increase the Counter
                     counter += 100
                     RulerPosPlus = 100
                 Loop
             ' 944.88 pixels is 25 centimetres at 37.795 pixels each, a quarter metre. The label is
-            ' pCount / 4, rounded to a whole number by the "0" format.
+            ' pCount / 4, shown with up to two decimals by the "0.##" format.
             Case SizeMode.Metres
                     'A loop to create a "Metre" ruler
                     'we draw 10 pixels at each border
@@ -147,9 +148,10 @@ Public Class EVLEDEXHorizontalRuler
                             'defined the font, it's size and style
                             Dim pixelFont As New Font("Arial", 8, FontStyle.Regular)
                             'get the strin's size to measure its position
-                            Dim size As Size = gr.MeasureString(Format(pCount / 4, "0"), pixelFont).ToSize
+                            Dim size As Size = gr.MeasureString(Format(pCount / 4, "0.##"), pixelFont).ToSize
                             'draw a font
-                            gr.DrawString(Format(pCount / 4, "0"), pixelFont, Brushes.Black, counter - size.Width / 2, 10)
+                            gr.DrawString(Format(pCount / 4, "0.##"), pixelFont, Brushes.Black, counter - size.Width / 2, 10)
+                            pixelFont.Dispose()
                         End If
                         'increase the Counter
                         counter += 944.881889775 'to allow for 1/4 M to be displayed (to allow for resoluitons up to 3600
@@ -175,6 +177,7 @@ Public Class EVLEDEXHorizontalRuler
                             Dim size As Size = gr.MeasureString(Format(pCount, "0"), pixelFont).ToSize
                             'draw a font
                             gr.DrawString(Format(pCount, "0"), pixelFont, Brushes.Black, counter - size.Width / 2, 10)
+                            pixelFont.Dispose()
                         End If
 
                         'increase the Counter
@@ -205,6 +208,7 @@ Public Class EVLEDEXHorizontalRuler
                         Dim size As Size = gr.MeasureString(Format(pCount, "0"), pixelFont).ToSize
                         'draw a font
                         gr.DrawString(Format(pCount, "0"), pixelFont, Brushes.Black, counter - size.Width / 2, 10)
+                        pixelFont.Dispose()
 
 
                     End If
@@ -217,15 +221,22 @@ Public Class EVLEDEXHorizontalRuler
                 Loop
         End Select
         ' The flip runs after drawing, so the labels are mirrored too and the scale is reversed
-        ' across the full bitmap width.
+        ' across the control's width.
         If FlipImageWhenDone Then
             'As screen rotation does not work the way it should do then we simply flip the image
             bmp.RotateFlip(RotateFlipType.RotateNoneFlipX)
+            Using src As Bitmap = CType(bmp.Clone(), Bitmap)
+                gr.Clear(Color.Transparent)
+                gr.DrawImageUnscaled(src, Math.Min(Me.Width - bmp.Width, 0), 0)
+            End Using
         End If
 
 
         gr.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.HighQuality
+        gr.Dispose()
+        Dim oldImage As Image = rulerH.BackgroundImage
         rulerH.BackgroundImage = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
