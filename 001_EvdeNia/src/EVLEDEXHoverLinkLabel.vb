@@ -7,6 +7,7 @@ Public Class EVLEDEXHoverLinkLabel
 
     Public Property HoverColor As Color = System.Drawing.Color.LightBlue
     Public Property NormalForeColor As Color = System.Drawing.Color.Black
+    Private _savedLinkColor As Color = System.Drawing.Color.Empty
 
     Private Sub InitializeComponent()
         Me.SuspendLayout()
@@ -23,11 +24,17 @@ Public Class EVLEDEXHoverLinkLabel
     ''' </summary>
     Private Sub MeHover() Handles Me.MouseHover
         Me.ForeColor = HoverColor
+        If _savedLinkColor.IsEmpty Then _savedLinkColor = Me.LinkColor
+        Me.LinkColor = HoverColor
 
     End Sub
 
     Private Sub MeLeave() Handles Me.MouseLeave
         Me.ForeColor = NormalForeColor
+        If Not _savedLinkColor.IsEmpty Then
+            Me.LinkColor = _savedLinkColor
+            _savedLinkColor = System.Drawing.Color.Empty
+        End If
     End Sub
 
 End Class
