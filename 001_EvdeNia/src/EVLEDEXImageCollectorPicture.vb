@@ -23,7 +23,7 @@ Friend Class EVLEDEXImageCollectorPicture
             Return ImageFileLoc
         End Get
         Set(ByVal value As String)
-            ' The extension checks are case-sensitive, so ".BIF" goes to Image.FromFile. Any
+            ' The extension checks ignore case, so ".BIF" is read as a .bif file. Any
             ' failure is swallowed, leaving Sizes and the old image unchanged.
             Try
                 ' Stretching fits the square thumbnail to whatever size the tile is given.
@@ -31,31 +31,33 @@ Friend Class EVLEDEXImageCollectorPicture
                 ' The name is stored before loading, so it is kept even when loading fails.
                 ImageFileLoc = value
 
-                If ImageName.EndsWith(".bif") = True Then
+                If ImageName.EndsWith(".bif", StringComparison.OrdinalIgnoreCase) = True Then
                     Dim objBIF As New ObneTor.BBEBIFSerials
                     ' Sizes is the full-resolution size, read before the thumbnail shrinks the
                     ' image.
                     Sizes = objBIF.LoadBIF(ImageName, Nothing, Nothing, Nothing, ReadOnlyImage).Size
                     ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(objBIF.LoadBIF(ImageName, Nothing, Nothing, Nothing, ReadOnlyImage).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
-                ElseIf ImageName.EndsWith(".bba") = True Then
+                ElseIf ImageName.EndsWith(".bba", StringComparison.OrdinalIgnoreCase) = True Then
                     Dim objBBA As New ObneTor.BBEBBASerials
                     Sizes = objBBA.OpenBBAFile(ImageName).Size
                     ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(objBBA.OpenBBAFile(ImageName).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
-                ElseIf ImageName.EndsWith(".wux") Then
+                ElseIf ImageName.EndsWith(".wux", StringComparison.OrdinalIgnoreCase) Then
                     Dim objCWUX As New ObneTor.BBEWUXSerials
                     Sizes = objCWUX.GetDocumentPreview(ImageName).Size
                     ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(objCWUX.GetDocumentPreview(ImageName).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
-                ElseIf ImageName.EndsWith(".wbx") Then
+                ElseIf ImageName.EndsWith(".wbx", StringComparison.OrdinalIgnoreCase) Then
                     Dim objCWBX As New ObneTor.BBEWBXSerials
                     Sizes = objCWBX.GetDocumentPreview(ImageName).Size
                     ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(objCWBX.GetDocumentPreview(ImageName).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
 
                 Else
 
-                    Sizes = Image.FromFile(ImageFileLoc).Size
-                    ' The thumbnail is always a ResizedSize square, using the value held at the
-                    ' moment ImageName is assigned.
-                    ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(Image.FromFile(ImageFileLoc).GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
+                    Using fullImage As Image = Image.FromFile(ImageFileLoc)
+                        Sizes = fullImage.Size
+                        ' The thumbnail is always a ResizedSize square, using the value held at the
+                        ' moment ImageName is assigned.
+                        ImageDis.Image = SYVERELImageFunctions.CirculateWithoutFrame(fullImage.GetThumbnailImage(ResizedSize, ResizedSize, AddressOf SYVERELImageFunctions.ThumbnailCallback, IntPtr.Zero), New SolidBrush(Color.White))
+                    End Using
                 End If
             Catch ex As Exception
 
@@ -94,7 +96,7 @@ Friend Class EVLEDEXImageCollectorPicture
         OwnerCtrl.LastFile = ImageFileLoc
     End Sub
 
-    Private Sub EVLEDEXImageCollectorPicture_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseLeave, ImageDis.MouseLeave
+    Private Sub EVLEDEXImageCollectorPicture_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseLeave, ImageDis.MouseLeave, TopLabel.MouseLeave, MiddleLabel.MouseLeave, BottomLabel.MouseLeave
         TopLabel.Visible = False
         MiddleLabel.Visible = False
         BottomLabel.Visible = False
