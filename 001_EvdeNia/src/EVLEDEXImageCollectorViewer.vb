@@ -125,9 +125,9 @@ Public Class EVLEDEXImageCollectorViewer
         ob = My.Computer.FileSystem.GetFiles(LocationString, FileIO.SearchOption.SearchAllSubDirectories, Extension)
 
 
-        ' Both ends are inclusive, so 0 to 150 covers up to 151 files. VB evaluates the end value
-        ' only once, so growing oPos below does not lengthen this loop.
-        For I As Integer = StartPos To oPos                                                                                  'For Loop To Get All Images
+        ' Both ends are inclusive, so the end value is one less than StartPos + MaximumImageCount.
+        ' VB evaluates the end value once per call, using the current StartPos and count.
+        For I As Integer = StartPos To StartPos + MaximumImageCount - 1                                                      'For Loop To Get All Images
             ' An empty or short file list ends the loop early.
             If I >= ob.Count Then Exit For
 
@@ -138,11 +138,11 @@ Public Class EVLEDEXImageCollectorViewer
                 .Width = 100
                 .Height = 100
             End With
-            ' The tile builds its thumbnail here, while its own ResizedSize still holds 200.
+            DistPic.ResizedSize = ResizedSize
+            ' The tile builds its thumbnail here, using the ResizedSize passed on above.
             DistPic.ImageName = iFile
             DistPic.Size = Temp
             DistPic.Cursor = Cursors.Hand
-            DistPic.ResizedSize = ResizedSize
             DistPic.ContextMenuStrip = ContextStrip
             DistPic.OwnerCtrl = Me
 
@@ -179,7 +179,7 @@ Public Class EVLEDEXImageCollectorViewer
 
             FlowLayoutPanel1.Controls.Add(DistPic)
 
-            ' The grown value only takes effect on the next call.
+            ' The grown value is not used as the loop bound.
             oPos = oPos + MaximumImageCount
 
         Next
