@@ -9,7 +9,7 @@ Friend Class EVLEDEXListQuizItem
         End Set
     End Property
 
-    Private Sub EVLEDEXListQuizItem_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter
+    Private Sub EVLEDEXListQuizItem_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter, ListItemName.MouseEnter
         ' LinkedContainer must be set first; focusing the list area lets the mouse wheel scroll
         ' it.
         LinkedContainer.ListContainer.Focus()
