@@ -96,6 +96,7 @@ Public Class EVLEDEXMetroUITopBar
                 Me.LinkedForm.WindowState = FormWindowState.Maximized
                 cmdMaximize.BackgroundImage = cForm.cmdRestoreDown.Image
             End If
+            cForm.Dispose()
         End If
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
@@ -109,6 +110,9 @@ Public Class EVLEDEXMetroUITopBar
         ' Dragging a maximized window first returns it to normal size.
         If LinkedForm.WindowState = FormWindowState.Maximized Then 'If the form is maximized, return it to normal state
             LinkedForm.WindowState = FormWindowState.Normal
+            Using cForm As New PRILANEXControlForm
+                cmdMaximize.BackgroundImage = cForm.cmdMaximize.Image
+            End Using
         End If
         Dim tmpPoint As Point
         Dim newPT As New Point
@@ -142,6 +146,8 @@ Public Class EVLEDEXMetroUITopBar
         Else
             cmdMaximize.Visible = LinkedForm.MaximizeBox
             cmdMinimize.Visible = LinkedForm.MinimizeBox
+            Me.ControlBoxes.Visible = True
+            cmdClose.Visible = True
         End If
     End Sub
     Private Sub EVLEDEXMetroUITopBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load 'Make sure all our parameters are right
