@@ -144,6 +144,11 @@ Public Class EVLEDEXMyContactsEditor
             txtFax.Enabled = False
             txtWeb1.Enabled = False
             txtWeb2.Enabled = False
+            cmdAddEmail.Enabled = False
+            cmdDeletePhone.Enabled = False
+            cmdDeleteEmail.Enabled = False
+            btnChangePic.Enabled = False
+            btnSave.Enabled = False
         Else
             txtForename.Enabled = True
             txtSurname.Enabled = True
@@ -384,6 +389,7 @@ Public Class EVLEDEXMyContactsEditor
         contactSelector.cmdUseThisContact.Visible = False
         contactSelector.bxSelectContact.Visible = False
         contactSelector.ShowDialog()
+        contactSelector.Dispose()
     End Sub
 
     ''' <summary>
@@ -395,6 +401,8 @@ Public Class EVLEDEXMyContactsEditor
     Private Sub cmdAddPhone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddPhone.Click
         'Sets up a new phone number to add
         Dim newphonenumber As String = EvdeNia.SYVERELDisplays.BBTextInputBox("Please insert a phone number for the contact", Me.ForeColor, Me.BackColor, "Input Box", False, False, False, FormStartPosition.CenterScreen, "")
+
+        If String.IsNullOrEmpty(newphonenumber) Then Exit Sub
 
         'Adds the new phone number to the list and selects the first item
         PhoneComboBox.Items.Add(newphonenumber)
@@ -452,6 +460,8 @@ Public Class EVLEDEXMyContactsEditor
     Private Sub cmdAddEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddEmail.Click
         'Sets up a new email address to add
         Dim newEmail As String = EvdeNia.SYVERELDisplays.BBTextInputBox("Please insert an email address for the contact", Me.ForeColor, Me.BackColor, "Input Box", False, False, False, FormStartPosition.CenterScreen, "")
+
+        If String.IsNullOrEmpty(newEmail) Then Exit Sub
 
         'Adds the new email address to the list and selects the first item
         EmailCombo.Items.Add(newEmail)
