@@ -167,11 +167,11 @@ cmdFullStopGreaterThan.MouseUp
     End Sub
 
     ''' <summary>
-    ''' Space, Backspace and Enter share one release handler, so any of them stops a repeat that
-    ''' another started.
+    ''' Space, Backspace, Enter and the arrow keys share one release handler, so any of them
+    ''' stops a repeat that another started.
     ''' </summary>
     Private Sub cmd_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdEnter.MouseUp, _
-             cmdBackSpace.MouseUp, cmdSpace.MouseUp
+             cmdBackSpace.MouseUp, cmdSpace.MouseUp, cmdLeft.MouseUp, cmdUp.MouseUp, cmdDown.MouseUp, cmdRight.MouseUp
         DisableTimers()
     End Sub
 
