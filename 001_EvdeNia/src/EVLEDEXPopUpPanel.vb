@@ -37,14 +37,18 @@ Public Class EVLEDEXPopUpPanel
         ' The bitmap takes the control's size at the time of the call; a zero width or height
         ' makes the Bitmap constructor throw.
         Dim bmp As New Bitmap(Me.Width, Me.Height)
-        Dim gr As Graphics = Graphics.FromImage(bmp)
+        Using gr As Graphics = Graphics.FromImage(bmp)
         Dim br As LinearGradientBrush
 
         ' Vertical mode shades Colour1 at the top to Colour2 at the bottom; the equal defaults
         ' give a flat fill.
         br = New LinearGradientBrush(rect, Colour1, Colour2, LinearGradientMode.Vertical)
         gr.FillRectangle(br, rect)
+        br.Dispose()
+        End Using
+        Dim oldImage As Image = Me.PanelPopUp.BackgroundImage
         Me.PanelPopUp.BackgroundImage = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
