@@ -27,9 +27,9 @@ Public Class EVLEDEXSaveableTreeList
 
                     Dim MyNode As New TreeNode
                     MyNode.Name = sName
-                    Dim msg As Integer = strLine.Length - 2
+                    Dim msg As Integer = sName.Length - 2
 
-                    Do Until strLine(msg) = "("
+                    Do Until sName(msg) = "("
                         msg -= 1
                     Loop
                     MyNode.Text = sName.Substring(0, msg - 1)
