@@ -63,12 +63,12 @@ Public Class EVLEDEXScrollingLabel
             RaiseEvent ScrolledToEnd()
             Dim MyLoc As New Point
             MyLoc.X = Me.Size.Width + 10
-            MyLoc.Y = scrlLabel.Height
+            MyLoc.Y = scrlLabel.Location.Y
             scrlLabel.Location = MyLoc
         Else
             Dim MyLoc As New Point
             MyLoc.X = scrlLabel.Location.X - 1
-            MyLoc.Y = scrlLabel.Height
+            MyLoc.Y = scrlLabel.Location.Y
             scrlLabel.Location = MyLoc
         End If
         ' Text and font are applied on every tick, so a new LabelText shows on the next tick.
