@@ -244,7 +244,7 @@ Public Class EVLEDEXSleekLargeButton
 		' RetainImage is only restored here, never captured, so if it was never set the linked
 		' picture is cleared.
 		LinkedPictureControl.Image = RetainImage
-		LinkedPictureControl.SizeMode = SizeInMode
+		LinkedPictureControl.SizeMode = SizeOutMode
 	End Sub
 
 	'When mouse leaves, it enacts how the button originally was, acts as if left the button before
@@ -254,7 +254,7 @@ Public Class EVLEDEXSleekLargeButton
 			Exit Sub
 		End If
 		LinkedPictureControl.Image = RetainImage
-		LinkedPictureControl.SizeMode = SizeInMode
+		LinkedPictureControl.SizeMode = SizeOutMode
 	End Sub
 
 	'When mouse leaves, it enacts how the button originally was, acts as if left the button before
@@ -264,7 +264,7 @@ Public Class EVLEDEXSleekLargeButton
 			Exit Sub
 		End If
 		LinkedPictureControl.Image = RetainImage
-		LinkedPictureControl.SizeMode = SizeInMode
+		LinkedPictureControl.SizeMode = SizeOutMode
 	End Sub
 
 	'When mouse leaves, it enacts how the button originally was, acts as if left the button before
@@ -274,7 +274,7 @@ Public Class EVLEDEXSleekLargeButton
 			Exit Sub
 		End If
 		LinkedPictureControl.Image = RetainImage
-		LinkedPictureControl.SizeMode = SizeInMode
+		LinkedPictureControl.SizeMode = SizeOutMode
 	End Sub
 
 	'When mouse enters, it shows the glow and the button image on the linked picture
@@ -286,7 +286,7 @@ Public Class EVLEDEXSleekLargeButton
 		' The linked picture shows whatever image the button holds, Nothing included, until
 		' the pointer leaves.
 		LinkedPictureControl.Image = displayPicture.Image
-		LinkedPictureControl.SizeMode = SizeOutMode
+		LinkedPictureControl.SizeMode = SizeInMode
 	End Sub
 
 	'When mouse enters, it shows the glow and the button image on the linked picture
@@ -296,7 +296,7 @@ Public Class EVLEDEXSleekLargeButton
 			Exit Sub
 		End If
 		LinkedPictureControl.Image = displayPicture.Image
-		LinkedPictureControl.SizeMode = SizeOutMode
+		LinkedPictureControl.SizeMode = SizeInMode
 	End Sub
 
 	'When mouse enters, it shows the glow and the button image on the linked picture
@@ -306,7 +306,7 @@ Public Class EVLEDEXSleekLargeButton
 			Exit Sub
 		End If
 		LinkedPictureControl.Image = displayPicture.Image
-		LinkedPictureControl.SizeMode = SizeOutMode
+		LinkedPictureControl.SizeMode = SizeInMode
 	End Sub
 
 	'When mouse enters, it shows the glow and the button image on the linked picture
@@ -316,7 +316,7 @@ Public Class EVLEDEXSleekLargeButton
 			Exit Sub
 		End If
 		LinkedPictureControl.Image = displayPicture.Image
-		LinkedPictureControl.SizeMode = SizeOutMode
+		LinkedPictureControl.SizeMode = SizeInMode
 	End Sub
 
 	'Resizes the image appropriately
