@@ -50,6 +50,7 @@ Public Class EVLEDEXSpecialSetupList
     End Property
 
     Private f As Font, c As Color, t As String
+    Private styleTips As New List(Of ToolTip)
     Public Event FontStyleChanged(ByVal Font As Font, ByVal Colour As System.Drawing.Color, ByVal Name As String)
     Private Sub Changed() Handles Me.FontStyleChanged
         If Not Document Is Nothing Then
@@ -82,9 +83,12 @@ Public Class EVLEDEXSpecialSetupList
             ' Document must be a RichTextBox. If it is Nothing, the default entry is skipped by
             ' the Catch, and Section, Subtitle and Title are still added.
             Dim sf As Font = CType(Document, RichTextBox).Font
-            Dim g As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+            Dim bmp As New Bitmap(1, 1)
+            Dim g As Graphics = Graphics.FromImage(bmp)
             Dim str As String = Standard.Text
             Dim stringSize = g.MeasureString(str, sf)
+            g.Dispose()
+            bmp.Dispose()
             Dim size As System.Drawing.Size
             ' The measured height plus 5 is rounded to whole pixels. The 50 pixel minimum set
             ' below wins for any measurement under 45.
@@ -98,6 +102,7 @@ Public Class EVLEDEXSpecialSetupList
             Standard.ForeColor = Color.Black
             Dim tool As New ToolTip
             tool.SetToolTip(Standard, sf.FontFamily.Name & " " & sf.Size & " " & sf.Style.ToString)
+            styleTips.Add(tool)
             Me.ContainerPanel.Controls.Add(Standard)
         Catch ex As Exception
 
@@ -108,9 +113,12 @@ Public Class EVLEDEXSpecialSetupList
         s.Name = "Section"
         s.Text = s.Name
         Dim jf As New Font("Arial", 11, FontStyle.Bold)
-        Dim c As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+        Dim cb As New Bitmap(1, 1)
+        Dim c As Graphics = Graphics.FromImage(cb)
         Dim m As String = s.Text
         Dim si2 = c.MeasureString(m, jf)
+        c.Dispose()
+        cb.Dispose()
         Dim sz As System.Drawing.Size
         sz.Height = si2.Height + 5
         s.Font = jf
@@ -122,6 +130,7 @@ Public Class EVLEDEXSpecialSetupList
         s.ForeColor = Color.Black
         Dim tool2 As New ToolTip
         tool2.SetToolTip(s, jf.FontFamily.Name & " " & jf.Size & " " & jf.Style.ToString)
+        styleTips.Add(tool2)
         Me.ContainerPanel.Controls.Add(s)
         ' Entries are "name,size,style". VB's & writes the enum as its number, so this entry reads
         ' "Arial,11,1", while the tooltip's ToString shows "Arial 11 Bold".
@@ -133,9 +142,12 @@ Public Class EVLEDEXSpecialSetupList
         b.Name = "Subtitle"
         b.Text = b.Name
         Dim sjf As New Font("Arial", 12, FontStyle.Bold)
-        Dim sc As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+        Dim sb As New Bitmap(1, 1)
+        Dim sc As Graphics = Graphics.FromImage(sb)
         Dim sm As String = b.Text
         Dim ssi2 = sc.MeasureString(sm, sjf)
+        sc.Dispose()
+        sb.Dispose()
         Dim ssz As System.Drawing.Size
         ssz.Height = ssi2.Height + 5
         b.Font = sjf
@@ -147,6 +159,7 @@ Public Class EVLEDEXSpecialSetupList
         b.ForeColor = Color.Black
         Dim stool2 As New ToolTip
         stool2.SetToolTip(b, sjf.FontFamily.Name & " " & sjf.Size & " " & sjf.Style.ToString)
+        styleTips.Add(stool2)
         Me.ContainerPanel.Controls.Add(b)
         SubTitleFonts.Add(sjf.Name & "," & sjf.Size & "," & sjf.Style)
 
@@ -156,9 +169,12 @@ Public Class EVLEDEXSpecialSetupList
         t.Name = "Title"
         t.Text = t.Name
         Dim tjf As New Font("Arial", 14, FontStyle.Bold)
-        Dim tc As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+        Dim tb As New Bitmap(1, 1)
+        Dim tc As Graphics = Graphics.FromImage(tb)
         Dim tm As String = t.Text
         Dim tsi2 = tc.MeasureString(tm, tjf)
+        tc.Dispose()
+        tb.Dispose()
         Dim tsz As System.Drawing.Size
         tsz.Height = tsi2.Height + 5
         t.Font = tjf
@@ -170,6 +186,7 @@ Public Class EVLEDEXSpecialSetupList
         t.OwnerControl = Me
         Dim ttool2 As New ToolTip
         ttool2.SetToolTip(t, tjf.FontFamily.Name & " " & tjf.Size & " " & tjf.Style.ToString)
+        styleTips.Add(ttool2)
         Me.ContainerPanel.Controls.Add(t)
         TitleFonts.Add(tjf.Name & "," & tjf.Size & "," & tjf.Style)
 
@@ -182,6 +199,13 @@ Public Class EVLEDEXSpecialSetupList
             SectionFonts = New List(Of String)
             ' The lists are rebuilt before anything is added. AddStandard appends to them and
             ' needs RefreshStyles to have created them first.
+            For Each tip As ToolTip In styleTips
+                tip.Dispose()
+            Next
+            styleTips.Clear()
+            For i As Integer = Me.ContainerPanel.Controls.Count - 1 To 0 Step -1
+                Me.ContainerPanel.Controls(i).Dispose()
+            Next
             Me.ContainerPanel.Controls.Clear()
             Dim Files As ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(Me.LocationOfFiles, FileIO.SearchOption.SearchAllSubDirectories, "*.quickstyle")
             ' Controls docked to the top stack with the last one added on top, so walking the
@@ -204,10 +228,13 @@ Public Class EVLEDEXSpecialSetupList
                 ElseIf label.Name.StartsWith("Section") Then
                     SectionFonts.Add(font.Name & "," & font.Size & "," & font.Style)
                 End If
-                Dim g As Graphics = Graphics.FromImage(New Bitmap(1, 1))
+                Dim bmp As New Bitmap(1, 1)
+                Dim g As Graphics = Graphics.FromImage(bmp)
                 Dim str As String = label.Text
                 Dim size As System.Drawing.Size
                 Dim stringSize = g.MeasureString(str, font)
+                g.Dispose()
+                bmp.Dispose()
 
                 size.Height = stringSize.Height + 5
                 label.Font = font
@@ -218,6 +245,7 @@ Public Class EVLEDEXSpecialSetupList
                 label.OwnerControl = Me
                 Dim tool2 As New ToolTip
                 tool2.SetToolTip(label, font.FontFamily.Name & " " & font.Size & " " & font.Style.ToString)
+                styleTips.Add(tool2)
                 Me.ContainerPanel.Controls.Add(label)
             Next
         Catch ex As Exception
