@@ -179,7 +179,7 @@ Public Class EVLEDEXStocksBar
                     Else
                         NYSEStockPiece.ForeColor = Me.ForeColor
                     End If
-                    NYSEStockPiece.ToolTipText = ("Financial Times Stock Exchange (FTSE): " & NYSEStocks(NYSEStocks.Count - 1) & " " & NYSEStocks(NYSEStocks.Count - 1))
+                    NYSEStockPiece.ToolTipText = ("Financial Times Stock Exchange (FTSE): " & NYSEStocks(NYSEStocks.Count - 2) & " " & NYSEStocks(NYSEStocks.Count - 1))
 
                     MainToolStrip.Items.Add(NYSEStockPiece)
 
@@ -206,7 +206,7 @@ Public Class EVLEDEXStocksBar
                     Dim NYSEStocks() As String = Split(LineValue, ",", , CompareMethod.Binary)
 
                     Dim NYSEStockPiece As New ToolStripStatusLabel
-                    NYSEStockPiece.Text = NYSEStocks(0) & " " & "$" & Format(Val(NYSEStocks(1)) / 10, "0.0000")
+                    NYSEStockPiece.Text = NYSEStocks(0) & " " & "$" & Format(Val(NYSEStocks(1)), "0.0000")
                     If NYSEStocks(4).StartsWith("-") Then
                         NYSEStockPiece.ForeColor = ForeColourStocksDown
                     ElseIf NYSEStocks(4).StartsWith("+") Then

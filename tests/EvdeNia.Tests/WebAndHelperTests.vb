@@ -82,7 +82,7 @@ Public Class WebAndHelperTests
                 bar.UpdateStocks()
                 bar.ShowStockInformation()
                 Dim labels = bar.MainToolStrip.Items.OfType(Of ToolStripStatusLabel).ToArray
-                Assert.Equal({"""BARC.L"" £123.4500", """IBM"" $150.0000"}, labels.Select(Function(l) l.Text).ToArray)
+                Assert.Equal({"""BARC.L"" £123.4500", """IBM"" $1500.0000"}, labels.Select(Function(l) l.Text).ToArray)
                 Assert.Equal(bar.ForeColourStocksDown, labels(0).ForeColor)
                 Assert.Equal(bar.ForeColourStocksUp, labels(1).ForeColor)
             End Using
