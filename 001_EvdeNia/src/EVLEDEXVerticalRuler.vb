@@ -118,13 +118,14 @@ Public Class EVLEDEXVerticalRuler
                         Dim size As Size = gr.MeasureString(Format(counter, "0"), pixelFont).ToSize
                         'draw a font
                         gr.DrawString(Format(counter, "0"), pixelFont, Brushes.Black, 10, counter - size.Height / 2, strf)
+                        pixelFont.Dispose()
                     End If
                     'increase the Counter
                     counter += 100
                     RulerPosPlus = 100
                 Loop
             ' Quarter metre steps: 37.7952755910 pixels per centimetre times 25 gives 944.88
-            ' pixels. The label is pCount / 4, rounded to a whole number by the "0" format.
+            ' pixels. The label is pCount / 4, shown with up to two decimals by the "0.##" format.
             Case SizeMode.Metres
                 'A loop to create a "Metre" ruler
                 'we draw 10 pixels at each border
@@ -142,9 +143,10 @@ Public Class EVLEDEXVerticalRuler
                         'defined the  font, it's size and style
                         Dim pixelFont As New Font("Arial", 8, FontStyle.Regular)
                         'get the strin's size to measure its position
-                        Dim size As Size = gr.MeasureString(Format(pCount / 4, "0"), pixelFont).ToSize
+                        Dim size As Size = gr.MeasureString(Format(pCount / 4, "0.##"), pixelFont).ToSize
                         'draw a font
-                        gr.DrawString(Format(pCount / 4, "0"), pixelFont, Brushes.Black, 10, counter - size.Height / 2, strf)
+                        gr.DrawString(Format(pCount / 4, "0.##"), pixelFont, Brushes.Black, 10, counter - size.Height / 2, strf)
+                        pixelFont.Dispose()
                     End If
 
                     'increase the Counter
@@ -170,6 +172,7 @@ Public Class EVLEDEXVerticalRuler
                         Dim size As Size = gr.MeasureString(Format(pCount, "0"), pixelFont).ToSize
                         'draw a font
                         gr.DrawString(Format(pCount, "0"), pixelFont, Brushes.Black, 10, counter - size.Height / 2, strf)
+                        pixelFont.Dispose()
                     End If
                     ' 96 pixels per inch at 100% scaling, so the tick at 96 is labelled 1.
                     counter += 96
@@ -197,6 +200,7 @@ Public Class EVLEDEXVerticalRuler
                         Dim size As Size = gr.MeasureString(Format(pCount, "0"), pixelFont).ToSize
                         'draw a font
                         gr.DrawString(Format(pCount, "0"), pixelFont, Brushes.Black, 10, counter - size.Height / 2, strf)
+                        pixelFont.Dispose()
                     End If
 
                     'increase the Counter
@@ -215,9 +219,12 @@ Public Class EVLEDEXVerticalRuler
 
 
         gr.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.HighQuality
+        gr.Dispose()
         ' The bitmap is as tall as the screen working area, but the ticks stop at Height and the
         ' rest stays blank.
+        Dim oldImage As Image = rulerV.BackgroundImage
         rulerV.BackgroundImage = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
