@@ -47,7 +47,10 @@ Friend Class PRILANEXGradientMode
         Using lgb As New LinearGradientBrush(rect, Color.Blue, Color.Red, gMode)
             g.FillRectangle(lgb, rect)
         End Using
+        g.Dispose()
+        Dim oldImage As Image = imageDisp.Image
         imageDisp.Image = b
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     
     Private Sub radioTopToBottom_CheckedChanged(sender As Object, e As EventArgs) Handles radioTopToBottom.CheckedChanged
