@@ -38,9 +38,11 @@ Friend Class PRILANEXAbout
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
 
-        Dim frm As PRILANEXAssemblyInformation = New PRILANEXAssemblyInformation()
+        Using frm As PRILANEXAssemblyInformation = New PRILANEXAssemblyInformation()
 
-        frm.ShowDialog()
+            frm.ShowDialog()
+
+        End Using
 
     End Sub
 End Class
