@@ -74,12 +74,13 @@ Public Class PRILANEXCombineFiles
 
     Friend Function AddFileToZip(ByVal filePath As String, Optional ByVal uri As String = "", Optional ByVal compress As Boolean = True) As SYVERELArchiveFile
         Dim archiveFile As SYVERELArchiveFile
+        Dim pkg As Package = Nothing
         Try
             'Add file to zip
             archiveFile = New SYVERELArchiveFile(filePath)
             ' Each call reopens the package and closes it again, so parts pile up across calls;
             ' NewArchive must set mCurrentZip first.
-            Dim pkg As Package = Package.Open(mCurrentZip, FileMode.OpenOrCreate, FileAccess.ReadWrite)
+            pkg = Package.Open(mCurrentZip, FileMode.OpenOrCreate, FileAccess.ReadWrite)
             If Not uri = "" Then
                 uri = uri.Replace("\", "/")
             Else
@@ -96,7 +97,7 @@ Public Class PRILANEXCombineFiles
             If compress Then
                 Afile = pkg.CreatePart(sourceUri, desmination, CompressionOption.Maximum)
             Else
-                Afile = pkg.CreatePart(sourceUri, desmination, CompressionOption.Normal)
+                Afile = pkg.CreatePart(sourceUri, desmination, CompressionOption.NotCompressed)
             End If
             Dim data As Byte() = IO.File.ReadAllBytes(filePath)
 
@@ -110,6 +111,7 @@ Public Class PRILANEXCombineFiles
 
             Return archiveFile
         Catch ex As Exception
+            If pkg IsNot Nothing Then pkg.Close()
             Return Nothing
         End Try
     End Function
