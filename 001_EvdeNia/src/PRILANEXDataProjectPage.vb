@@ -37,7 +37,11 @@ Friend Class PRILANEXDataProjectPage
                     g.FillRectangle(LinearGradientBrush, rect)
                 End Using
             End Using
+            Dim oldImage As Image = Me.PageTitleLbl.BackgroundImage
             Me.PageTitleLbl.BackgroundImage = bmp
+            If oldImage IsNot Nothing Then
+                oldImage.Dispose()
+            End If
             Me.PageTitleLbl.BackgroundImageLayout = ImageLayout.Stretch
 
             Me.EvledexCobraBookmarkViewer1.ForeColor = Me.SpecialSecondaryColour
@@ -140,6 +144,7 @@ Friend Class PRILANEXDataProjectPage
                 Me.Document.AlwaysReadOnly = True
                 Me.StandardToolstrip.Enabled = False
                 cl1 = fil.ReturnColour(FileToOpen)
+                Me.SpecialSecondaryColour = cl1
                 Me.PageTitleLbl.Text = fil.ReturnTitle(FileToOpen)
             Else
                 ' An empty password is passed for unprotected files. cl1 and baseString are read
@@ -191,9 +196,8 @@ Friend Class PRILANEXDataProjectPage
                     Dim answer As MsgBoxResult
                     answer = MsgBox("Your printer supports duplex. " & vbNewLine & vbNewLine & "Would you like to enable duplex printing?", MsgBoxStyle.YesNoCancel)
                     If answer = MsgBoxResult.Yes Then
-                        ' Duplex.Default hands the choice to the printer's own default duplex
-                        ' setting.
-                        PrintDialog1.PrinterSettings.Duplex = Duplex.Default
+                        ' Duplex.Vertical turns on two-sided printing, bound on the long edge.
+                        PrintDialog1.PrinterSettings.Duplex = Duplex.Vertical
                         Dim gp As New SYVERELGreenPrint
                         gp.PrintRTB(Me.Document.Rtf, "", "", New Font("Arial", 10), New Font("Arial", 10), Me.Document.BackColor, True, PageStampTyp, False, True, False, False, Me.PrintDialog1.PrinterSettings, Me.Document.PageStampImage, Me.Document.PageStampText)
                     ElseIf answer = MsgBoxResult.No Then
@@ -295,6 +299,8 @@ Friend Class PRILANEXDataProjectPage
                 ' puts the page back in its locked state.
                 If fil.CheckDPFPassword(FileToOpen, inp.PasswordInput.Text) = True Then
                     fil.OpenDataProjectFile(FileToOpen, inp.PasswordInput.Text, Me.Document.Rtf, Nothing, Me.PageTitleLbl.Text, bc, Me.Document.RalvaTro, Me.Document.DocumentMacros, baseString)
+                    Me.Document.UpdateLinks()
+                    Me.EvledexCobraBookmarkViewer1.UpdateWithBookmarks(baseString)
 
                     Me.SpecialSecondaryColour = bc
                     ' Password is set to whatever was typed, in all three outcomes.
@@ -323,6 +329,7 @@ Friend Class PRILANEXDataProjectPage
                 Me.PageTitleLbl.Text = fil.ReturnTitle(FileToOpen)
                 Password = inp.PasswordInput.Text
             End If
+            inp.Dispose()
         End If
         Me.RefreshColour()
         Me.RefreshSecondColour()
