@@ -80,9 +80,9 @@ Friend Class PRILANEXEquationCreator
             Dim newFile As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(saveTemplate.FileName)
             Dim BBEBBEquationExtension As New ObneTor.BBEBBEquationExtension
             ' The folder is always the Equations folder, whatever folder was picked in the dialog;
-            ' only the chosen file name is kept, and ".equation" is always appended to it. The
-            ' equation's RTF is passed before the note's RTF.
-            BBEBBEquationExtension.SaveEquation(My.Computer.FileSystem.SpecialDirectories.MyDocuments.ToString & "\Rennerex's Business\Resources\Equations\" & newFile.Name & ".equation", Document.Rtf, EvledexCobraRichTextBox1.Rtf)
+            ' only the chosen file name is kept, and ".equation" is appended to it unless it already
+            ' ends with it. The equation's RTF is passed before the note's RTF.
+            BBEBBEquationExtension.SaveEquation(My.Computer.FileSystem.SpecialDirectories.MyDocuments.ToString & "\Rennerex's Business\Resources\Equations\" & If(newFile.Extension.Equals(".equation", StringComparison.OrdinalIgnoreCase), newFile.Name, newFile.Name & ".equation"), Document.Rtf, EvledexCobraRichTextBox1.Rtf)
             ' A cancelled save leaves the dialog open.
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
