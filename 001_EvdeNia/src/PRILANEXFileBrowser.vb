@@ -148,7 +148,11 @@ Friend Class PRILANEXFileBrowser
             ' Description holds the full source path. The target is the current address plus the
             ' source file name, e.g. C:\a\b.txt pasted into D:\x gives D:\x\b.txt. Overwrite is
             ' False, so an existing target name throws, and the holding list is then not cleared.
-            My.Computer.FileSystem.CopyFile(Item.Description, NavBox.AddressLocation & "\" & My.Computer.FileSystem.GetFileInfo(Item.Description).Name, False)
+            If My.Computer.FileSystem.DirectoryExists(Item.Description) Then
+                My.Computer.FileSystem.CopyDirectory(Item.Description, NavBox.AddressLocation & "\" & My.Computer.FileSystem.GetDirectoryInfo(Item.Description).Name, False)
+            Else
+                My.Computer.FileSystem.CopyFile(Item.Description, NavBox.AddressLocation & "\" & My.Computer.FileSystem.GetFileInfo(Item.Description).Name, False)
+            End If
         Next
         EvledexLargeButtonListView1.Items.Clear()
         EvledexFileCollector1.RefreshFiles(NavBox.AddressLocation, Filters)
