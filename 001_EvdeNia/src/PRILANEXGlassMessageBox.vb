@@ -231,15 +231,17 @@ Friend Class PRILANEXGlassMessageBox
 
                 'Because the biggest title length is the title length of this message box, I will use the width of the title for this message box's title.
                 'I will return the size of this title.
-                Dim sizeOfTitle As Size = SYVERELConversion.ReturnSizeOfString(LCase(Text), New Font("Arial", 26.0F))
+                Using measureFont As New Font("Arial", 26.0F), drawFont As New Font("Arial", 26.0F, FontStyle.Regular)
+                    Dim sizeOfTitle As Size = SYVERELConversion.ReturnSizeOfString(LCase(Text), measureFont)
 
-                ' The label is hidden so it does not paint over the title drawn on the glass.
-                lblDesc.Visible = False
+                    ' The label is hidden so it does not paint over the title drawn on the glass.
+                    lblDesc.Visible = False
 
 
-                'Time to draw some text. This starts off by clearing the glass and drawing at the position of the top panel.
-                'I draw this text by the width of it minus the width of the label of the text. I give the 'width' as the width of the top panel.
-                AeroInt.DrawTextOnGlass(TopPanel.Handle, LCase(Text), New Font("Arial", 26.0F, FontStyle.Regular), New Rectangle(lblDesc.Size.Width - sizeOfTitle.Width, 0, TopPanel.Width, TopPanel.Height), 50)
+                    'Time to draw some text. This starts off by clearing the glass and drawing at the position of the top panel.
+                    'I draw this text by the width of it minus the width of the label of the text. I give the 'width' as the width of the top panel.
+                    AeroInt.DrawTextOnGlass(TopPanel.Handle, LCase(Text), drawFont, New Rectangle(lblDesc.Size.Width - sizeOfTitle.Width, 0, TopPanel.Width, TopPanel.Height), 50)
+                End Using
             End If
         End If
 
@@ -269,14 +271,16 @@ Friend Class PRILANEXGlassMessageBox
 
                 'Because the biggest title length is the title length of this message box, I will use the width of the title for this message box's title.
                 'I will return the size of this title.
-                Dim sizeOfTitle As Size = SYVERELConversion.ReturnSizeOfString(LCase(Text), New Font("Arial", 26.0F))
+                Using measureFont As New Font("Arial", 26.0F), drawFont As New Font("Arial", 26.0F, FontStyle.Regular)
+                    Dim sizeOfTitle As Size = SYVERELConversion.ReturnSizeOfString(LCase(Text), measureFont)
 
-                lblDesc.Visible = False
+                    lblDesc.Visible = False
 
 
-                'Time to draw some text. This starts off by clearing the glass and drawing at the position of the top panel.
-                'I draw this text by the width of it minus the width of the label of the text. I give the 'width' as the width of the top panel.
-                AeroInt.DrawTextOnGlass(TopPanel.Handle, LCase(Text), New Font("Arial", 26.0F, FontStyle.Regular), New Rectangle(lblDesc.Size.Width - sizeOfTitle.Width, 0, TopPanel.Width, TopPanel.Height), 50)
+                    'Time to draw some text. This starts off by clearing the glass and drawing at the position of the top panel.
+                    'I draw this text by the width of it minus the width of the label of the text. I give the 'width' as the width of the top panel.
+                    AeroInt.DrawTextOnGlass(TopPanel.Handle, LCase(Text), drawFont, New Rectangle(lblDesc.Size.Width - sizeOfTitle.Width, 0, TopPanel.Width, TopPanel.Height), 50)
+                End Using
             End If
         End If
 
