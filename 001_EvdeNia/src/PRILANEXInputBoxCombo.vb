@@ -29,11 +29,13 @@ Friend Class PRILANEXInputBoxCombo
             ' Glass margins equal the black border panel sizes, so the glass covers exactly those
             ' panels.
             syverel2.MakeWindowGlass(Me.Handle, Me.LeftPanel.Width, Me.RightPanel.Width, Me.TopPanel.Height, Me.BottomPanel.Height)
-            Dim sz As Size = SYVERELConversion.ReturnSizeOfString(LCase(Me.Text), New System.Drawing.Font("Segoe UI", 22))
+            Using measureFont As New System.Drawing.Font("Segoe UI", 22), drawFont As New System.Drawing.Font("Segoe UI", 22, System.Drawing.FontStyle.Regular)
+            Dim sz As Size = SYVERELConversion.ReturnSizeOfString(LCase(Me.Text), measureFont)
             ' The title is right-aligned inside the top band: x is the form width minus text
             ' width, a 10-pixel gap and the right border, so a 540-wide form with 100-pixel text
             ' starts drawing at 416.
-            syverel2.DrawTextOnGlass(Me.TopPanel.Handle, LCase(Me.Text), New System.Drawing.Font("Segoe UI", 22, System.Drawing.FontStyle.Regular), New Rectangle(Me.Size.Width - sz.Width - 10 - Me.RightPanel.Width, 0, Me.TopPanel.Width, Me.TopPanel.Height), 50)
+            syverel2.DrawTextOnGlass(Me.TopPanel.Handle, LCase(Me.Text), drawFont, New Rectangle(Me.Size.Width - sz.Width - 10 - Me.RightPanel.Width, 0, Me.TopPanel.Width, Me.TopPanel.Height), 50)
+            End Using
         Else
             ' Without glass, the black border panels are hidden.
             Me.TopPanel.Visible = False
