@@ -41,7 +41,7 @@ Friend Class PRILANEXInputBoxText
     Private Sub PRILANEXInputBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If IsMultiline = False Then
             InsertTextHere.Multiline = False
-        Else
+        ElseIf Not InsertTextHere.Multiline Then
             InsertTextHere.Multiline = True
             Size = New Size(Width, Height + 55)
             InsertTextHere.Size = New Size(InsertTextHere.Width, InsertTextHere.Height + 50)
@@ -60,10 +60,14 @@ Friend Class PRILANEXInputBoxText
             [Interface].MakeWindowGlass(Me.Handle, LeftPanel.Width, RightPanel.Width, TopPanel.Height, BottomPanel.Height)
             Dim aSize As System.Drawing.Size
 
-            aSize = SYVERELConversion.ReturnSizeOfString(LCase(Me.Text), New System.Drawing.Font("Segoe UI", 22))
+            Using measureFont As New System.Drawing.Font("Segoe UI", 22)
+                aSize = SYVERELConversion.ReturnSizeOfString(LCase(Me.Text), measureFont)
+            End Using
             ' Right-aligns the title: for a form 545 wide and text 100 wide, x = 545 - 100 - 10 -
             ' 14 = 421.
-            [Interface].DrawTextOnGlass(TopPanel.Handle, LCase(Me.Text), New Font("Segoe UI", 22, FontStyle.Regular), New Rectangle(Me.Size.Width - aSize.Width - 10 - RightPanel.Width, 0, TopPanel.Width, TopPanel.Height), 50)
+            Using drawFont As New Font("Segoe UI", 22, FontStyle.Regular)
+                [Interface].DrawTextOnGlass(TopPanel.Handle, LCase(Me.Text), drawFont, New Rectangle(Me.Size.Width - aSize.Width - 10 - RightPanel.Width, 0, TopPanel.Width, TopPanel.Height), 50)
+            End Using
         Else
             ' Without Aero the black frame panels are hidden rather than left visible.
             TopPanel.Visible = False
