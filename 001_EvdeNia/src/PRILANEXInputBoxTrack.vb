@@ -37,11 +37,13 @@ Friend Class PRILANEXInputBoxTrack
         If ([Interface].IsWindowsAeroEnabled) Then
             [Interface] = New SYVERELInterfaces()
             [Interface].MakeWindowGlass(Me.Handle, Me.LeftPanel.Width, Me.RightPanel.Width, Me.TopPanel.Height, Me.BottomPanel.Height)
+            Using MeasureFont As New Drawing.Font("Segoe UI", 22), TitleFont As New Drawing.Font("Segoe UI", 22, FontStyle.Regular)
             ' Must match the draw call's font and lowercased text, or the title is misplaced.
-            Dim TextRequiredArea As Drawing.Size = SYVERELConversion.ReturnSizeOfString(LCase(Me.Text), New Drawing.Font("Segoe UI", 22))
+            Dim TextRequiredArea As Drawing.Size = SYVERELConversion.ReturnSizeOfString(LCase(Me.Text), MeasureFont)
             ' Right-aligns the title: x = form width - text width - 10 - right frame width, e.g.
             ' 529 - 120 - 10 - 14 = 385.
-            [Interface].DrawTextOnGlass(Me.TopPanel.Handle, LCase(Me.Text), New Drawing.Font("Segoe UI", 22, FontStyle.Regular), New Drawing.Rectangle(Me.Size.Width - TextRequiredArea.Width - 10 - Me.RightPanel.Width, 0, Me.TopPanel.Width, Me.TopPanel.Height), 50)
+            [Interface].DrawTextOnGlass(Me.TopPanel.Handle, LCase(Me.Text), TitleFont, New Drawing.Rectangle(Me.Size.Width - TextRequiredArea.Width - 10 - Me.RightPanel.Width, 0, Me.TopPanel.Width, Me.TopPanel.Height), 50)
+            End Using
         Else
             ' Without glass the black docked panels would show as solid bars, so all four are
             ' hidden.
