@@ -93,8 +93,8 @@ Friend Class PRILANEXInputPanel
         ' While the window is open, a tap rewrites the character just before the caret instead of
         ' adding one. Three quick taps give "a", then "b", then "c", and a fourth wraps back to
         ' "a".
-        If DontUse.Enabled = True Then
-            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "a" Or mLastControl IsNot sender Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
+            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "a" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
                 ' Stop then Start restarts the full second, so every tap extends the window.
@@ -127,8 +127,8 @@ Friend Class PRILANEXInputPanel
     End Sub
 
     Private Sub def_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles def.Click
-        If DontUse.Enabled = True Then
-            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "d" Or mLastControl IsNot sender Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
+            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "d" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
                 DontUse.Start()
@@ -154,8 +154,8 @@ Friend Class PRILANEXInputPanel
         mLastControl = sender
     End Sub
     Private Sub ghi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ghi.Click
-        If DontUse.Enabled = True Then
-            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "g" Or mLastControl IsNot sender Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
+            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "g" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
                 DontUse.Start()
@@ -181,8 +181,8 @@ Friend Class PRILANEXInputPanel
         mLastControl = sender
     End Sub
     Private Sub jkl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles jkl.Click
-        If DontUse.Enabled = True Then
-            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "j" Or mLastControl IsNot sender Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
+            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "j" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
                 DontUse.Start()
@@ -208,8 +208,8 @@ Friend Class PRILANEXInputPanel
         mLastControl = sender
     End Sub
     Private Sub mno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mno.Click
-        If DontUse.Enabled = True Then
-            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "m" Or mLastControl IsNot sender Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
+            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "m" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
                 DontUse.Start()
@@ -235,7 +235,7 @@ Friend Class PRILANEXInputPanel
         mLastControl = sender
     End Sub
     Private Sub pqrs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pqrs.Click
-        If DontUse.Enabled = True Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
             ' Four-letter key: p, q, r, s, then back to p.
             If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "p" Then
                 DontUse.Enabled = True
@@ -269,7 +269,7 @@ Friend Class PRILANEXInputPanel
         mLastControl = sender
     End Sub
     Private Sub tuv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tuv.Click
-        If DontUse.Enabled = True Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
             If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "t" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
@@ -297,8 +297,8 @@ Friend Class PRILANEXInputPanel
     End Sub
     Private Sub wxyz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wxyz.Click
         ' Four-letter key: w, x, y, z, then back to w.
-        If DontUse.Enabled = True Then
-            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "w" Or mLastControl IsNot sender Then
+        If DontUse.Enabled = True AndAlso mLastControl Is sender Then
+            If TextDisplay.Text.Chars(TextDisplay.SelectionStart - 1) = "w" Then
                 DontUse.Enabled = True
                 DontUse.Stop()
                 DontUse.Start()
@@ -330,7 +330,8 @@ Friend Class PRILANEXInputPanel
         mLastControl = sender
     End Sub
     Private Sub cmdSpace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpace.Click
-        ' Space replaces any selection and does not touch the multi-tap timer.
+        ' Space replaces any selection and closes the multi-tap window.
+        DontUse.Enabled = False
         TextDisplay.SelectedText = " "
     End Sub
     Private Sub cmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd1.Click, cmd0.Click, cmdPoint.Click, cmd2.Click, cmd3.Click, cmd4.Click, cmd5.Click, cmd6.Click, cmd7.Click, cmd8.Click, cmd9.Click
@@ -353,6 +354,7 @@ Friend Class PRILANEXInputPanel
     Private Sub cmdDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         ' With no selection, this removes the character before the caret, and at the start of the
         ' text nothing happens. With a selection, the selection is removed.
+        DontUse.Enabled = False
         If TextDisplay.SelectedText.Length = 0 AndAlso TextDisplay.SelectionStart > 0 Then
             TextDisplay.Select(TextDisplay.SelectionStart - 1, 1)
             TextDisplay.SelectedText = ""
