@@ -75,7 +75,11 @@ Friend Class PRILANEXLineCappingMode
         p1.EndCap = Me.eMode
         p1.StartCap = Me.sMode
         g.DrawLine(p1, 10, 10, 90, 90)
+        p1.Dispose()
+        g.Dispose()
+        Dim oldImage As Image = Me.imageDisp.Image
         Me.imageDisp.Image = b
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     ''' <summary>
     ''' Handles both boxes and rereads both, so the preview always shows the pair.
