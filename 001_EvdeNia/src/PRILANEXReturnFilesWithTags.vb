@@ -63,6 +63,7 @@ Class PRILANEXReturnFilesWithTags
                     lstFiles.Items.Add(itm)
                 Next
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             ' The heading is set even when listing the files failed, and it is always shown in
             ' lower case.
