@@ -35,6 +35,7 @@ Friend Class PRILANEXScreenCapture
         ' Copies from the screen origin at the bitmap's size, which is the primary screen's
         ' bounds.
         g.CopyFromScreen(0, 0, 0, 0, b.Size)
+        g.Dispose()
         Me.MainImage.Image = b
         Me.Opacity = 1
     End Sub
@@ -49,6 +50,9 @@ Friend Class PRILANEXScreenCapture
                     cropX = e.X
                     cropY = e.Y
 
+                    If cropPen IsNot Nothing Then
+                        cropPen.Dispose()
+                    End If
                     cropPen = New Pen(cropPenColor, cropPenSize)
                     cropPen.DashStyle = Drawing2D.DashStyle.Solid
 
@@ -79,8 +83,10 @@ Friend Class PRILANEXScreenCapture
 
                 ' An alpha of 40 out of 255 keeps the fill translucent so the screenshot stays
                 ' visible underneath.
-                MainImage.CreateGraphics.FillRectangle(New SolidBrush(Color.FromArgb(40, 51, 153, 255)), cropX, cropY, cropWidth, cropHeight)
-                MainImage.CreateGraphics.DrawRectangle(New Pen(Color.FromArgb(255, 51, 153, 255)), cropX, cropY, cropWidth, cropHeight)
+                Using overlay As Graphics = MainImage.CreateGraphics(), fillBrush As New SolidBrush(Color.FromArgb(40, 51, 153, 255)), borderPen As New Pen(Color.FromArgb(255, 51, 153, 255))
+                    overlay.FillRectangle(fillBrush, cropX, cropY, cropWidth, cropHeight)
+                    overlay.DrawRectangle(borderPen, cropX, cropY, cropWidth, cropHeight)
+                End Using
 
             End If
         Catch ex As Exception
@@ -99,8 +105,8 @@ Friend Class PRILANEXScreenCapture
             Me.Cursor = Cursors.Default
 
             Try
-                'if the width of the screenshot is less than 1 then exit the sub
-                If cropWidth < 1 Then
+                'if the width or height of the screenshot is less than 1 then exit the sub
+                If cropWidth < 1 OrElse cropHeight < 1 Then
                     Exit Sub
                 End If
 
@@ -122,6 +128,8 @@ Friend Class PRILANEXScreenCapture
 
                 'draw the image on the graphics object from 0, 0 with the rectangle just created
                 cropGraphics.DrawImage(currentMainImage, 0, 0, cropRectangle, GraphicsUnit.Pixel)
+                cropGraphics.Dispose()
+                currentMainImage.Dispose()
                 ' The copy is made first so the returned image outlives the disposed crop bitmap.
                 ImageToReturn = New Bitmap(cropBitmap)
                 cropBitmap.Dispose()
