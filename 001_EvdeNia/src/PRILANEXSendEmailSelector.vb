@@ -36,10 +36,14 @@ Friend Class PRILANEXSendEmailSelector
         Try
             ' Each subkey is one saved sender. A missing key, a subkey without Username or an
             ' empty list falls into the empty Catch, keeping whatever was added so far.
-            For Each tmp In Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail").GetSubKeyNames
-                tmp2 = Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail\" & tmp).GetValue("Username")
-                Me.txtFrom.Items.Add(tmp2)
-            Next
+            Using parentKey As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail")
+                For Each tmp In parentKey.GetSubKeyNames
+                    Using subKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail\" & tmp)
+                        tmp2 = subKey.GetValue("Username")
+                    End Using
+                    Me.txtFrom.Items.Add(tmp2)
+                Next
+            End Using
 
             'select the first item
             selectorClient.SelectedIndex = 0
@@ -56,15 +60,19 @@ Friend Class PRILANEXSendEmailSelector
         Dim tmp As String
 
         'Retrieve the SMTP server associated with the current from name
-        For Each tmp In Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail").GetSubKeyNames
-            ' Matches on username text, so when two accounts share one, the last subkey's server
-            ' wins.
-            If Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail\" & tmp).GetValue("Username") = Me.txtFrom.Text Then
-                ' Setting Text instead of SelectedIndex lets a saved server missing from the
-                ' built-in list still show.
-                selectorClient.Text = Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail\" & tmp).GetValue("SMTP")
-            End If
-        Next
+        Using parentKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail")
+            For Each tmp In parentKey.GetSubKeyNames
+                ' Matches on username text, so when two accounts share one, the last subkey's server
+                ' wins.
+                Using subKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Rennerex's Business\Wing Mail\" & tmp)
+                    If subKey.GetValue("Username") = Me.txtFrom.Text Then
+                        ' Setting Text instead of SelectedIndex lets a saved server missing from the
+                        ' built-in list still show.
+                        selectorClient.Text = subKey.GetValue("SMTP")
+                    End If
+                End Using
+            Next
+        End Using
 
     End Sub
 
