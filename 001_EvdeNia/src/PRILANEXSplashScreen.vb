@@ -30,7 +30,7 @@ Partial Friend Class PRILANEXSplashScreen
 
             'Draw the copyright
             drwsz = SYVERELConversion.ReturnSizeOfString(Me.Copyright, New Font("Segoe UI", 9))
-            bl.DrawTextOnGlass(Me.Handle, Me.Copyright, New Font("Segoe UI", 9), New System.Drawing.Rectangle(Me.Width - 20, Me.Height - 20, drwsz.Width + 20, drwsz.Height + 5), 10)
+            bl.DrawTextOnGlass(Me.Handle, Me.Copyright, New Font("Segoe UI", 9), New System.Drawing.Rectangle(Me.Width - 20 - (drwsz.Width + 20), Me.Height - 20 - (drwsz.Height + 5), drwsz.Width + 20, drwsz.Height + 5), 10)
 
         End If
 
