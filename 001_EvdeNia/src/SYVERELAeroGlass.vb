@@ -115,15 +115,15 @@ Friend Class SYVERELAeroGlass
                 SYVERELAeroGlass.SelectObject(hMemDC, hOldBitmap)
                 SYVERELAeroGlass.SelectObject(hMemDC, hOldFont)
                 SYVERELAeroGlass.DeleteObject(hDIBBitmap)
-                SYVERELAeroGlass.DeleteObject(hFont)
-
-                SYVERELAeroGlass.ReleaseDC(hMemDC, -1)
-                SYVERELAeroGlass.DeleteDC(hMemDC)
 
             End If
 
 
         End If
+
+        SYVERELAeroGlass.DeleteObject(hFont)
+        SYVERELAeroGlass.DeleteDC(hMemDC)
+        SYVERELAeroGlass.ReleaseDC(handle, hDC)
 
     End Sub
 
@@ -332,7 +332,7 @@ Friend Class SYVERELAeroGlass
     End Function
 
     <DllImport("user32.dll", CharSet:=CharSet.Auto)> _
-    Public Shared Function ReleaseDC(ByVal hdc As IntPtr, ByVal state As Integer) As Integer
+    Public Shared Function ReleaseDC(ByVal hWnd As IntPtr, ByVal hDC As IntPtr) As Integer
 
     End Function
 
