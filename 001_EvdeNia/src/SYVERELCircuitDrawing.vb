@@ -23,6 +23,10 @@ Public Class SYVERELCircuitDrawing
         CurrentGraphic.CompositingMode = Drawing2D.CompositingMode.SourceOver
         CurrentGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         CurrentGraphic.DrawImage(Image, Point)
+        CurrentGraphic.Dispose()
+        Pen.Dispose()
+        NewGraphic.Dispose()
+        Image.Dispose()
         Return ImageIn
     End Function
     ''' <summary>
@@ -85,12 +89,20 @@ Public Class SYVERELCircuitDrawing
         Dim FontSize As Size
         ' ToSize drops the fractions. The letter's top-left is half its measured size up and
         ' left of the centre (50, 50). For a 40 x 60 measure the letter is drawn at (30, 20).
-        FontSize = NewGraphic.MeasureString("A", New Font("Arial", 40)).ToSize
-        NewGraphic.DrawString("A", New Font("Arial", 40), New SolidBrush(ColourIn), 50 - (FontSize.Width / 2), 50 - (FontSize.Height / 2))
+        Dim LetterFont As New Font("Arial", 40)
+        Dim LetterBrush As New SolidBrush(ColourIn)
+        FontSize = NewGraphic.MeasureString("A", LetterFont).ToSize
+        NewGraphic.DrawString("A", LetterFont, LetterBrush, 50 - (FontSize.Width / 2), 50 - (FontSize.Height / 2))
         Dim CurrentGraphic As Graphics = Graphics.FromImage(ImageIn)
         CurrentGraphic.CompositingMode = Drawing2D.CompositingMode.SourceOver
         CurrentGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         CurrentGraphic.DrawImage(Image, Point)
+        CurrentGraphic.Dispose()
+        LetterBrush.Dispose()
+        LetterFont.Dispose()
+        Pen.Dispose()
+        NewGraphic.Dispose()
+        Image.Dispose()
         Return ImageIn
     End Function
     ''' <summary>
