@@ -4,8 +4,8 @@ Imports System.ComponentModel.DefaultValueAttribute
 Imports System.Net
 
 ''' <summary>
-''' Each BBSendEmail call overwrites these shared settings before it starts the worker, so the
-''' worker always reads whatever the latest call stored.
+''' Each BBSendEmail call overwrites these shared settings and passes a copy of them to the worker
+''' it starts, so each worker reads the values of its own call.
 ''' </summary>
 Public Class SYVERELCommunication
 
@@ -44,7 +44,10 @@ Public Class SYVERELCommunication
 
             imageBytestream = imageResponse.GetResponseStream()
             reader = New System.IO.StreamReader(imageBytestream)
-            imageTemp = Image.FromStream(imageBytestream)
+            Dim imageBuffer As New IO.MemoryStream
+            imageBytestream.CopyTo(imageBuffer)
+            imageBuffer.Position = 0
+            imageTemp = Image.FromStream(imageBuffer)
 
             imageResponse.Close()
             imageBytestream.Close()
@@ -61,7 +64,7 @@ Public Class SYVERELCommunication
     ''' Errors while creating the request or getting the response are not caught here and reach the
     ''' caller.
     ''' </summary>
-    Public Shared Function SaveFileFromURL(aUrl As String, SaveTo As String, Optional ByVal progressOut As Integer = 0) As String
+    Public Shared Function SaveFileFromURL(aUrl As String, SaveTo As String, Optional ByRef progressOut As Integer = 0) As String
         progressOut = 0
         Dim imageURL As Net.WebRequest = Net.WebRequest.Create(aUrl)
         Dim imageResponse As Net.WebResponse = imageURL.GetResponse()
@@ -72,9 +75,10 @@ Public Class SYVERELCommunication
         imageBytestream = imageResponse.GetResponseStream()
         reader = New System.IO.StreamReader(imageBytestream)
         progressOut = 2
+        Dim fs As System.IO.FileStream = Nothing
         Try
             ' FileMode.Create replaces an existing file at SaveTo.
-            Dim fs As New System.IO.FileStream(SaveTo, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            fs = New System.IO.FileStream(SaveTo, System.IO.FileMode.Create, System.IO.FileAccess.Write)
             ReadWriteStream(imageBytestream, fs)
             progressOut = 3
             imageResponse.Close()
@@ -83,6 +87,7 @@ Public Class SYVERELCommunication
             progressOut = 4
             Return SaveTo
         Catch ex As Exception
+            If fs IsNot Nothing Then fs.Close()
             imageResponse.Close()
             imageBytestream.Close()
             reader.Close()
@@ -143,10 +148,20 @@ Public Class SYVERELCommunication
     ''' </summary>
     Private Shared WithEvents EmailWorker As New BackgroundWorker
     ''' <summary>
-    ''' Runs on the worker thread using the shared settings. SMTP errors show a message box, and any
+    ''' Runs on the worker thread using the settings its call passed in. SMTP errors show a message box, and any
     ''' other failure only writes to the console.
     ''' </summary>
-    Private Shared Sub WorkerTick() Handles EmailWorker.DoWork
+    Private Shared Sub WorkerTick(sender As Object, e As DoWorkEventArgs) Handles EmailWorker.DoWork
+        Dim args As Object() = CType(e.Argument, Object())
+        Dim mEnableSSL As Boolean = CBool(args(0))
+        Dim mEmailUsername As String = CStr(args(1))
+        Dim mEmailPassword As String = CStr(args(2))
+        Dim mSMTPClient As String = CStr(args(3))
+        Dim mRecipient As String = CStr(args(4))
+        Dim mSubject As String = CStr(args(5))
+        Dim mContent As String = CStr(args(6))
+        Dim mAttachment As String = CStr(args(7))
+        Dim mMailPriority As Net.Mail.MailPriority = CType(args(8), Net.Mail.MailPriority)
         Try
             Dim SMTP As Net.Mail.SmtpClient = New Net.Mail.SmtpClient(mSMTPClient)
             Dim Message As Net.Mail.MailMessage = New Net.Mail.MailMessage(mEmailUsername, mRecipient, mSubject, mContent)
@@ -169,6 +184,9 @@ Public Class SYVERELCommunication
                 Console.Write("Message sent with success")
             Catch ex As Net.Mail.SmtpException
                 MessageBox.Show(ex.StatusCode.ToString() + ": " + ex.Message, " Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                Message.Dispose()
+                SMTP.Dispose()
             End Try
         Catch ex As Exception
             Console.Write("Message could not send")
@@ -193,7 +211,7 @@ Public Class SYVERELCommunication
         ' A fresh worker on each call keeps RunWorkerAsync from throwing when an earlier send is
         ' still busy.
         EmailWorker = New BackgroundWorker
-        EmailWorker.RunWorkerAsync()
+        EmailWorker.RunWorkerAsync(New Object() {mEnableSSL, mEmailUsername, mEmailPassword, mSMTPClient, mRecipient, mSubject, mContent, mAttachment, mMailPriority})
         Return True
     End Function
 
@@ -234,8 +252,11 @@ Public Class SYVERELCommunication
                 ' Only favicon.ico at the site root over plain HTTP is tried.
                 Dim WebPage As String = "http://" & HostName & "/favicon.ico"
                 Dim Request As WebRequest = WebRequest.Create(WebPage)
-                Dim Response As HttpWebResponse = Request.GetResponse()
-                Dim stream As IO.Stream = Response.GetResponseStream()
+                Dim stream As New IO.MemoryStream
+                Using Response As HttpWebResponse = Request.GetResponse()
+                    Response.GetResponseStream().CopyTo(stream)
+                End Using
+                stream.Position = 0
                 Dim favicon As Image
                 If ResizeTo16 Then
                     favicon = SYVERELImageFunctions.ResizeImage(Image.FromStream(stream), New Size(16, 16), Color.Transparent)
