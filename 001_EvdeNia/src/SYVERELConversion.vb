@@ -64,7 +64,7 @@ Public Class SYVERELConversion
         Else
             s &= "normal "
         End If
-        s &= fnt.SizeInPoints & "pt/normal "
+        s &= fnt.SizeInPoints.ToString(System.Globalization.CultureInfo.InvariantCulture) & "pt/normal "
         s &= fnt.FontFamily.Name
 
         Return s
@@ -99,8 +99,11 @@ Public Class SYVERELConversion
                 sReturn &= "<span style=""color:" & HtmlColorFromColor(_rtfSource.SelectionColor) & """>"
                 LastColor = _rtfSource.SelectionColor
             ElseIf _rtfSource.SelectionColor <> LastColor Then
-                sReturn &= "</span>"
+                sReturn &= "</p></span></span></span>"
                 sReturn &= "<span style=""color:" & HtmlColorFromColor(_rtfSource.SelectionColor) & """>"
+                sReturn &= "<span style=""background-color:" & HtmlColorFromColor(LastBack) & """>"
+                sReturn &= "<span style=""font:" & HtmlFontStyleFromFont(LastFont) & """>"
+                sReturn &= "<p style=""text-align:" & LastAlign.ToString & """>"
                 LastColor = _rtfSource.SelectionColor
             End If
 
@@ -108,8 +111,10 @@ Public Class SYVERELConversion
                 sReturn &= "<span style=""background-color:" & HtmlColorFromColor(_rtfSource.SelectionBackColor) & """>"
                 LastBack = _rtfSource.SelectionBackColor
             ElseIf _rtfSource.SelectionBackColor <> LastBack Then
-                sReturn &= "</span>"
+                sReturn &= "</p></span></span>"
                 sReturn &= "<span style=""background-color:" & HtmlColorFromColor(_rtfSource.SelectionBackColor) & """>"
+                sReturn &= "<span style=""font:" & HtmlFontStyleFromFont(LastFont) & """>"
+                sReturn &= "<p style=""text-align:" & LastAlign.ToString & """>"
                 LastBack = _rtfSource.SelectionBackColor
             End If
 
@@ -117,8 +122,9 @@ Public Class SYVERELConversion
                 sReturn &= "<span style=""font:" & HtmlFontStyleFromFont(_rtfSource.SelectionFont) & """>"
                 LastFont = _rtfSource.SelectionFont
             ElseIf _rtfSource.SelectionFont.GetHashCode <> LastFont.GetHashCode Then
-                sReturn &= "</span>"
+                sReturn &= "</p></span>"
                 sReturn &= "<span style=""font:" & HtmlFontStyleFromFont(_rtfSource.SelectionFont) & """>"
+                sReturn &= "<p style=""text-align:" & LastAlign.ToString & """>"
                 LastFont = _rtfSource.SelectionFont
             End If
 
@@ -131,7 +137,7 @@ Public Class SYVERELConversion
                 LastAlign = _rtfSource.SelectionAlignment
             End If
 
-            sReturn &= _rtfSource.Text.Substring(i, 1)
+            sReturn &= _rtfSource.Text.Substring(i, 1).Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;").Replace("""", "&quot;")
         Next
 
         ' Three spans and one paragraph are opened at the first character, so the same number are
@@ -309,11 +315,12 @@ Public Class SYVERELConversion
 
     Public Shared Function ReturnSizeOfString(ByVal StringIn As String, ByVal Font As Font) As Size
         ' The 1 by 1 bitmap exists only to supply a Graphics object for measuring.
-        Dim b As Bitmap = New Bitmap(1, 1)
-        Dim g As Graphics
-        g = Graphics.FromImage(b)
-        Dim sf As SizeF = g.MeasureString(StringIn, Font)
-        Return New Size(sf.Width, sf.Height)
+        Using b As Bitmap = New Bitmap(1, 1)
+            Using g As Graphics = Graphics.FromImage(b)
+                Dim sf As SizeF = g.MeasureString(StringIn, Font)
+                Return New Size(sf.Width, sf.Height)
+            End Using
+        End Using
     End Function
 
     Public Shared Function DayOfWeekToStringName(ByVal DayOfWeek As DayOfWeek) As String
@@ -339,8 +346,19 @@ Public Class SYVERELConversion
         ' The cast throws if the image is not a Bitmap.
         Dim bitmap1 As Bitmap = CType(ImageIn, Bitmap)
         Dim hIcon As IntPtr = bitmap1.GetHicon()
-        Dim icon1 As Icon = Icon.FromHandle(hIcon)
+        Dim icon1 As Icon
+        Try
+            Using tempIcon As Icon = Icon.FromHandle(hIcon)
+                icon1 = CType(tempIcon.Clone(), Icon)
+            End Using
+        Finally
+            DestroyIcon(hIcon)
+        End Try
         Return icon1
+    End Function
+
+    <System.Runtime.InteropServices.DllImport("user32.dll")>
+    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
     End Function
 
     Public Shared Function ArrayListToListBox(ByVal ArrayIn As ArrayList) As ListBox
