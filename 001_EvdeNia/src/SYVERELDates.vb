@@ -8,12 +8,11 @@ Public Class SYVERELDates
     ' Uses a timer to show a balloon tooltip on a form after a delay.
     Dim WithEvents TimerTest As New Timer()
     ''' <summary>
-    ''' Shared, so a later StartTimer call replaces the title, form and point that an earlier,
-    ''' still-pending timer will show.
+    ''' Per instance, so each pending timer keeps the title, form and point it was started with.
     ''' </summary>
-    Private Shared mForm As Form
-    Private Shared mNotificationTitle As String
-    Private Shared mPoint As Point
+    Private mForm As Form
+    Private mNotificationTitle As String
+    Private mPoint As Point
 
     ''' <summary>
     ''' Interval is in milliseconds, so 1 minute 30 seconds gives 90000; a total below 1 makes the
@@ -33,9 +32,9 @@ Public Class SYVERELDates
         ' Each call gets its own instance and therefore its own timer.
         Dim lSYVERELDates As New SYVERELDates
 
-        mForm = Form
-        mNotificationTitle = NotificationTitle
-        mPoint = Point
+        lSYVERELDates.mForm = Form
+        lSYVERELDates.mNotificationTitle = NotificationTitle
+        lSYVERELDates.mPoint = Point
 
 
         lSYVERELDates.mStartTimer(Minutes, Seconds, NotificationTitle)
@@ -48,6 +47,7 @@ Public Class SYVERELDates
         Dim Temptip As New ToolTip
         TempTip.IsBalloon = True
         TempTip.Show(mNotificationTitle, mForm, mPoint.X, mPoint.Y)
+        AddHandler mForm.Disposed, Sub(sender As Object, e As EventArgs) Temptip.Dispose()
 
         ' Stopping and disposing on the first tick makes the notification fire only once.
         TimerTest.Enabled = False
