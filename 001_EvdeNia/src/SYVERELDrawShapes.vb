@@ -32,27 +32,27 @@ Public Class SYVERELDrawShapes
             ' edge. The arrow's shape therefore does not change when the points are swapped.
             If Point2.X > Point.X Then
                 XPoint = Point.X
-                XHalfPoint = XDist / 4 * 3
-                XFullPoint = XDist
+                XHalfPoint = XPoint + XDist / 4 * 3
+                XFullPoint = XPoint + XDist
             Else
                 XPoint = Point2.X
-                XHalfPoint = XDist / 4 * 3
-                XFullPoint = XDist
+                XHalfPoint = XPoint + XDist / 4 * 3
+                XFullPoint = XPoint + XDist
             End If
             ' Both branches use the same fractions of the height and differ only in which point
             ' gives the top.
             If Point2.Y > Point.Y Then
                 YPoint = Point.Y
-                ' For a height of 90, these give 30, 45 and 60.
-                YHalfPoint = YDist / 3 * 1
-                YHalfThreePoint = YDist / 2
-                YFullPoint = YDist / 3 * 2
+                ' For a top of 0 and a height of 90, these give 30, 45 and 60.
+                YHalfPoint = YPoint + YDist / 3 * 1
+                YHalfThreePoint = YPoint + YDist / 2
+                YFullPoint = YPoint + YDist / 3 * 2
                 YArrowPoint = YFullPoint + (YHalfPoint - YPoint)
             Else
                 YPoint = Point2.Y
-                YHalfPoint = YDist / 3 * 1
-                YHalfThreePoint = YDist / 2
-                YFullPoint = YDist / 3 * 2
+                YHalfPoint = YPoint + YDist / 3 * 1
+                YHalfThreePoint = YPoint + YDist / 2
+                YFullPoint = YPoint + YDist / 3 * 2
                 YArrowPoint = YFullPoint + (YHalfPoint - YPoint)
             End If
             Dim XPoints() As Integer = {CInt(XPoint), CInt(XHalfPoint), CInt(XFullPoint)}
@@ -91,6 +91,9 @@ Public Class SYVERELDrawShapes
             ' stroke.
             DrawGraphics.FillPath(InnerBrush, GP)
             DrawGraphics.DrawPath(PenwithBrush, GP)
+            DrawGraphics.Dispose()
+            PenwithBrush.Dispose()
+            GP.Dispose()
             Return ReturnBitmap
         Catch ex As Exception
             Dim ErrorBitmap As New Bitmap(1, 1)
@@ -217,8 +220,10 @@ Public Class SYVERELDrawShapes
         Dim tmp As Bitmap = New Bitmap(DrawBitmap)
         ' Only the first three points are used. An array with fewer than three throws
         ' IndexOutOfRangeException, which reaches the caller because there is no Try here. The
-        ' called overload makes its own copy, so the first copy is replaced.
-        tmp = CType(DrawCurveShape(tmp, p, points(0), points(1), points(2)), Bitmap)
+        ' called overload makes its own copy, so the first copy is disposed and replaced.
+        Dim curve As Bitmap = CType(DrawCurveShape(tmp, p, points(0), points(1), points(2)), Bitmap)
+        tmp.Dispose()
+        tmp = curve
         Return tmp
     End Function
     ''' <summary>
@@ -233,6 +238,7 @@ Public Class SYVERELDrawShapes
         spline(1) = point2
         spline(2) = point3
         g.DrawCurve(p, spline)
+        g.Dispose()
         Return blep
     End Function
     ''' <summary>
@@ -242,6 +248,7 @@ Public Class SYVERELDrawShapes
         Dim blep As Bitmap = New Bitmap(DrawBitmap)
         Dim g As Graphics = Graphics.FromImage(blep)
         g.DrawLine(p, point1, point2)
+        g.Dispose()
         Return blep
     End Function
     Public Shared Function DrawRectangleShape(ByVal DrawBitmap As Bitmap, ByVal Width As Integer, ByVal Point As Point, ByVal Point2 As Point, ByVal OuterColour As Brush, ByVal InnerColour As Brush, ByVal Quality As SmoothingMode) As Image
@@ -288,6 +295,7 @@ Public Class SYVERELDrawShapes
             Dim PenwithBrush As New System.Drawing.Pen(OuterColour, CInt(Width))
             Dim ReturnBitmap As New Bitmap(DrawBitmap)
             Dim DrawGraphics As Graphics = Graphics.FromImage(ReturnBitmap)
+            DrawGraphics.SmoothingMode = Quality
             DrawGraphics.FillPath(InnerBrush, GP)
             DrawGraphics.DrawPath(PenwithBrush, GP)
             Return ReturnBitmap
@@ -359,10 +367,12 @@ Public Class SYVERELDrawShapes
             Triangle(1).X = CInt(XPoint1) : Triangle(1).Y = CInt(YUnderOverPoint2)
             Triangle(2).X = CInt(XPoint1) : Triangle(2).Y = CInt(YUnderPoint)
             GP.AddCurve(Triangle)
+            GP.CloseFigure()
             Dim InnerBrush As SolidBrush = CType(InnerColour, SolidBrush)
             Dim PenwithBrush As New System.Drawing.Pen(OuterColour, CInt(Width))
             Dim ReturnBitmap As New Bitmap(DrawBitmap)
             Dim DrawGraphics As Graphics = Graphics.FromImage(ReturnBitmap)
+            DrawGraphics.SmoothingMode = Quality
             DrawGraphics.FillPath(InnerBrush, GP)
             DrawGraphics.DrawPath(PenwithBrush, GP)
             Return ReturnBitmap
