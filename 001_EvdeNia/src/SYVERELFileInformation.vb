@@ -59,9 +59,10 @@ Public Class SYVERELFileInformation
         Try
             Dim lng As Integer = Filename.Length - 1
             Dim FileExtension As String
-            While Filename.Chars(lng) <> "."
+            While Filename.Chars(lng) <> "." AndAlso Filename.Chars(lng) <> "\"
                 lng -= 1
             End While
+            If Filename.Chars(lng) = "\" Then Return Filename
             FileExtension = Filename.Substring(lng, Filename.Length - lng)
             Return FileExtension
         Catch ex As Exception
