@@ -12,7 +12,9 @@ Public Class SYVERELFloorPlan
         NewGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         Dim Pen As New Pen(ColourIn)
         Pen.Width = 1
-        NewGraphic.FillRectangle(New SolidBrush(BackColour), New Rectangle(3, 3, 94, 4))
+        Using FillBrush As New SolidBrush(BackColour)
+            NewGraphic.FillRectangle(FillBrush, New Rectangle(3, 3, 94, 4))
+        End Using
         ' With a 1 px pen the outline spans x 1 to 98 and y 1 to 13. That leaves a 1 px border of
         ' BackColour inside the 100 x 15 box.
         NewGraphic.DrawRectangle(Pen, New Rectangle(1, 1, 97, 12))
@@ -20,6 +22,10 @@ Public Class SYVERELFloorPlan
         CurrentGraphic.CompositingMode = Drawing2D.CompositingMode.SourceOver
         CurrentGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         CurrentGraphic.DrawImage(Image, Point)
+        CurrentGraphic.Dispose()
+        Pen.Dispose()
+        NewGraphic.Dispose()
+        Image.Dispose()
         Return ImageIn
     End Function
 
@@ -32,12 +38,18 @@ Public Class SYVERELFloorPlan
         NewGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         Dim Pen As New Pen(ColourIn)
         Pen.Width = 1
-        NewGraphic.FillRectangle(New SolidBrush(BackColour), New Rectangle(3, 3, 4, 94))
+        Using FillBrush As New SolidBrush(BackColour)
+            NewGraphic.FillRectangle(FillBrush, New Rectangle(3, 3, 4, 94))
+        End Using
         NewGraphic.DrawRectangle(Pen, New Rectangle(1, 1, 12, 97))
         Dim CurrentGraphic As Graphics = Graphics.FromImage(ImageIn)
         CurrentGraphic.CompositingMode = Drawing2D.CompositingMode.SourceOver
         CurrentGraphic.CompositingQuality = Drawing2D.CompositingQuality.HighQuality
         CurrentGraphic.DrawImage(Image, Point)
+        CurrentGraphic.Dispose()
+        Pen.Dispose()
+        NewGraphic.Dispose()
+        Image.Dispose()
         Return ImageIn
     End Function
 
