@@ -27,15 +27,17 @@ Public Class SYVERELImageEffects
         ' Color.Transparent is white with zero alpha, so this is white at alpha 200. SourceCopy
         ' writes it as it is instead of blending it over the image.
         Dim GapColour As Color = Drawing.Color.FromArgb(200, Drawing.Color.Transparent)
+        Dim GapBrush As New SolidBrush(GapColour)
         ImageGraphics.CompositingMode = Drawing2D.CompositingMode.SourceCopy
         ' These four fills overwrite a 25 pixel margin on every side before the glow is laid over
         ' it.
-        ImageGraphics.FillRectangle(New SolidBrush(GapColour), New Rectangle(0, 0, Bitmap.Width, 25))
-        ImageGraphics.FillRectangle(New SolidBrush(GapColour), New Rectangle(0, 0, 25, Bitmap.Height))
+        ImageGraphics.FillRectangle(GapBrush, New Rectangle(0, 0, Bitmap.Width, 25))
+        ImageGraphics.FillRectangle(GapBrush, New Rectangle(0, 0, 25, Bitmap.Height))
         ' The rectangle reaches past the right edge, and only the part inside the bitmap is
         ' filled. The bottom strip on the next line is the same.
-        ImageGraphics.FillRectangle(New SolidBrush(GapColour), New Rectangle(Bitmap.Width - 25, 0, Bitmap.Width, 25))
-        ImageGraphics.FillRectangle(New SolidBrush(GapColour), New Rectangle(0, Bitmap.Height - 25, 25, Bitmap.Height))
+        ImageGraphics.FillRectangle(GapBrush, New Rectangle(Bitmap.Width - 25, 0, Bitmap.Width, 25))
+        ImageGraphics.FillRectangle(GapBrush, New Rectangle(0, Bitmap.Height - 25, 25, Bitmap.Height))
+        GapBrush.Dispose()
         ImageGraphics.CompositingMode = Drawing2D.CompositingMode.SourceOver
         Dim Alpha As Integer = 0
         Dim ColourBrush As Color = Color.White
@@ -67,10 +69,13 @@ Public Class SYVERELImageEffects
         ' The corner squares were touched only by the margin fills. Clearing them with SourceCopy
         ' leaves them fully transparent, so the bands meet at a clear corner.
         ImageGraphics.CompositingMode = Drawing2D.CompositingMode.SourceCopy
-        ImageGraphics.FillRectangle(New SolidBrush(Color.Transparent), New Rectangle(0, 0, 25, 25))
-        ImageGraphics.FillRectangle(New SolidBrush(Color.Transparent), New Rectangle(Bitmap.Width - 25, 0, 25, 25))
-        ImageGraphics.FillRectangle(New SolidBrush(Color.Transparent), New Rectangle(0, Bitmap.Height - 25, 25, 25))
-        ImageGraphics.FillRectangle(New SolidBrush(Color.Transparent), New Rectangle(Bitmap.Width - 25, Bitmap.Height - 25, 25, 25))
+        Using ClearBrush As New SolidBrush(Color.Transparent)
+            ImageGraphics.FillRectangle(ClearBrush, New Rectangle(0, 0, 25, 25))
+            ImageGraphics.FillRectangle(ClearBrush, New Rectangle(Bitmap.Width - 25, 0, 25, 25))
+            ImageGraphics.FillRectangle(ClearBrush, New Rectangle(0, Bitmap.Height - 25, 25, 25))
+            ImageGraphics.FillRectangle(ClearBrush, New Rectangle(Bitmap.Width - 25, Bitmap.Height - 25, 25, 25))
+        End Using
+        ImageGraphics.Dispose()
         Return Bitmap
     End Function
 
@@ -113,11 +118,19 @@ Public Class SYVERELImageEffects
             ' both bitmaps.
             For ReflectX As Integer = 0 To ReflectBitmap.Width - 1
                 For ReflectY As Integer = 0 To ReflectBitmap.Height - 1
-                    If Bitmap.GetPixel(ReflectX, ReflectY).A >= 200 Then ImageGraphicsFinal.DrawEllipse(New Pen(ReflectBitmap.GetPixel(ReflectX, ReflectY)), New Rectangle(ReflectX, ReflectY, 1, 1))
+                    If Bitmap.GetPixel(ReflectX, ReflectY).A >= 200 Then
+                        Using ShinePen As New Pen(ReflectBitmap.GetPixel(ReflectX, ReflectY))
+                            ImageGraphicsFinal.DrawEllipse(ShinePen, New Rectangle(ReflectX, ReflectY, 1, 1))
+                        End Using
+                    End If
                 Next ReflectY
             Next ReflectX
         End If
 
+        ImageGraphicsFinal.Dispose()
+        ReflectionGradientBrush.Dispose()
+        ImageGraphics.Dispose()
+        ReflectBitmap.Dispose()
         Return Bitmap
     End Function
 
@@ -160,6 +173,11 @@ Public Class SYVERELImageEffects
 
         Dim ImageGraphicsFinal As Graphics = Graphics.FromImage(Bitmap)
         ImageGraphicsFinal.DrawImage(ReflectBitmap, -30, 0)
+        ImageGraphicsFinal.Dispose()
+        GradientPath.Dispose()
+        ReflectionGradientBrush.Dispose()
+        ImageGraphics.Dispose()
+        ReflectBitmap.Dispose()
         Return Bitmap
     End Function
 
@@ -252,6 +270,9 @@ Public Class SYVERELImageEffects
         BottomGraphics.DrawImage(DrawBitmap, New Point(0, 0))
         ' The reflection is placed directly under the last row of the original.
         BottomGraphics.DrawImage(BottomBitmap, New Point(0, DrawBitmap.Height))
+        BottomGraphics.Dispose()
+        ReflectGraphics.Dispose()
+        BottomBitmap.Dispose()
         Return ReflectBitmap
     End Function
 
@@ -649,8 +670,10 @@ Public Class SYVERELImageEffects
         ProgressBar.Close()
         ' Reassigning the ByVal parameter changes only the local reference. The caller still holds
         ' the original bitmap, and the washed-out copy reaches it only through the return value.
+        ImageGraphics.Dispose()
         DrawBitmap = BitmapCopy
         ImageGraphics = Graphics.FromImage(DrawBitmap)
+        ImageGraphics.Dispose()
         Return DrawBitmap
     End Function
 
