@@ -40,7 +40,7 @@ Class SYVERELLameProgress
     End Property
     Public ReadOnly Property REALTime() As String
         Get
-            Return _m.Groups(6).Value
+            Return _m.Groups(4).Captures(1).Value
         End Get
     End Property
     Public ReadOnly Property REALEstimate() As String
@@ -53,7 +53,7 @@ Class SYVERELLameProgress
     ''' </summary>
     Public ReadOnly Property PlayCPU() As Single
         Get
-            Return _m.Groups(8).Value
+            Return _m.Groups(6).Value
         End Get
     End Property
     Public ReadOnly Property ETA() As String
