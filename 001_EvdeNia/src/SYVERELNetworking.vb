@@ -123,6 +123,9 @@ Public Class SYVERELNetworking
                 Return True
             Catch ex As Net.Mail.SmtpException
                 MessageBox.Show(ex.StatusCode.ToString() + ": " + ex.Message, " Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                Message.Dispose()
+                SMTP.Dispose()
             End Try
         Catch ex As Exception
             MsgBox("Failure")
