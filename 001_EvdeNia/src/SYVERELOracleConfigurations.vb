@@ -54,6 +54,7 @@ Public Class SYVERELOracleConfigurations
                         RegSettings = RegSettings & vbCrLf & key & "|value|" & readValue
                     End If
                 Next
+                RegistryValue.Close()
                 ' False overwrites any existing file rather than appending.
                 My.Computer.FileSystem.WriteAllText(Filename, RegSettings, False)
 
@@ -73,8 +74,9 @@ Public Class SYVERELOracleConfigurations
     Public Sub LoadOracleConfigurationFile(ByVal Filename As String, ByVal RegistryLocation As String)
         Dim lstKeys As String = Nothing
         Dim intCount As Integer = 0
+        Dim sr As StreamReader = Nothing
         Try
-            Dim sr As New StreamReader(Filename)
+            sr = New StreamReader(Filename)
             Dim SingleLine As String = ""
             Do
                 SingleLine = sr.ReadLine()
@@ -100,6 +102,7 @@ Public Class SYVERELOracleConfigurations
             Loop Until SingleLine Is Nothing
             sr.Close()
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             MsgBox("Invalid configuration file", MsgBoxStyle.Information)
         End Try
 
