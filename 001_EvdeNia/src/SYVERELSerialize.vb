@@ -16,10 +16,10 @@ Friend Module SYVERELSerialize
     Friend Sub Serialize(ByVal strPath As String, ByVal myProps As Object, ByVal codeP As String)
         Try
             If codeP = "<ACCESS_CODE_1>" Or codeP = "<ACCESS_CODE_2>" Or codeP = "<ACCESS_CODE_3>" Then
-                Dim x As New FileStream(strPath, FileMode.OpenOrCreate)
-                Dim y = New BinaryFormatter
-                y.Serialize(x, myProps)
-                x.Close()
+                Using x As New FileStream(strPath, FileMode.Create)
+                    Dim y = New BinaryFormatter
+                    y.Serialize(x, myProps)
+                End Using
             End If
 
         Catch ex As Exception
@@ -48,6 +48,8 @@ Friend Module SYVERELSerialize
                     Return obj
                 Catch ex As SerializationException
                     Return obj
+                Finally
+                    sr.Close()
                 End Try
             Else : Return Nothing
             End If
