@@ -125,6 +125,9 @@ Public Class SYVERELSpecialisedFunctions
         Do Until NumOfItems = 0
             Dim ValueRead As String = MelriDexIO.ReadRegistry(SYVERELRegistryActions.RegistryType.CurrentUser, RegistryLocation, "recent" + Specification + (NumOfItems - 1).ToString)
             MelriDexIO.WriteRegistry(SYVERELRegistryActions.RegistryType.CurrentUser, RegistryLocation, "recent" + Specification + NumOfItems.ToString, ValueRead)
+            If NumOfItems = 1 Then
+                MelriDexIO.WriteRegistry(SYVERELRegistryActions.RegistryType.CurrentUser, RegistryLocation, "recent" + Specification + "0", Filename)
+            End If
 
             Dim ItemToModify As ToolStripMenuItem = ItemList(NumOfItems)
 
@@ -826,7 +829,8 @@ Public Class SYVERELSpecialisedFunctions
                 ' file is touched.
                 SHGetFileInfo(getFileType, FILE_ATTRIBUTE_NORMAL, fi, Convert.ToUInt32(Marshal.SizeOf(fi)), Convert.ToUInt32(SHGFI_ICON + SHGFI_SMALLICON + SHGFI_USEFILEATTRIBUTES))
                 Dim ico As Icon
-                ico = Icon.FromHandle(fi.hIcon)
+                ico = CType(Icon.FromHandle(fi.hIcon).Clone(), Icon)
+                DestroyIcon(fi.hIcon)
                 Return ico
         End Select
 
@@ -850,6 +854,10 @@ Public Class SYVERELSpecialisedFunctions
 
     <DllImport("Shell32.dll")> _
     Private Shared Function SHGetFileInfo(ByVal pszPath As String, ByVal dwFileAttributes As UInteger, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As UInteger, ByVal uFlags As UInteger) As IntPtr
+    End Function
+
+    <DllImport("user32.dll")> _
+    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
     End Function
 
     ''' <summary>
@@ -886,6 +894,7 @@ Public Class SYVERELSpecialisedFunctions
         bmp = New Bitmap(fullSize.Width, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height)
         graph = Graphics.FromImage(bmp)
         graph.CopyFromScreen(0, 0, 0, 0, bmp.Size)
+        graph.Dispose()
         ' The caller receives the bitmap and is responsible for disposing it.
         screenShot = bmp
 
