@@ -23,8 +23,9 @@ Public Class SYVERELSpeech
         Try
             TheSpeaker.SelectVoiceByHints(System.Speech.Synthesis.VoiceGender.Female, System.Speech.Synthesis.VoiceAge.Adult)
             TheSpeaker.Rate = CInt(Val(Speed))
-            TheSpeaker.SpeakAsync(Text)
             TheSpeaker.Volume = Volume
+            TheSpeaker.Resume()
+            TheSpeaker.SpeakAsync(Text)
             IsReading = True
         Catch ex As Exception
         End Try
