@@ -10,11 +10,13 @@ Public Class SYVERELSpellingChecker
         Dim SPChecker As FlatFileDictionary
         Dim Completed As Boolean
 
-        ' The bundled dictionary is rewritten on every call (False means overwrite, not
-        ' append). Words saved to the file by an earlier session are lost, and a read-only
+        ' The bundled dictionary is written only when the file is missing (False means overwrite, not
+        ' append). Words saved to the file by an earlier session are kept, and a read-only
         ' startup folder throws to the caller.
         DictionaryLocation = Application.StartupPath & "\en-US.dic"
-        My.Computer.FileSystem.WriteAllText(DictionaryLocation, My.Resources.enUS, False)
+        If Not My.Computer.FileSystem.FileExists(DictionaryLocation) Then
+            My.Computer.FileSystem.WriteAllText(DictionaryLocation, My.Resources.enUS, False)
+        End If
         SPChecker = New FlatFileDictionary(DictionaryLocation, False)
 
         SPSettings.DoSubforms = True
@@ -58,7 +60,9 @@ Public Class SYVERELSpellingChecker
 
 
         DictionaryLocation = Application.StartupPath & "\en-US.dic"
-        My.Computer.FileSystem.WriteAllText(DictionaryLocation, My.Resources.enUS, False)
+        If Not My.Computer.FileSystem.FileExists(DictionaryLocation) Then
+            My.Computer.FileSystem.WriteAllText(DictionaryLocation, My.Resources.enUS, False)
+        End If
         SPChecker = New FlatFileDictionary(DictionaryLocation, False)
 
         SPSettings.DoSubforms = True
