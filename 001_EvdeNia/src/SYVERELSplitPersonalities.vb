@@ -25,27 +25,27 @@ Public Class SYVERELSplitPersonalities
         Dim tempRect As Rectangle
         Dim tempNewBMP As Bitmap
         Dim newGraphics As Graphics
-        ' The / operator divides as Double, and storing the result in an Integer rounds half to
-        ' even. Width 800 gives 400, width 5 gives 2 (from 2.5) and width 7 gives 4 (from 3.5).
-        ' Both halves use this one width, so for odd widths they cover one column fewer or one
-        ' more than the image.
-        Dim xWidth As Integer = ImageIn.Width / 2
+        ' The \ operator divides as Integer and rounds down. Width 800 gives 400, width 5 gives 2
+        ' and width 7 gives 3. The left half uses this width and the right half takes the
+        ' remaining columns, so together they cover the whole image for odd widths too.
+        Dim xWidth As Integer = ImageIn.Width \ 2
         Dim xHeight As Integer = ImageIn.Height
         tempRect = New Rectangle(0, 0, xWidth, ImageIn.Height)
         ' tempHalf2 first holds the left section and is read by the effect before it is reused for
         ' the right section. Swapping these steps would apply the effect to the wrong half.
         tempHalf2 = SYVERELImageFunctions.ReturnSectionOfImage(ImageIn, tempRect)
         tempHalf1 = SYVERELImageEffects.InvertColouring(tempHalf2, False)
-        tempRect = New Rectangle(xWidth, 0, xWidth, ImageIn.Height)
+        tempRect = New Rectangle(xWidth, 0, ImageIn.Width - xWidth, ImageIn.Height)
         tempHalf2 = SYVERELImageFunctions.ReturnSectionOfImage(ImageIn, tempRect)
         ' A new Bitmap starts fully transparent, so any column the two halves do not cover stays
         ' transparent in the result.
         tempNewBMP = New Bitmap(ImageIn.Width, ImageIn.Height)
         newGraphics = Graphics.FromImage(tempNewBMP)
-        ' Passing a width and height makes DrawImage scale each half into an xWidth by xHeight
-        ' box, whatever size the section or effect returned.
+        ' Passing a width and height makes DrawImage scale each half into a box of its section's
+        ' width by xHeight, whatever size the section or effect returned.
         newGraphics.DrawImage(tempHalf1, 0, 0, xWidth, xHeight)
-        newGraphics.DrawImage(tempHalf2, xWidth, 0, xWidth, xHeight)
+        newGraphics.DrawImage(tempHalf2, xWidth, 0, ImageIn.Width - xWidth, xHeight)
+        newGraphics.Dispose()
         Return tempNewBMP
     End Function
     ''' <summary>
