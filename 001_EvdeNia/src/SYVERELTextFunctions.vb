@@ -67,7 +67,7 @@ Public Class SYVERELTextFunctions
         Select Case DayWithoutExtension
             Case "1"
                 FormattedDay = CStr(DateString(3) & DateString(4) & "st")
-            Case "21"
+            Case "21", "31"
                 FormattedDay = CStr(DateString(3) & DateString(4) & "st")
             Case "01"
                 FormattedDay = CStr(DateString(3) & DateString(4) & "st")
@@ -207,22 +207,18 @@ Public Class SYVERELTextFunctions
                         If CStr(CurrentLetter) = "{" Then
                             HelperRichTextBox.Select(LineStart + TextPos, 1)
                             HelperRichTextBox.SelectionColor = ScriptBracesForeColour
-                            TextPos += 1
                         End If
                         If CStr(CurrentLetter) = "}" Then
                             HelperRichTextBox.Select(LineStart + TextPos, 1)
                             HelperRichTextBox.SelectionColor = ScriptBracesForeColour
-                            TextPos += 1
                         End If
                         If CStr(CurrentLetter) = "[" Then
                             HelperRichTextBox.Select(LineStart + TextPos, 1)
                             HelperRichTextBox.SelectionColor = ScriptSquareBracketsForeColour
-                            TextPos += 1
                         End If
                         If CStr(CurrentLetter) = "]" Then
                             HelperRichTextBox.Select(LineStart + TextPos, 1)
                             HelperRichTextBox.SelectionColor = ScriptSquareBracketsForeColour
-                            TextPos += 1
                         End If
                     Else
                         ' CurrentLetterColour is kept across lines, so a quote left open colours
@@ -235,7 +231,6 @@ Public Class SYVERELTextFunctions
                             End If
                         End If
                         If CStr(CurrentLetter) = "<" Then
-                            TextPos += 1
                             CurrentLetterColour = ScriptPointedBracketForeColour
                             CurrentDefaultColour = ScriptPointedBracketForeColour
                         End If
@@ -261,12 +256,15 @@ Public Class SYVERELTextFunctions
                 ' KeywordsAreCaseSensitive says.
                 Dim NumberOfMatches() As String = Split(LowerCaseRichTextBoxText, LCase(Keyword))
                 For PositionOfWords = 0 To NumberOfMatches.Length
-                    HelperRichTextBox.Find(Keyword, HelperRichTextBox.SelectionStart + HelperRichTextBox.SelectionLength - 1, RichTextBoxFindOption Or RichTextBoxFinds.WholeWord)
-                    HelperRichTextBox.SelectionColor = ScriptKeywordForeColour
+                    If HelperRichTextBox.Find(Keyword, HelperRichTextBox.SelectionStart + HelperRichTextBox.SelectionLength - 1, RichTextBoxFindOption Or RichTextBoxFinds.WholeWord) >= 0 Then
+                        HelperRichTextBox.SelectionColor = ScriptKeywordForeColour
+                    End If
                 Next
             Next
         End If
-        Return HelperRichTextBox.Rtf
+        Dim ResultRtf As String = HelperRichTextBox.Rtf
+        HelperRichTextBox.Dispose()
+        Return ResultRtf
     End Function
     Private Function SingleToInt(ByVal SingleIn As Single) As Integer
         ' CInt rounds halves to even, so 2.5 gives 2 and 3.5 gives 4.
@@ -298,10 +296,13 @@ Public Class SYVERELTextFunctions
         ' The texture tiles BitmapForUse from the top-left, so the letters show the image's
         ' top-left area.
         Dim NewuTexture As New TextureBrush(BitmapForUse)
+        Processer.Dispose()
         Processer = Graphics.FromImage(NewBitmap)
         Processer.Clear(BackColour)
         Processer.TextRenderingHint = Drawing.Text.TextRenderingHint.ClearTypeGridFit
         Processer.DrawString(WordIn, Font, NewuTexture, New Point(0, 0)) 'draw the string.
+        NewuTexture.Dispose()
+        Processer.Dispose()
         Return NewBitmap
     End Function
 
