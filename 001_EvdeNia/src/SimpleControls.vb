@@ -11,6 +11,7 @@ Public Class EVLEDEXRevolutionaryButton
     Private hoverInImage As Image
     Private btext As String
     Private mTooltip As String
+    Private m_ToolTip As New System.Windows.Forms.ToolTip()
     Private _OriginalFormat As FlatStyle
     Private _HoverFormat As FlatStyle
 
@@ -20,8 +21,7 @@ Public Class EVLEDEXRevolutionaryButton
         End Get
         Set(ByVal value As String)
             mTooltip = value
-            ' Each assignment creates another ToolTip component for this button.
-            Dim m_ToolTip As New System.Windows.Forms.ToolTip()
+            ' Each assignment rebinds the text on this button's single ToolTip component.
             m_ToolTip.SetToolTip(Me, mTooltip)
         End Set
     End Property
@@ -105,10 +105,9 @@ Public Class EVLEDEXRevolutionaryButton
         Me.FlatStyle = OriginalFormat
     End Sub
     ''' <summary>
-    ''' Each visibility change creates a new ToolTip and binds the stored text to this button again.
+    ''' Each visibility change binds the stored text to this button's ToolTip again.
     ''' </summary>
     Private Sub EVLEDEXRevolutionaryButton_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        Dim m_ToolTip As New System.Windows.Forms.ToolTip()
         m_ToolTip.SetToolTip(Me, mTooltip)
     End Sub
 End Class
