@@ -20,6 +20,7 @@ Public Class EVLEDEXAppointmentCalendar
             counter += 1
         End While
         c.SaveAppointment(yearstring & "\Appointment " & counter & ".bbappointment", CodeForStorage, Stri, nameoftitle, descript)
+        UpdateBoldedDates()
     End Sub
 
     Private Sub MonthCalendar1_DateChanged(sender As Object, e As DateRangeEventArgs) Handles MonthCalendar1.DateChanged
