@@ -205,6 +205,7 @@ Public Class EVLEDEXDrawingLayers
         Dim GH As Graphics = Graphics.FromImage(NewImage)
         ' The thumbnail is scaled to 64x48 whatever the source's proportions.
         GH.DrawImage(DrawingControl.GetMainImage, 0, 0, 64, 48)
+        GH.Dispose()
         LayerPreviews.Images(CurrentLayer) = NewImage
         DrawingControl.SetMainImage(Layers(Me.SelectedIndices(0)), False)
 
@@ -226,6 +227,7 @@ Public Class EVLEDEXDrawingLayers
 
 
         Next
+        FinalGh.Dispose()
         DrawingControl.SetupBackgroundImage(FinalImage)
 
     End Sub
@@ -345,6 +347,7 @@ Public Class EVLEDEXTagListBox
             Dim FinalImage As New Bitmap(LinkedDrawingControl.GetMainImage)
             Dim FinalGH As Graphics = Graphics.FromImage(FinalImage)
             FinalGH.DrawRectangle(NewPen, NewRect)
+            FinalGH.Dispose()
             LinkedDrawingControl.MainImage.Image = FinalImage
             Dim Spct As Integer
             ' Y=300 on a height of 600 gives 50, so the scroll value becomes half of Maximum. Spct
@@ -355,6 +358,7 @@ Public Class EVLEDEXTagListBox
             LinkedDrawingControl.LinkedHorizontalScroll.Value = LinkedDrawingControl.LinkedHorizontalScroll.Maximum * (Spct / 100)
 
         End If
+        NewPen.Dispose()
 
 
     End Sub
