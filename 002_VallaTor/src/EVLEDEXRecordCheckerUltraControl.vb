@@ -298,7 +298,7 @@ Public Class EVLEDEXRecordCheckerUltraControl
             Catch ex2 As Exception
 
             End Try
-            My.Computer.Clipboard.SetImage(accImage)
+            If accImage IsNot Nothing Then My.Computer.Clipboard.SetImage(accImage)
         End Try
     End Sub
 
@@ -320,7 +320,7 @@ Public Class EVLEDEXRecordCheckerUltraControl
             Catch ex2 As Exception
 
             End Try
-            My.Computer.Clipboard.SetImage(accImage)
+            If accImage IsNot Nothing Then My.Computer.Clipboard.SetImage(accImage)
         End Try
     End Sub
 
@@ -439,6 +439,7 @@ Public Class EVLEDEXRecordCheckerUltraControl
             Me.ContextMenuStrip.Items.Add(accToolStripSeperator)
             ImageContextItem.Text = "Edit image"
             ImageContextItem.Image = My.Resources.VSProject_imagefile2
+            RemoveHandler ImageContextItem.Click, AddressOf ImageEdit
             AddHandler ImageContextItem.Click, AddressOf ImageEdit
             Me.ContextMenuStrip.Items.Add(ImageContextItem)
         Catch ex As Exception
@@ -448,7 +449,7 @@ Public Class EVLEDEXRecordCheckerUltraControl
 
     Private Sub ContextOpened() Handles MyContext.Opened
         ' "Edit image" is enabled only when the current cell is an image cell.
-        If GetCellType(CurrentCell.GetType) = CellType.Image Then
+        If CurrentCell IsNot Nothing AndAlso GetCellType(CurrentCell.GetType) = CellType.Image Then
             ImageContextItem.Enabled = True
         Else
             ImageContextItem.Enabled = False
