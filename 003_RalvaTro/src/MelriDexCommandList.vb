@@ -95,7 +95,7 @@ Public Class MelriDexCommandList
         Command.Description = "Gets the sine value of a value which is requested through a BBInputBox"
         CommandList.Add(Command)
         Command = New BRCommand
-        Command.Command = "cossine input [" + "]"
+        Command.Command = "cosine input [" + "]"
         Command.Description = "Gets the cosine value of a value which is requested through a BBInputBox"
         CommandList.Add(Command)
         Command = New BRCommand
