@@ -413,6 +413,7 @@ Partial Class PRILANEXControlForm
             ' Neither filter nor path is quoted, e.g. Open Dialog [*.txt, C:\Scripts].
             Document.SelectedText = "Open Dialog [" & mDialog & ", " & mFolderDialog.SelectedPath & "]"
         End If
+        mFolderDialog.Dispose()
     End Sub
 
     Private Sub SaveDialogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveDialogToolStripMenuItem.Click
@@ -423,6 +424,7 @@ Partial Class PRILANEXControlForm
         If mFolderDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Document.SelectedText = "Save Dialog [" & mDialog & ", " & mFolderDialog.SelectedPath & "]"
         End If
+        mFolderDialog.Dispose()
     End Sub
 
 #End Region
