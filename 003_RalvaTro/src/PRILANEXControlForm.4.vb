@@ -328,9 +328,14 @@ Partial Class PRILANEXControlForm
         mOpenFile.Filter = "All supported (*.jpg, *.bmp, *.gif)|*.bmp; *.jpg; *.gif"
         Dim mSaveFile As New SaveFileDialog
         mSaveFile.Filter = "All supported (*.jpg, *.bmp, *.gif)|*.bmp; *.jpg; *.gif"
-        ' The percentage is asked before either file dialog; CType throws for text that is not a
-        ' whole number, such as "" or "abc", and no dialog is then shown.
-        Dim mReflection As Integer = CType(SYVERELDisplays.BBTextInputBox("Please insert the reflection percentage", mColour1, mColour2, "Input Box", False, False, False, FormStartPosition.CenterScreen), Integer)
+        ' The percentage is asked before either file dialog; text that CType cannot convert, such
+        ' as "" or "abc", ends the handler and no dialog is then shown.
+        Dim mReflection As Integer
+        Try
+            mReflection = CType(SYVERELDisplays.BBTextInputBox("Please insert the reflection percentage", mColour1, mColour2, "Input Box", False, False, False, FormStartPosition.CenterScreen), Integer)
+        Catch ex As Exception
+            Exit Sub
+        End Try
         ' And does not short-circuit, so the save dialog is shown even after the open dialog is
         ' cancelled; the command is inserted only when both return OK.
         If mOpenFile.ShowDialog = DialogResult.OK And mSaveFile.ShowDialog = DialogResult.OK Then
@@ -419,7 +424,10 @@ Partial Class PRILANEXControlForm
             Loop
             ' Drops the trailing ", " and closes the bracket: "a" then "b" gives "Random List [a,
             ' b, ", which becomes "Random List [a, b]".
-            mString = mString.Substring(0, mString.Length - 2) & "]"
+            If mString.EndsWith(", ") Then
+                mString = mString.Substring(0, mString.Length - 2)
+            End If
+            mString = mString & "]"
             Document.SelectedText = mString
         Catch ex As Exception
 
