@@ -20,9 +20,10 @@ Public Class BBEBBCSerials
     Public Sub SaveImage(ByVal Filename As String, ByVal BitmapIn As Image, ByVal CodeP As String)
         Dim BitmapOut As New Bitmap(BitmapIn.Width, BitmapIn.Height)
         If CodeP = "4313-BBPC-0791-7184-4312-5696-5236-6864-7723-6542-4785" Then
+            Dim BitmapSrc As New Bitmap(BitmapIn)
             For i = 0 To BitmapIn.Width - 1
                 For j = 0 To BitmapIn.Height - 1
-                    Dim CurPixel As Color = BitmapOut.GetPixel(i, j)
+                    Dim CurPixel As Color = BitmapSrc.GetPixel(i, j)
                     Dim R As Integer = CInt(CurPixel.R * 3.41)
                     Dim G As Integer = CInt(CurPixel.G * 3.41)
                     Dim B As Integer = CInt(CurPixel.B * 3.41)
@@ -35,7 +36,9 @@ Public Class BBEBBCSerials
                 Next
             Next
             BitmapOut.Save(Filename, Imaging.ImageFormat.Bmp)
+            BitmapSrc.Dispose()
         End If
+        BitmapOut.Dispose()
 
     End Sub
 End Class
