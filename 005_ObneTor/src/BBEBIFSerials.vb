@@ -92,24 +92,29 @@ Imports System.IO.Packaging
         mCurrentZip = path
         Dim fi As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(path)
 
+        IO.File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "imgdata.ser")
         Dim zipPackage As Package = Package.Open(mCurrentZip, IO.FileMode.OpenOrCreate, FileAccess.ReadWrite)
-        Dim newarc As SYVERELArchiveFile
-        For Each part As PackagePart In zipPackage.GetParts
-            Dim name As String = part.Uri.OriginalString.Substring(1)
-            Dim stream = part.GetStream
+        Try
+            Dim newarc As SYVERELArchiveFile
+            For Each part As PackagePart In zipPackage.GetParts
+                Dim name As String = part.Uri.OriginalString.Substring(1)
+                Using stream = part.GetStream
 
-            Dim data(CInt(stream.Length - 1)) As Byte
-            stream.Read(data, 0, data.Length)
-            If name.EndsWith(".ser") Then
-                IO.File.WriteAllBytes((My.Computer.FileSystem.SpecialDirectories.Temp & "imgdata.ser"), data)
-            End If
+                    Dim data(CInt(stream.Length - 1)) As Byte
+                    stream.Read(data, 0, data.Length)
+                    If name.EndsWith(".ser") Then
+                        IO.File.WriteAllBytes((My.Computer.FileSystem.SpecialDirectories.Temp & "imgdata.ser"), data)
+                    End If
+                End Using
 
-            If Not IO.Path.GetExtension(name) = ".psmdcp" AndAlso Not name.IndexOf("_rels") > -1 Then
-                newarc = New SYVERELArchiveFile(name)
-            End If
-        Next
-        zipPackage.Close()
-        ZenlatorBusiness.CorruptBBFile(path)
+                If Not IO.Path.GetExtension(name) = ".psmdcp" AndAlso Not name.IndexOf("_rels") > -1 Then
+                    newarc = New SYVERELArchiveFile(name)
+                End If
+            Next
+        Finally
+            zipPackage.Close()
+            ZenlatorBusiness.CorruptBBFile(path)
+        End Try
     End Sub
     Public Sub SaveBIF(ByVal ImageIn As Bitmap, ByVal Filename As String, ByVal Password As String, ByVal Tags As String, ByVal MacroString As String, ByVal DocumentReadOnly As Boolean, Optional ByVal OriginalImage As Bitmap = Nothing, Optional ByVal ColourInformation As List(Of String) = Nothing)
         Try
@@ -125,6 +130,8 @@ Imports System.IO.Packaging
             BIFimg.BBFileTags = My.User.Name & vbNewLine & Today.ToString
             BIFimg.ColourInformation = ColourInformation
             BIFimg.DocumentReadOnly = DocumentReadOnly
+            Dim networker As New SYVERELNetworking
+            BIFimg.CurrentComputerCode = networker.MacAddress
             SYVERELSerialize.Serialize(My.Computer.FileSystem.SpecialDirectories.Temp & "\dimg.ser", BIFimg)
             Compression.AddFileToZip(My.Computer.FileSystem.SpecialDirectories.Temp & "\dimg.ser", "", SYVERELCompressions.CompressionType.Maximum)
             ZenlatorBusiness.CorruptBBFile(Filename)
@@ -266,7 +273,7 @@ Imports System.IO.Packaging
 
                 line = LCase(ss.ReadLine())
 
-                If Not line Is Nothing AndAlso (line.StartsWith(TagsIn) Or TagsIn.StartsWith(line)) Then
+                If Not line Is Nothing AndAlso line <> "" AndAlso (line.StartsWith(TagsIn) Or TagsIn.StartsWith(line)) Then
                     ss.Close()
                     Return True
                 End If

@@ -178,6 +178,13 @@ Public Class FileFormatTests
         Assert.Equal("macro", macro)
         Assert.Equal({file}, bif.GetFilesWithTag("beach", Folder).ToArray)
         Assert.Empty(bif.GetFilesWithTag("mountain", Folder))
+
+        ' A read-only picture stays open to change on the computer that saved it, and a blank tag
+        ' line matches no search.
+        bif.SaveBIF(Picture(), InFolder("mine.bif"), "", "sea" & vbNewLine & vbNewLine & "sand", "", True)
+        bif.LoadBIF(InFolder("mine.bif"), "", tags, macro, readOnlyImage)
+        Assert.False(readOnlyImage)
+        Assert.Empty(bif.GetFilesWithTag("mountain", Folder))
     End Sub
 
     <Fact>
