@@ -83,7 +83,7 @@ Imports System.Drawing
 
             Return bp.MainImage
         Else
-            Dim nf As New PRILANEXPasswordedDocumentFile
+            Using nf As New PRILANEXPasswordedDocumentFile
             If nf.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If nf.PasswordInput.Text = bp.Password Then
                     Return bp.MainImage
@@ -93,6 +93,7 @@ Imports System.Drawing
             Else
                 Return New Drawing.Bitmap(1, 1)
             End If
+            End Using
 
 
         End If
