@@ -46,22 +46,24 @@ Imports System.Windows.Forms
         Dim part As PackagePart
         Dim currentSerialsFile As String
         Dim pPart As Stream
+        Try
         For Each part In oPackage.GetParts
             sUri = part.Uri.OriginalString.Substring(1)
             Select Case sUri
                 Case "qq.prilanex"
                     pPart = part.GetStream
-                    Dim bytes(CInt(pPart.Length - 1)) As Byte
-                    pPart.Read(bytes, 0, bytes.Length)
+                    Dim bytes() As Byte = New BinaryReader(pPart).ReadBytes(CInt(pPart.Length))
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\qq.prilanex", bytes)
                     currentSerialsFile = My.Computer.FileSystem.SpecialDirectories.Temp & "\qq.prilanex"
                     quizUEHelper = New BBEQuickQuizUltraExtension
                     quizUEHelper = SYVERELSerialize.Deserialize(currentSerialsFile)
             End Select
         Next
+        Finally
         oPackage.Close()
 
         RennerexsBusiness.CorruptBBFile(Path)
+        End Try
         QuizTitle = quizUEHelper.QuizTitle
         Return quizUEHelper.StandardQuestionList
     End Function
@@ -133,8 +135,7 @@ End Class
 
                     Case "data.ser"
                         pPart = part.GetStream
-                        Dim bytes(CInt(pPart.Length - 1)) As Byte
-                        pPart.Read(bytes, 0, bytes.Length)
+                        Dim bytes() As Byte = New BinaryReader(pPart).ReadBytes(CInt(pPart.Length))
                         IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\sers.temp", bytes)
                         currentSerialsFile = My.Computer.FileSystem.SpecialDirectories.Temp & "\sers.temp"
                         Dim ERUXFile As New BBERUXSerial
@@ -419,12 +420,12 @@ End Class
         Dim part As PackagePart
         Dim currentSerialsFile As String
         Dim pPart As Stream
+        Try
         For Each part In oPackage.GetParts
             sUri = part.Uri.OriginalString.Substring(1)
-            If sUri.EndsWith(CStr(TutorialPageNumber) & ".serials") Then
+            If String.Equals(sUri, "Page" & CStr(TutorialPageNumber) & ".serials", StringComparison.OrdinalIgnoreCase) Then
                 pPart = part.GetStream
-                Dim bytes(CInt(pPart.Length - 1)) As Byte
-                pPart.Read(bytes, 0, bytes.Length)
+                Dim bytes() As Byte = New BinaryReader(pPart).ReadBytes(CInt(pPart.Length))
                 IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\Rennerex's Business\Tutorial Master\Read\" & "sers." & TutorialPageNumber & ".temp", bytes)
                 currentSerialsFile = My.Computer.FileSystem.SpecialDirectories.Temp & "\Rennerex's Business\Tutorial Master\Read\" & "sers." & TutorialPageNumber & ".temp"
                 pd = New BBETutorialMasterSerials
@@ -433,7 +434,9 @@ End Class
                 ContentType = pd.ContentType
             End If
         Next
+        Finally
         oPackage.Close()
+        End Try
     End Sub
 
     Private Sub NewArchive(ByVal Filename As String)
