@@ -66,9 +66,11 @@ Friend Class SYVERELFileInformation
         Try
             Dim position = Filename.Length - 1 'Place position at the length of the filename path, and subtract by 1 because of Arrays.
 
-            While Filename(position) <> "." 'While position isn't a period, keep subtracting by 1 to get the filetype.
+            While position >= 0 AndAlso Filename(position) <> "." AndAlso Filename(position) <> "\" AndAlso Filename(position) <> "/" 'While position isn't a period, keep subtracting by 1 to get the filetype.
                 position = position - 1
             End While
+
+            If position < 0 OrElse Filename(position) <> "." Then Return String.Empty
 
             Return Filename.Substring(position, Filename.Length - position) ' Return the file extension of the file.
         Catch ex As Exception
