@@ -51,7 +51,9 @@ Public Class SYVERELNetworking
         End Try
     End Function
     Public Function IPAddress() As String
-        Dim ipA As String = Net.Dns.GetHostEntry(Net.Dns.GetHostName).AddressList(0).ToString()
+        Dim addrs As Net.IPAddress() = Net.Dns.GetHostEntry(Net.Dns.GetHostName).AddressList
+        Dim ipv4 As Net.IPAddress = Array.Find(addrs, Function(a As Net.IPAddress) a.AddressFamily = Net.Sockets.AddressFamily.InterNetwork)
+        Dim ipA As String = If(ipv4, addrs(0)).ToString()
         Return ipA
     End Function
     Public Function HostName() As String
@@ -59,8 +61,8 @@ Public Class SYVERELNetworking
     End Function
     Public Function SendEmail(ToWho As String, SmtpClient As String, Subject As String, LoginID As String, LoginPassword As String, TextToInsert As String, Optional ByVal AttachmentLocation As String = Nothing) As Boolean
         Try
-            Dim client As New Net.Mail.SmtpClient(SmtpClient)
-            Dim Message As New MailMessage(LoginID, ToWho, Subject, TextToInsert) 'The message you type and send
+            Using client As New Net.Mail.SmtpClient(SmtpClient)
+            Using Message As New MailMessage(LoginID, ToWho, Subject, TextToInsert) 'The message you type and send
             If AttachmentLocation = Nothing Then
             Else
                 Try
@@ -69,7 +71,7 @@ Public Class SYVERELNetworking
                         Message.Attachments.Add(data)
                     End If
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
             client.EnableSsl = True
@@ -83,6 +85,8 @@ Public Class SYVERELNetworking
 
                 MessageBox.Show(ex.StatusCode.ToString() + ": " + ex.Message, " Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
+            End Using
+            End Using
 
         Catch ex As Exception
             MsgBox("Failure")
