@@ -5,11 +5,12 @@ Imports System.IO
 Friend Module SYVERELSerialize
 	Friend Sub Serialize(ByVal strPath As String, ByVal myProps As Object)
 		Try
-			Dim sfs As New FileStream(strPath, FileMode.OpenOrCreate)
+			Using sfs As New FileStream(strPath, FileMode.Create)
 			Dim bf As New BinaryFormatter
 			bf.SurrogateSelector = BBMPageSettingsSurrogate.Selector
 			bf.Serialize(sfs, CType(myProps, Object))
 			sfs.Close()
+			End Using
 		Catch ex As Exception
 		End Try
 	End Sub 'Serialize
@@ -28,7 +29,9 @@ Friend Module SYVERELSerialize
 
 				Return myProps
 			Catch ifue As SerializationException
-				Return myProps
+				Return Nothing
+			Finally
+				sfs.Close()
 			End Try
 
 		Catch
