@@ -14,6 +14,7 @@ Public Class SYVERELExtensibleBlizzardWarcraftTFTExtensions
         gr.DrawImage(My.Resources.BtnBorder, 0, 0, 64, 64)
 
         gr.DrawImage(ImageBtn, 4, 4, 56, 56)
+        gr.Dispose()
 
         Return bmp
     End Function
@@ -30,6 +31,7 @@ Public Class SYVERELExtensibleBlizzardWarcraftTFTExtensions
 
         ' 8 + 48 + 8 = 64 leaves an 8-pixel frame visible.
         gr.DrawImage(ImageBtn, 8, 8, 48, 48)
+        gr.Dispose()
 
         Return bmp
     End Function
@@ -67,6 +69,11 @@ Public Class SYVERELExtensibleBlizzardWarcraftTFTExtensions
         ' the picture's 4-pixel margin.
         gr.DrawRectangle(p, DisabledRect)
         gr2.DrawImage(bmp, 0, 0)
+        gr.Dispose()
+        gr2.Dispose()
+        p.Dispose()
+        sb.Dispose()
+        bmp.Dispose()
 
         Return bmp2
     End Function
