@@ -308,7 +308,7 @@ Partial Public Class PainterProUltraImage
         If Filename = vbNullString Then
             Dim ofd As New OpenFileDialog
             ofd.Filter = "All supported formats (*.bif, *.bba,*.evledex, *.bmp, *.jpg, *.gif,  *.emf, *.ico, *.png, tiff)|*.bif; *.bmp; *.jpg; *.gif; *.evledex; *.emf; *.ico; *.png; *.tiff; *.bba|Rennerex's Imaging Format (*.bif)|*.bif|Bitmap images (*.bmp)|*.bmp|Joint Photographics Experts Group (*.jpg)|*.jpg|Graphics Interchange Format (*.gif)|*.gif|Rennerex's Business Compression method (*.evledex)|*.evledex|Rennerex's Business Advanced compression method (*.bba)|*.bba|Icon format for Windows (*.ico)|*.ico|Tagged Image File Format (*.tiff)|*.tiff|Enhanced Metafile (*.emf)|*.emf|Portable Network Graphics (*.png)|*.png"
-            If ofd.FileName <> "" Then
+            If LastFile <> "" Then
                 ofd.FileName = My.Computer.FileSystem.GetFileInfo(LastFile).Name
             End If
             If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -398,6 +398,9 @@ Partial Public Class PainterProUltraImage
         If OurDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             pd.PrintRTB(ImageStore.Rtf, "", "", FontToUse, FontToUse, Color.White, False, SYVERELGreenPrint.PageStampType.None, False, False, False, False, OurDialog.PrinterSettings, Nothing, Nothing)
         End If
+        FontToUse.Dispose()
+        OurDialog.Dispose()
+        ImageStore.Dispose()
     End Sub
     Sub PrintPreviewSub()
         ' The preview opens as a new tab in the main tab control and uses this form's icon.
@@ -429,6 +432,9 @@ Partial Public Class PainterProUltraImage
         Try
             CType(PainterProUltraMain.MainMDITabControl.SelectedForm, PainterProUltraImage).SaveFile()
         Catch ex As Exception
+            If TypeOf PainterProUltraMain.MainMDITabControl.SelectedForm Is PainterProUltraImage Then
+                MsgBox("The image could not be saved: " & ex.Message, MsgBoxStyle.Exclamation)
+            End If
 
         End Try
     End Sub
