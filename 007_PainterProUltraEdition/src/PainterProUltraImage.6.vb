@@ -75,9 +75,10 @@ Partial Public Class PainterProUltraImage
         newopendialog.Filter = "All supported (.jpg, *.bmp, *.png)|*.jpg; *.bmp; *.png"
         If newopendialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                Dim NewImage As System.Drawing.Image = System.Drawing.Image.FromFile(newopendialog.FileName)
+                Using NewImage As System.Drawing.Image = System.Drawing.Image.FromFile(newopendialog.FileName)
+                End Using
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
@@ -309,17 +310,25 @@ Partial Public Class PainterProUltraImage
         ' the same list, so picking the same file twice loads it twice. The loop ends only on
         ' Cancel, which closing the dialog also returns. Cancelling at once hands MergeImages an
         ' empty list.
-        While OpenFileDialog.ShowDialog <> Windows.Forms.DialogResult.Cancel
-            For Each filename As String In OpenFileDialog.FileNames
-                ' Image.FromFile keeps each file open while its image is alive, and nothing here
-                ' catches its exception for a missing or unreadable file. One bad file ends the
-                ' handler before anything is merged.
-                sList.Add(System.Drawing.Image.FromFile(filename))
-            Next
-        End While
+        Try
+            While OpenFileDialog.ShowDialog <> Windows.Forms.DialogResult.Cancel
+                For Each filename As String In OpenFileDialog.FileNames
+                    ' Image.FromFile keeps each file open while its image is alive, until the
+                    ' images are released below. One bad file ends the loading before anything
+                    ' is merged.
+                    sList.Add(System.Drawing.Image.FromFile(filename))
+                Next
+            End While
 
-        ' The merged result replaces the main image outright.
-        DrawingControl.SetMainImage(MergeImages(sList, 300), False)
+            ' The merged result replaces the main image outright.
+            DrawingControl.SetMainImage(MergeImages(sList, 300), False)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            For Each sImage As Image In sList
+                sImage.Dispose()
+            Next
+        End Try
     End Sub
 #End Region
 
