@@ -25,6 +25,7 @@ Partial Public Class PainterProUltraImage
             Else
                 DrawingControl.DrawImageOnCrop(BBMIWantItThere.IWantItThereAlphaMode((DrawingControl.ReturnCroppedBitmap), DrawingControl.PrimaryColor, img1, HighToleranceLevel.Value, LowToleranceLevel.Value, resize, True))
             End If
+            img1.Dispose()
         End If
         mLastCommand = DirectCast(sender, ToolStripMenuItem)
     End Sub
@@ -54,6 +55,7 @@ Partial Public Class PainterProUltraImage
                 DrawingControl.DrawImageOnCrop(BBMIWantItThere.IWantItThereBasicImageMode((DrawingControl.ReturnCroppedBitmap), img1, colours, HighToleranceLevel.Value, LowToleranceLevel.Value, resize, True))
 
             End If
+            img1.Dispose()
         End If
         mLastCommand = DirectCast(sender, ToolStripMenuItem)
     End Sub
@@ -98,7 +100,7 @@ Partial Public Class PainterProUltraImage
             light.Add(DrawingControl.PrimaryColor)
             If DrawingControl.ReturnCroppedBitmap Is Nothing Then
                 If SelectedColours.Count = 0 Then
-                    DrawingControl.SetMainImage(BBMIWantItThere.IWantItThereColourMode(DrawingControl.GetMainImage, color1, light, HighToleranceLevel.Value, LowToleranceLevel.Value, True), False)
+                    DrawingControl.SetMainImage(BBMIWantItThere.IWantItThereGradientMode(DrawingControl.GetMainImage, light, color1, color2, HighToleranceLevel.Value, LowToleranceLevel.Value, GMode, True), False)
 
                 Else
                     DrawingControl.SetMainImage(BBMIWantItThere.IWantItThereGradientMode(DrawingControl.GetMainImage, SelectedColours, color1, color2, HighToleranceLevel.Value, LowToleranceLevel.Value, GMode, True), False)
@@ -139,7 +141,6 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     Private Sub SpecialModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpecialModeToolStripMenuItem.Click
-        DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
         Dim CD As New ColorDialog
         If CD.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -206,7 +207,9 @@ Partial Public Class PainterProUltraImage
         DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
         ' The whole image is used even when a crop is active. A white brush is passed with it.
-        DrawingControl.SetMainImage(SYVERELImageFunctions.CirculateWithoutFrame(DrawingControl.GetMainImage, New SolidBrush(Color.White)), False)
+        Using whiteBrush As New SolidBrush(Color.White)
+            DrawingControl.SetMainImage(SYVERELImageFunctions.CirculateWithoutFrame(DrawingControl.GetMainImage, whiteBrush), False)
+        End Using
         mLastCommand = DirectCast(sender, ToolStripMenuItem)
 
     End Sub
@@ -215,7 +218,9 @@ Partial Public Class PainterProUltraImage
         DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
         ' The whole image is used even when a crop is active. White and black are passed with it.
-        DrawingControl.SetMainImage(SYVERELImageFunctions.CirculateWithFrame(DrawingControl.GetMainImage, New SolidBrush(Color.White), Color.Black), False)
+        Using whiteBrush As New SolidBrush(Color.White)
+            DrawingControl.SetMainImage(SYVERELImageFunctions.CirculateWithFrame(DrawingControl.GetMainImage, whiteBrush, Color.Black), False)
+        End Using
         mLastCommand = DirectCast(sender, ToolStripMenuItem)
 
     End Sub
@@ -231,10 +236,10 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     Private Sub GlowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GlowToolStripMenuItem.Click
-        DrawingControl.AddToUndo()
         mCommandList.Add(sender.Name)
         Dim CD As New ColorDialog
         If CD.ShowDialog = Windows.Forms.DialogResult.OK Then
+            DrawingControl.AddToUndo()
             DrawingControl.SetMainImage(SYVERELImageEffects.AddGlow(DrawingControl.GetMainImage, CD.Color), False)
         End If
         mLastCommand = DirectCast(sender, ToolStripMenuItem)
@@ -405,9 +410,11 @@ Partial Public Class PainterProUltraImage
     End Sub
 
     Private Sub cmdFindMoreTags_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindMoreTags.Click
-        ' The text of the first selected tag is used, so at least one tag must be selected.
+        ' The text of the first selected tag is used; with no tag selected nothing happens.
         ' Whatever BBGetTags returns is opened in a new child window.
-        My.Forms.PainterProUltraMain.NewChild(SYVERELDisplays.BBGetTags(EvledexTagListBox1.SelectedItems.Item(0).Text))
+        If EvledexTagListBox1.SelectedItems.Count > 0 Then
+            My.Forms.PainterProUltraMain.NewChild(SYVERELDisplays.BBGetTags(EvledexTagListBox1.SelectedItems.Item(0).Text))
+        End If
 
     End Sub
 
