@@ -34,6 +34,9 @@ Partial Public Class PainterProUltraImage
 
         ' The octagon is laid out on a 500x500 canvas, with each image at 150x150.
         DrawingControl.SetMainImage(SYVERELImageFunctions.CreateLayerOctagon(Items, New Size(500, 500), New Size(150, 150)), False)
+        For Each mLoaded In Items
+            mLoaded.Dispose()
+        Next
     End Sub
 
     Private Sub LayerSquareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LayerSquareToolStripMenuItem.Click
@@ -52,6 +55,9 @@ Partial Public Class PainterProUltraImage
 
         ' All images collected across the dialog rounds are passed in the order they were chosen.
         DrawingControl.SetMainImage(SYVERELImageFunctions.CreateLayerCake(Items, 5, 300, 5, Nothing), False)
+        For Each mLoaded In Items
+            mLoaded.Dispose()
+        Next
     End Sub
 
     Private Sub cmdAddLayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddLayer.Click
@@ -64,9 +70,9 @@ Partial Public Class PainterProUltraImage
             Dim z As FileInfo
             For Each item In mOpenFile.FileNames
                 z = My.Computer.FileSystem.GetFileInfo(item)
-                ' Extension matching is case-sensitive, so a file ending in ".BIF" is read through
-                ' Image.FromFile instead of the BIF loader.
-                If z.Extension = ".bif" Then
+                ' Extension matching ignores case, so a file ending in ".BIF" is also read through
+                ' the BIF loader.
+                If z.Extension.ToLowerInvariant() = ".bif" Then
                     Dim mSerial As New BBEBIFSerials
 
                     ' The layer is named after the file name including its extension.
@@ -191,6 +197,7 @@ Partial Public Class PainterProUltraImage
             ' to black at the bottom.
             Dim brush As New LinearGradientBrush(rect, mDialog.Color, Color.Black, LinearGradientMode.Vertical)
             DrawingControl.SetMainImage(SYVERELImageFunctions.CirculateWithFrame(DrawingControl.GetMainImage(), brush, Color.Black), False)
+            brush.Dispose()
 
             Dim mFile As New OpenFileDialog()
             mFile.Filter = "All supported (*.bmp, *.jpg, *.gif, *.png)|*.bmp; *.jpg; *.gif; *.png"
@@ -205,20 +212,21 @@ Partial Public Class PainterProUltraImage
                 Dim w As Integer
 
                 If SYVERELDisplays.BBMsgBox("Would you like to add a reflection?", mColour1, mColour2, "Message", False, True, False, Nothing, False, FormStartPosition.CenterScreen) = DialogResult.OK Then
-                    ' A 400x200 input gives 2 * 200 = 400, so the resized image is 200 wide and
-                    ' 400 high before the 100-pixel reflection is added.
-                    dim mHeight as Integer = (input.Width / input.Height * 200)
+                    ' A 400x200 input gives 0.5 * 200 = 100, so the resized image is 200 wide and
+                    ' 100 high before the 100-pixel reflection is added.
+                    dim mHeight as Integer = (input.Height / input.Width * 200)
 
                     output = SYVERELImageFunctions.ResizeImage(input, New Size(200, mHeight), Color.Transparent)
                     output = SYVERELImageEffects.ImageReflect(output, 100, True)
                 Else
                     ' The Double ratio is rounded to Integer on assignment. A 300x200 input gives
-                    ' 1.5 * 300 = 450, so the output is 300 wide and 450 high.
-                    w = (input.Width / input.Height * 300)
+                    ' 200 / 300 * 300 = 200, so the output is 300 wide and 200 high.
+                    w = (input.Height / input.Width * 300)
                     output = SYVERELImageFunctions.ResizeImage(input, New Size(300, w), Color.Transparent)
                 End If
 
                 DrawingControl.DrawImageAtCenter(output)
+                input.Dispose()
 
 
                 ' The shine step runs with SourceCopy, and the saved mode is restored only after
@@ -354,7 +362,10 @@ Partial Public Class PainterProUltraImage
             If mFile.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim mGraphics As Graphics
                 mGraphics = Graphics.FromImage(DrawingControl.GetMainImage())
-                DrawingControl.DrawImageAtCenter(Image.FromFile(mFile.FileName))
+                mGraphics.Dispose()
+                Using mPicture As Image = Image.FromFile(mFile.FileName)
+                    DrawingControl.DrawImageAtCenter(mPicture)
+                End Using
                 If SYVERELDisplays.BBMsgBox("Would you like to add a shine?", mColour1, mColour2, "Message", False, True, False, Nothing, False, FormStartPosition.CenterScreen) = DialogResult.OK Then
                     DrawingControl.SetMainImage(SYVERELImageFunctions.AddDiagonalShine(DrawingControl.GetMainImage(), SYVERELStylesAndTypes.DiagonalGradientType.Forwards), False)
                 End If
