@@ -57,18 +57,18 @@ Public Class BBCRGBSliderBoxControl
                     If BMP Is Nothing Then
                         Call SliderBoxControl_Load(Me, System.EventArgs.Empty)
                     End If
-                    Dim bob As Integer
+                    Dim Level As Integer
                     Select Case ColorChoice
                         Case ColourType.Red
-                            bob = BMP.GetPixel(value, 1).R()
+                            Level = BMP.GetPixel(value, 1).R()
                         Case ColourType.Green
-                            bob = BMP.GetPixel(value, 1).G()
+                            Level = BMP.GetPixel(value, 1).G()
                         Case ColourType.Blue
-                            bob = BMP.GetPixel(value, 1).B()
+                            Level = BMP.GetPixel(value, 1).B()
                         Case ColourType.Alpha
-                            bob = BMP.GetPixel(value, 1).A()
+                            Level = BMP.GetPixel(value, 1).A()
                     End Select
-                    Color1 = bob
+                    Color1 = Level
 
                     Dim p As Point
                     p.Y = 1

@@ -756,28 +756,28 @@ Public Class EVLEDEXCobraRichTextBox
     End Function
 
     Public Function GetCurrentLineNumber() As Integer
-        Dim shit As Integer
-        For lol As Integer = 0 To Lines.Count - 1
-            shit = shit + Lines(lol).Length
-            If SelectionStart <= shit Then
-                Return lol
+        Dim CharacterCount As Integer
+        For LineIndex As Integer = 0 To Lines.Count - 1
+            CharacterCount = CharacterCount + Lines(LineIndex).Length
+            If SelectionStart <= CharacterCount Then
+                Return LineIndex
             End If
         Next
         Return Lines.Count
     End Function
 
     Public Function GetFirstCharacterNumberFromActualLine(ByVal ActualLineNumber As Integer) As Integer
-        Dim shit As Integer
-        For lol As Integer = 0 To ActualLineNumber
-            shit = shit + Lines(lol).Length
+        Dim CharacterCount As Integer
+        For LineIndex As Integer = 0 To ActualLineNumber
+            CharacterCount = CharacterCount + Lines(LineIndex).Length
         Next
-        Return shit
+        Return CharacterCount
     End Function
 
     Public Sub ListAllLines()
         Try
-            For lol As Integer = 0 To Lines.Count
-                MsgBox(Lines(lol), , )
+            For LineIndex As Integer = 0 To Lines.Count
+                MsgBox(Lines(LineIndex), , )
             Next
         Catch ex As Exception
 
@@ -1031,9 +1031,9 @@ Public Class EVLEDEXCobraRichTextBox
         If Me.ReadOnly = False Then
             Me.ReadOnly = True
             Dim pScriptKeyWords As New List(Of String)
-            Dim Shit() As String = Split(ScriptKeywords, "|&|")
-            For Each lol As String In Shit
-                pScriptKeyWords.Add(lol)
+            Dim KeywordParts() As String = Split(ScriptKeywords, "|&|")
+            For Each Keyword As String In KeywordParts
+                pScriptKeyWords.Add(Keyword)
             Next
             Rtf = SYVERELTextFunctions.SetTextToScriptRTF(Me.Rtf, Me.Font, ScriptForeColourDefault, ScriptForeColourComments, ScriptForeColourSpeechMark, ScriptForeColourPointedBracket, ScriptForeColourBraces, ScriptForeColourSquareBrackets, ScriptForeColourKeyWord, pScriptKeyWords, ScriptFormatterCaseSensitive)
             Me.ReadOnly = False
@@ -1082,7 +1082,7 @@ Public Class EVLEDEXCobraRichTextBox
 
     Public Overloads Sub ReplaceAll(ByVal MatchCase As Boolean, ByVal WholeWord As Boolean, ByVal FindText As String, ByVal ReplaceText As String)
         Dim Found As Integer
-        For lol As Integer = 0 To Me.TextLength
+        For Attempt As Integer = 0 To Me.TextLength
             If MatchCase Then
                 If WholeWord Then
                     Found = Me.Find(FindText, RichTextBoxFinds.MatchCase Or RichTextBoxFinds.WholeWord)
@@ -1163,12 +1163,12 @@ Public Class EVLEDEXCobraRichTextBox
     Public Sub CorrectCasing()
         Try
             Dim str() As String = Split(SelectedText, ". ")
-            Dim lol As Integer = SelectionStart
+            Dim SentenceStart As Integer = SelectionStart
 
             For l As Integer = 0 To str.Length - 1
                 Try
-                    Me.Select(lol, 1)
-                    lol = lol + str(l).Length + 2
+                    Me.Select(SentenceStart, 1)
+                    SentenceStart = SentenceStart + str(l).Length + 2
                     SelectedText = UCase(SelectedText)
                 Catch ex As Exception
 
@@ -1546,7 +1546,7 @@ Public Class EVLEDEXCobraRichTextBox
     End Sub
 
     Public Sub JumbleScript()
-        Dim lol As Integer
+        Dim CharIndex As Integer
 
         Dim Rb As New EVLEDEXCobraRichTextBox
 
@@ -1557,8 +1557,8 @@ Public Class EVLEDEXCobraRichTextBox
 
             Dim TheEnd As Integer = SelectedText.Length
 
-            For lol = 0 To TheEnd
-                Rb.Select(lol, 1)
+            For CharIndex = 0 To TheEnd
+                Rb.Select(CharIndex, 1)
                 If Exp Then
                     Rb.SubScript()
                     Exp = False
@@ -2375,11 +2375,11 @@ Public Class EVLEDEXCobraRichTextBox
             rB.SelectedRtf = SelectedRtf
             Dim rn As New Random
             Dim rcolor As Integer
-            Dim lol As Integer
+            Dim CharIndex As Integer
             Dim TheEnd As Integer = SelectedText.Length
-            For lol = 0 To TheEnd
+            For CharIndex = 0 To TheEnd
                 rcolor = rn.Next(1, 10)
-                rB.Select(lol, 1)
+                rB.Select(CharIndex, 1)
                 rB.SelectionColor = LoadColor(rcolor)
             Next
         End If
@@ -2648,7 +2648,7 @@ Public Class EVLEDEXCobraRichTextBox
             LoadProgBar.MainProgressBar.Maximum = SmartRTB.Lines.Count - 1
             LoadProgBar.Show()
             Dim LCount As Integer
-            Dim Lollipop As String
+            Dim FontEntry As String
             Dim Checker1 As String
             Dim Check1 As String
             Dim Checker2 As String
@@ -2660,15 +2660,15 @@ Public Class EVLEDEXCobraRichTextBox
                 If Not SmartRTB.Lines(LCount).Length <= 0 Then
                     SmartRTB.Select(l1, 3)
                     l1 = l1 + SmartRTB.Lines(LCount).Length + 1
-                    For Each Lollipop In LinkedSpecialSetupList.TitleFonts
+                    For Each FontEntry In LinkedSpecialSetupList.TitleFonts
                         Try
                             Check1 = SmartRTB.SelectionFont.Name + "," + CStr(SmartRTB.SelectionFont.Size) + "," + CStr(SmartRTB.SelectionFont.Style)
-                            If Lollipop.Length > Check1.Length Then
-                                Checker1 = Lollipop
+                            If FontEntry.Length > Check1.Length Then
+                                Checker1 = FontEntry
                                 Checker2 = Check1
                             Else
                                 Checker1 = Check1
-                                Checker2 = Lollipop
+                                Checker2 = FontEntry
                             End If
                             If Checker1.StartsWith(Checker2) Then
                                 SmartBookmarkViewer.CreateBookmark(SmartRTB.Lines(LCount))
@@ -2677,15 +2677,15 @@ Public Class EVLEDEXCobraRichTextBox
 
                         End Try
                     Next
-                    For Each Lollipop In LinkedSpecialSetupList.SubTitleFonts
+                    For Each FontEntry In LinkedSpecialSetupList.SubTitleFonts
                         Try
                             Check2 = SmartRTB.SelectionFont.Name + "," + CStr(SmartRTB.SelectionFont.Size) + "," + CStr(SmartRTB.SelectionFont.Style)
-                            If Lollipop.Length > Check2.Length Then
-                                Checker3 = Lollipop
+                            If FontEntry.Length > Check2.Length Then
+                                Checker3 = FontEntry
                                 Checker2 = Check2
                             Else
                                 Checker3 = Check2
-                                Checker2 = Lollipop
+                                Checker2 = FontEntry
                             End If
                             If Checker3.StartsWith(Checker2) Then
                                 SmartBookmarkViewer.CreateSubBookmark(SmartRTB.Lines(LCount))
@@ -2693,15 +2693,15 @@ Public Class EVLEDEXCobraRichTextBox
                         Catch ex As Exception
                         End Try
                     Next
-                    For Each Lollipop In LinkedSpecialSetupList.SectionFonts
+                    For Each FontEntry In LinkedSpecialSetupList.SectionFonts
                         Try
                             Check3 = SmartRTB.SelectionFont.Name + "," + CStr(SmartRTB.SelectionFont.Size) + "," + CStr(SmartRTB.SelectionFont.Style)
-                            If Lollipop.Length > Check3.Length Then
-                                Checker3 = Lollipop
+                            If FontEntry.Length > Check3.Length Then
+                                Checker3 = FontEntry
                                 Checker2 = Check3
                             Else
                                 Checker3 = Check3
-                                Checker2 = Lollipop
+                                Checker2 = FontEntry
 
                             End If
                             If Checker3.StartsWith(Checker2) Then
@@ -2775,8 +2775,8 @@ Public Class EVLEDEXCobraRichTextBox
 
     Public Overloads Sub ReplaceAll(ByVal ListIn As List(Of String), ByVal CorrectionsIn As List(Of String))
         If ListIn.Count = CorrectionsIn.Count Then
-            For lol As Integer = 0 To ListIn.Count - 1
-                ReplaceAll(False, True, ListIn.Item(lol), CorrectionsIn.Item(lol))
+            For Index As Integer = 0 To ListIn.Count - 1
+                ReplaceAll(False, True, ListIn.Item(Index), CorrectionsIn.Item(Index))
             Next
         Else
             Exit Sub

@@ -92,12 +92,12 @@ Public Class PRILANEXCombineFiles
                 uri = uri.Replace(" ", "_")
             End If
             Dim sourceUri As System.Uri = New System.Uri(uri, UriKind.Relative)
-            Dim desmination As String = "application/rtf"
+            Dim contentType As String = "application/rtf"
             Dim Afile As PackagePart
             If compress Then
-                Afile = pkg.CreatePart(sourceUri, desmination, CompressionOption.Maximum)
+                Afile = pkg.CreatePart(sourceUri, contentType, CompressionOption.Maximum)
             Else
-                Afile = pkg.CreatePart(sourceUri, desmination, CompressionOption.NotCompressed)
+                Afile = pkg.CreatePart(sourceUri, contentType, CompressionOption.NotCompressed)
             End If
             Dim data As Byte() = IO.File.ReadAllBytes(filePath)
 

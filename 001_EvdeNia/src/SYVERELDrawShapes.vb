@@ -231,25 +231,25 @@ Public Class SYVERELDrawShapes
     ''' no smoothing mode is set.
     ''' </summary>
     Public Shared Function DrawCurveShape(ByVal DrawBitmap As Bitmap, ByVal p As System.Drawing.Pen, ByVal point1 As Point, ByVal point2 As Point, ByVal point3 As Point) As Image
-        Dim blep As Bitmap = New Bitmap(DrawBitmap)
-        Dim g As Graphics = Graphics.FromImage(blep)
+        Dim ReturnBitmap As Bitmap = New Bitmap(DrawBitmap)
+        Dim g As Graphics = Graphics.FromImage(ReturnBitmap)
         Dim spline(2) As Point
         spline(0) = point1
         spline(1) = point2
         spline(2) = point3
         g.DrawCurve(p, spline)
         g.Dispose()
-        Return blep
+        Return ReturnBitmap
     End Function
     ''' <summary>
     ''' The pen stays owned by the caller, and any drawing error reaches the caller.
     ''' </summary>
     Public Shared Function DrawLineShape(ByVal DrawBitmap As Bitmap, ByVal p As System.Drawing.Pen, ByVal point1 As Point, ByVal point2 As Point) As Image
-        Dim blep As Bitmap = New Bitmap(DrawBitmap)
-        Dim g As Graphics = Graphics.FromImage(blep)
+        Dim ReturnBitmap As Bitmap = New Bitmap(DrawBitmap)
+        Dim g As Graphics = Graphics.FromImage(ReturnBitmap)
         g.DrawLine(p, point1, point2)
         g.Dispose()
-        Return blep
+        Return ReturnBitmap
     End Function
     Public Shared Function DrawRectangleShape(ByVal DrawBitmap As Bitmap, ByVal Width As Integer, ByVal Point As Point, ByVal Point2 As Point, ByVal OuterColour As Brush, ByVal InnerColour As Brush, ByVal Quality As SmoothingMode) As Image
         'Make sure you dispose DrawBitmap!
