@@ -12,7 +12,7 @@ Public Class BBMIWantItThere
         ' G starts on a bitmap of BackImage's size with BackImage drawn on it; with UseDynamicResize
         ' both are replaced by a bitmap of DrawBitmap's size with BackImage stretched over it.
         Dim BackBitmap As New Bitmap(BackImage.Width, BackImage.Height)
-        Dim G As Graphics = G.FromImage(BackBitmap)
+        Dim G As Graphics = Graphics.FromImage(BackBitmap)
         If UseDynamicResize Then
             G.Dispose()
             BackBitmap.Dispose()

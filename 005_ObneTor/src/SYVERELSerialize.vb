@@ -8,8 +8,7 @@ Friend Module SYVERELSerialize
 			Using sfs As New FileStream(strPath, FileMode.Create)
 			Dim bf As New BinaryFormatter
 			bf.SurrogateSelector = BBMPageSettingsSurrogate.Selector
-			bf.Serialize(sfs, CType(myProps, Object))
-			sfs.Close()
+			bf.Serialize(sfs, myProps)
 			End Using
 		Catch ex As Exception
 		End Try
@@ -25,7 +24,6 @@ Friend Module SYVERELSerialize
 				Dim bf As New BinaryFormatter
 				bf.SurrogateSelector = BBMPageSettingsSurrogate.Selector
 				myProps = bf.Deserialize(sfs)
-				sfs.Close()
 
 				Return myProps
 			Catch ifue As SerializationException
