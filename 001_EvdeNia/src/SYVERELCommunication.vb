@@ -3,21 +3,7 @@ Imports System.ComponentModel
 Imports System.ComponentModel.DefaultValueAttribute
 Imports System.Net
 
-''' <summary>
-''' Each BBSendEmail call overwrites these shared settings and passes a copy of them to the worker
-''' it starts, so each worker reads the values of its own call.
-''' </summary>
 Public Class SYVERELCommunication
-
-    Private Shared mEmailUsername As String
-    Private Shared mEmailPassword As String
-    Private Shared mSMTPClient As String
-    Private Shared mRecipient As String
-    Private Shared mSubject As String
-    Private Shared mContent As String
-    Private Shared mAttachment As String
-    Private Shared mEnableSSL As Boolean
-    Private Shared mMailPriority As Net.Mail.MailPriority = MailPriority.Normal
 
     ''' <summary>
     ''' Reads the path Skype records under the current user's registry key; the result is True only
@@ -199,19 +185,10 @@ Public Class SYVERELCommunication
     ''' </summary>
     <Description("Sends an email without a dialog")>
     Public Shared Function BBSendEmail(ByVal EnableSSL As Boolean, ByVal EmailUsername As String, ByVal EmailPassword As String, ByVal SMTPClient As String, ByVal Recipient As String, ByVal Subject As String, ByVal Content As String, Optional Attachment As String = Nothing, Optional MailPriority As MailPriority = MailPriority.Normal) As Boolean
-        mEnableSSL = EnableSSL
-        mEmailUsername = EmailUsername
-        mEmailPassword = EmailPassword
-        mSMTPClient = SMTPClient
-        mRecipient = Recipient
-        mSubject = Subject
-        mContent = Content
-        mAttachment = Attachment
-        mMailPriority = MailPriority
         ' A fresh worker on each call keeps RunWorkerAsync from throwing when an earlier send is
-        ' still busy.
+        ' still busy. Each worker is handed its own call's values.
         EmailWorker = New BackgroundWorker
-        EmailWorker.RunWorkerAsync(New Object() {mEnableSSL, mEmailUsername, mEmailPassword, mSMTPClient, mRecipient, mSubject, mContent, mAttachment, mMailPriority})
+        EmailWorker.RunWorkerAsync(New Object() {EnableSSL, EmailUsername, EmailPassword, SMTPClient, Recipient, Subject, Content, Attachment, MailPriority})
         Return True
     End Function
 
