@@ -471,13 +471,6 @@ Friend Class PRILANEXControlForm
         Dim rf As New SYVERELRegistryActions
         Dim ThemeLocation As String = Nothing
         ThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "recentTheme1")
-        rf.WriteRegistry(RegistryType, RegistryLocation, "Theme", ThemeLocation)
-        If UseThisThemeOnAllSupportedSoftwareToolStripMenuItem.Checked Then
-            Dim newThemeLocation As String = Nothing
-            newThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "Theme")
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "Theme", newThemeLocation)
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "useTheme", "True")
-        End If
         LinkedBBTabs.SetThemeProperty(ThemeLocation)
         LinkedBBTabs.ReloadTheme(True)
     End Sub
@@ -485,13 +478,6 @@ Friend Class PRILANEXControlForm
         Dim rf As New SYVERELRegistryActions
         Dim ThemeLocation As String = Nothing
         ThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "recentTheme2")
-        rf.WriteRegistry(RegistryType, RegistryLocation, "Theme", ThemeLocation)
-        If UseThisThemeOnAllSupportedSoftwareToolStripMenuItem.Checked Then
-            Dim newThemeLocation As String = Nothing
-            newThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "Theme")
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "Theme", newThemeLocation)
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "useTheme", "True")
-        End If
         LinkedBBTabs.SetThemeProperty(ThemeLocation)
         LinkedBBTabs.ReloadTheme(True)
     End Sub
@@ -499,13 +485,6 @@ Friend Class PRILANEXControlForm
         Dim rf As New SYVERELRegistryActions
         Dim ThemeLocation As String = Nothing
         ThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "recentTheme3")
-        rf.WriteRegistry(RegistryType, RegistryLocation, "Theme", ThemeLocation)
-        If UseThisThemeOnAllSupportedSoftwareToolStripMenuItem.Checked Then
-            Dim newThemeLocation As String = Nothing
-            newThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "Theme")
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "Theme", newThemeLocation)
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "useTheme", "True")
-        End If
         LinkedBBTabs.SetThemeProperty(ThemeLocation)
         LinkedBBTabs.ReloadTheme(True)
     End Sub
@@ -513,13 +492,6 @@ Friend Class PRILANEXControlForm
         Dim rf As New SYVERELRegistryActions
         Dim ThemeLocation As String = Nothing
         ThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "recentTheme4")
-        rf.WriteRegistry(RegistryType, RegistryLocation, "Theme", ThemeLocation)
-        If UseThisThemeOnAllSupportedSoftwareToolStripMenuItem.Checked Then
-            Dim newThemeLocation As String = Nothing
-            newThemeLocation = rf.ReadRegistry(RegistryType, RegistryLocation, "Theme")
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "Theme", newThemeLocation)
-            rf.WriteRegistry(rf.RegistryType.CurrentUser, "Software\Rennerex's Business", "useTheme", "True")
-        End If
         LinkedBBTabs.SetThemeProperty(ThemeLocation)
         LinkedBBTabs.ReloadTheme(True)
     End Sub

@@ -160,6 +160,13 @@ Public Class ApplicationTests
             Assert.Equal(Color.Orange.ToArgb, tabs.BackHighColor.ToArgb)
             Assert.Equal(Color.DarkRed.ToArgb, tabs.BackLowColor.ToArgb)
             Assert.Equal("Sunset", style.RecentTheme1ToolStripMenuItem.Text)
+
+            ' Pointing at a recent theme only previews it; the chosen theme stays stored.
+            style.BlackStyleTheme.PerformClick()
+            For Each e As String In {"OnMouseEnter", "OnMouseLeave"}
+                GetType(ToolStripItem).GetMethod(e, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(style.RecentTheme1ToolStripMenuItem, {EventArgs.Empty})
+            Next
+            Assert.Equal("1", New SYVERELRegistryActions().ReadRegistry(SYVERELRegistryActions.RegistryType.CurrentUser, tabs.RegistryLocation, "Theme"))
         End Using
     End Sub
 
