@@ -146,11 +146,11 @@ Friend Class PRILANEXEditImage
         ' and height.
         Select Case cmboxRotate.Text
             Case "Left 90/Right 270"
-                thisBitmap.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                thisBitmap.RotateFlip(RotateFlipType.Rotate270FlipNone)
             Case "Left 180/Right 180"
                 thisBitmap.RotateFlip(RotateFlipType.Rotate180FlipNone)
             Case "Left 270/Right 90"
-                thisBitmap.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                thisBitmap.RotateFlip(RotateFlipType.Rotate90FlipNone)
         End Select
 
         Select Case cmboxFlip.Text

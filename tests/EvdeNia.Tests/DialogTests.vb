@@ -168,6 +168,18 @@ Public Class PickerAndImageDialogTests
     End Function
 
     <Fact>
+    Public Sub EditImageDialogTurnsThePictureTheWayItsRotationSays()
+        WhenShown(Of PRILANEXEditImage)(Sub(box)
+                                            box.cmboxRotate.Text = "Left 90/Right 270"
+                                            box.OK_Button.PerformClick()
+                                        End Sub)
+        Dim turned As Bitmap = SYVERELDisplays.BBEditImageDialog(Color.Black, Color.White, RedAndBlue())
+        ' A quarter turn to the left takes the red left half to the bottom.
+        Assert.True(turned.Height > turned.Width)
+        Assert.Equal(Color.Red.ToArgb, turned.GetPixel(turned.Width \ 2, turned.Height * 3 \ 4).ToArgb)
+    End Sub
+
+    <Fact>
     Public Sub ImageEffectFamiliesChangeThePixelsTheirNamesSay()
         Dim red As New List(Of Color) From {Color.Red}
 
