@@ -36,9 +36,9 @@ Public Class SYVERELFileInformation
     ''' <returns>Returns the size of the file in bytes</returns>
     ''' <example>This example returns the size of C:\File.txt
     ''' <code>
-    ''' Dim x As Integer = ReturnFileSize("C:\File.txt")
+    ''' Dim x As Long = ReturnFileSize("C:\File.txt")
     ''' </code></example>
-    Public Function ReturnFileSize(ByVal Filename As String) As Integer
+    Public Function ReturnFileSize(ByVal Filename As String) As Long
         Dim fi As FileInfo
         fi = My.Computer.FileSystem.GetFileInfo(Filename)
         Return fi.Length

@@ -44,10 +44,10 @@ Friend Class SYVERELFileInformation
     ''' MessageBox.Show(ReturnFileSize(OpenFileDialog.FileName))
     ''' </code>
     ''' </para></example>
-    Public Function ReturnFileSize(Filename As String) As Integer
+    Public Function ReturnFileSize(Filename As String) As Long
         Dim fileInfo = My.Computer.FileSystem.GetFileInfo(Filename) 'Place fileInfo to the file in the specified directory.
 
-        Return CType(fileInfo.Length, Integer) 'Label the file length of the specific file.
+        Return fileInfo.Length 'Label the file length of the specific file.
     End Function
 
     ''' <summary>

@@ -49,6 +49,14 @@ Public Class WebAndHelperTests
             Dim shown As String() = viewer.FlowLayoutPanel1.Controls.OfType(Of EVLEDEXImageCollectorPicture).Select(Function(p) p.TopLabel.Text & " " & p.BottomLabel.Text & " " & (p.ImageDis.Image IsNot Nothing)).ToArray
             Assert.Equal({"sunset 64 x 48 True", "beach 40 x 30 True"}, shown)
         End Using
+
+        ' The size the collector shows in megabytes is also read for files past 2 GB.
+        Dim large As String = IO.Path.Combine(NewFolder(), "large.png")
+        Using stream As New IO.FileStream(large, IO.FileMode.Create)
+            stream.SetLength(3L * 1024 * 1024 * 1024)
+        End Using
+        Assert.Equal(3L * 1024 * 1024 * 1024, New SYVERELFileInformation().ReturnFileSize(large))
+        IO.File.Delete(large)
     End Sub
 
     <Fact>
