@@ -2531,6 +2531,7 @@ Public ReadOnly Property PreviewImage() As Image
     ''' <remarks></remarks>
     Private Sub PasteWhere(ByVal e As Point)
 
+        pasteTrue = False
         UndoAdd(DrawBitmap)
         DrawGraphics.DrawImage(ImgClip, e.X - 1, e.Y - 1, ImgClip.Width, ImgClip.Height)
 

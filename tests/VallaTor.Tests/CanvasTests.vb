@@ -46,6 +46,18 @@ Public Class CanvasTests
             Answer("WW")
             Drag(canvas.MainImage, MouseButtons.Left, New Point(60, 5))
             Assert.Contains(Enumerable.Range(60, 20), Function(x) Color.FromArgb(Pixel(canvas, x, 12)).A > 0)
+
+            ' With double-click paste, a click readies the clip and the double-click puts it at the pointer.
+            canvas.DoubleClickPaste = True
+            Dim clip As New Bitmap(8, 8)
+            Using g As Graphics = Graphics.FromImage(clip)
+                g.Clear(Color.Green)
+            End Using
+            canvas.Paste(clip)
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(70, 50))
+            Raise(canvas.MainImage, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 70, 50, 0))
+            Assert.Equal(Color.Green.ToArgb, Pixel(canvas, 72, 52))
+            Assert.NotEqual(Color.Green.ToArgb, Pixel(canvas, 2, 2))
         End Using
     End Sub
 
