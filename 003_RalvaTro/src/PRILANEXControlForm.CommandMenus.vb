@@ -119,9 +119,9 @@ Partial Friend Class PRILANEXControlForm
                 End If
             End While
 
-            ' Every value is followed by ", ", so the last two characters are cut before closing
-            ' the bracket. For example, "Add [3, 4, " becomes "Add [3, 4]".
-            addCommand = addCommand.Substring(0, addCommand.Length - 2) & "]"
+            ' Every value is followed by ", ", so those two characters are cut before closing
+            ' the bracket. For example, "Add [3, 4, " becomes "Add [3, 4]", and "Add [" "Add []".
+            addCommand = If(addCommand.EndsWith(", "), addCommand.Substring(0, addCommand.Length - 2), addCommand) & "]"
 
             Document.SelectedText = addCommand
         Catch ex As Exception
@@ -146,7 +146,7 @@ Partial Friend Class PRILANEXControlForm
                 End If
             End While
 
-            subtractCommand = subtractCommand.Substring(0, subtractCommand.Length - 2) & "]"
+            subtractCommand = If(subtractCommand.EndsWith(", "), subtractCommand.Substring(0, subtractCommand.Length - 2), subtractCommand) & "]"
 
             Document.SelectedText = subtractCommand
         Catch ex As Exception
@@ -171,7 +171,7 @@ Partial Friend Class PRILANEXControlForm
                 End If
             End While
 
-            multiplyCommand = multiplyCommand.Substring(0, multiplyCommand.Length - 2) & "]"
+            multiplyCommand = If(multiplyCommand.EndsWith(", "), multiplyCommand.Substring(0, multiplyCommand.Length - 2), multiplyCommand) & "]"
 
             Document.SelectedText = multiplyCommand
         Catch ex As Exception
@@ -196,7 +196,7 @@ Partial Friend Class PRILANEXControlForm
                 End If
             End While
 
-            divideCommand = divideCommand.Substring(0, divideCommand.Length - 2) & "]"
+            divideCommand = If(divideCommand.EndsWith(", "), divideCommand.Substring(0, divideCommand.Length - 2), divideCommand) & "]"
 
             Document.SelectedText = divideCommand
         Catch ex As Exception

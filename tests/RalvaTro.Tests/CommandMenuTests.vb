@@ -32,6 +32,12 @@ Public Class CommandMenuTests
             Call New RalvaTroInterpreter().RunMacroInProceduralMode(document.Text.Replace("Clear Text []", ""), faulty, console)
             Assert.Null(faulty)
             Assert.Equal("3", console.Text.Trim)
+
+            ' Ending the list at once still closes the bracket that Add opened.
+            document.Text = ""
+            Answer("")
+            Item(commands, "AddToolStripMenuItem").PerformClick()
+            Assert.Equal("Add []", document.Text)
         End Using
     End Sub
 
