@@ -61,8 +61,8 @@ Public Class MainForm
                 Dim tmpStr As String
                 tmpStr = Nothing
                 tmpStr = ReadRegistry(Registry.CurrentUser, "Software\Rennerex's Business\Elements Office Ultra\VUEBB", "exepath location")
-                If tmpStr = Nothing Then
-                    'It does not exist so just pass
+                If tmpStr = Nothing Or VUEBB = False Then
+                    'It does not exist, or the user chose not to use it, so just pass
                 Else
                     'Write in the reg key to associate with exe
                     My.Computer.Registry.ClassesRoot.CreateSubKey(".WBX").SetValue("", "WBX", RegistryValueKind.String)

@@ -36,9 +36,8 @@ Public Class FileAssociationTests
             Registry.ClassesRoot.DeleteSubKeyTree("." & ext, False)
             Registry.ClassesRoot.DeleteSubKeyTree(ext, False)
         Next
-        For Each product As String In {"VUEBB", "Tutorial Master"}
-            Registry.CurrentUser.DeleteSubKeyTree(Products & product, False)
-        Next
+        Registry.CurrentUser.DeleteSubKeyTree(Products & "Tutorial Master", False)
+        Record("VUEBB", "/opt/vuebb.exe")
         Record("Painter Pro Ultra Edition", "/opt/painter.exe")
         Record("Record Checker Ultra Edition", "/opt/records.exe")
 
@@ -48,7 +47,7 @@ Public Class FileAssociationTests
             Assert.Equal("/opt/painter.exe ""%l"" ", OpenCommand(ext))
         Next
         Assert.Equal("/opt/records.exe ""%l"" ", OpenCommand("RUX"))
-        ' optional types only with -o, and Tutorial Master has no path
+        ' optional types only with -o, VUEBB's only with -vuebb, and Tutorial Master has no path
         Assert.Null(OpenCommand("CSV"))
         Assert.Null(OpenCommand("JPG"))
         Assert.Null(OpenCommand("TMX"))
