@@ -164,7 +164,7 @@ Public Class ApplicationTests
             ' Pointing at a recent theme only previews it; the chosen theme stays stored.
             style.BlackStyleTheme.PerformClick()
             For Each e As String In {"OnMouseEnter", "OnMouseLeave"}
-                GetType(ToolStripItem).GetMethod(e, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(style.RecentTheme1ToolStripMenuItem, {EventArgs.Empty})
+                Raise(style.RecentTheme1ToolStripMenuItem, e, EventArgs.Empty)
             Next
             Assert.Equal("1", New SYVERELRegistryActions().ReadRegistry(SYVERELRegistryActions.RegistryType.CurrentUser, tabs.RegistryLocation, "Theme"))
         End Using

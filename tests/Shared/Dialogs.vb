@@ -1,8 +1,8 @@
 ' Shared by the test projects: the dialogs a job opens are answered as a user answers them, and input reaches a
 ' control as Windows hands it on.
 Module Dialogs
-    ''' <summary>Raises a control's protected OnX event method, as Windows does for user input.</summary>
-    Sub Raise(ByVal target As Control, ByVal name As String, ByVal e As EventArgs)
+    ''' <summary>Raises a control's or menu item's protected OnX event method, as Windows does for user input.</summary>
+    Sub Raise(ByVal target As ComponentModel.Component, ByVal name As String, ByVal e As EventArgs)
         target.GetType.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 
