@@ -36,8 +36,8 @@ Public Class EVLEDEXCobraBookmarkViewer
     Private LastNode As TreeNode
 
     ''' <summary>
-    ''' Each node's position is compared with the positions of the other top-level nodes, and only
-    ''' Text values are exchanged. Name, which holds the position, stays with its node.
+    ''' Each node's position is compared with the positions of the other top-level nodes, and the
+    ''' Text and Name values are exchanged together, so each title keeps its position.
     ''' </summary>
     Public Sub MaximaOfBookmarks()
         Dim i As Integer
@@ -67,11 +67,12 @@ Public Class EVLEDEXCobraBookmarkViewer
                         charpos = charpos - 1
                     End While
                     If Val(sOne) > Val(sTwo) Then
-                        ' CInt fails here if the other node's Text is not numeric. The exception
-                        ' goes back to the caller.
-                        Dim NHolder As Integer = CInt(Nodes(z).Text)
+                        Dim NHolder As String = Nodes(z).Text
                         Nodes(z).Text = n.Text
-                        n.Text = CStr(NHolder)
+                        n.Text = NHolder
+                        NHolder = Nodes(z).Name
+                        Nodes(z).Name = n.Name
+                        n.Name = NHolder
                         z = z + 1
                     End If
                 End While
@@ -130,12 +131,11 @@ Public Class EVLEDEXCobraBookmarkViewer
                 .Name = BookmarkName & " (" & (LinkedDocument.SelectionStart) & ")"
                 .Text = BookmarkName
                 Nodes.Add(objNew)
+                AddingBookmark = True
                 SelectedNode = objNew
             End With
-            ' Runs inside the Try, so any failure here is swallowed and AddingBookmark stays
-            ' unset.
+            ' Runs inside the Try, so any failure here is swallowed.
             MaximaOfBookmarks()
-            AddingBookmark = True
         Catch ex As Exception
 
         End Try
@@ -160,8 +160,8 @@ Public Class EVLEDEXCobraBookmarkViewer
                 objNew.Text = BookmarkName
                 objNew.Name = BookmarkName & " (" & (LinkedDocument.SelectionStart) & ")"
                 SelectedNode.Parent.Nodes.Add(objNew)
-                SelectedNode = objNew
                 AddingBookmark = True
+                SelectedNode = objNew
             Catch
                 'alternative code
                 LinkedDocument.ModifiedDocument = True
@@ -169,8 +169,8 @@ Public Class EVLEDEXCobraBookmarkViewer
                 objNew.Text = BookmarkName
                 objNew.Name = BookmarkName & " (" & (LinkedDocument.SelectionStart) & ")"
                 SelectedNode.Nodes.Add(objNew)
-                SelectedNode = objNew
                 AddingBookmark = True
+                SelectedNode = objNew
             End Try
         Catch ex As Exception
         End Try
@@ -207,8 +207,8 @@ Public Class EVLEDEXCobraBookmarkViewer
                         objNew.Text = BookmarkName
                         objNew.Name = BookmarkName & " (" & (LinkedDocument.SelectionStart) & ")"
                         SelectedNode.Parent.Nodes.Add(objNew)
-                        SelectedNode = objNew.Parent
                         AddingBookmark = True
+                        SelectedNode = objNew.Parent
                     End If
                 Catch
                 End Try

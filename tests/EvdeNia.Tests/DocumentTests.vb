@@ -53,6 +53,29 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub BookmarksKeepTheirPlaceAndTheNextChoiceJumpsToIt()
+        Dim doc As EVLEDEXCobraRichTextBox = Placed(New EVLEDEXCobraRichTextBox)
+        doc.Text = New String("x"c, 40)
+        Dim viewer As New EVLEDEXCobraBookmarkViewer With {.LinkedDocument = doc}
+        doc.Parent.Controls.Add(viewer)
+        doc.Select(5, 0)
+        viewer.CreateBookmark("Intro")
+        doc.Select(12, 0)
+        viewer.CreateSubBookmark("Detail")
+        viewer.SelectedNode = viewer.Nodes(0)
+        Assert.Equal(5, doc.SelectionStart)
+
+        ' Ordering the bookmarks by place keeps each title with its place.
+        Dim numbered As New EVLEDEXCobraBookmarkViewer With {.LinkedDocument = doc}
+        doc.Parent.Controls.Add(numbered)
+        For Each place As Integer In {30, 20, 10}
+            doc.Select(place, 0)
+            numbered.CreateBookmark(CStr(place))
+        Next
+        Assert.All(numbered.Nodes.Cast(Of TreeNode), Sub(n) Assert.StartsWith(n.Text & " (", n.Name))
+    End Sub
+
+    <Fact>
     Public Sub ReplaceAllChangesEveryMatch()
         Dim doc As EVLEDEXCobraRichTextBox = Placed(New EVLEDEXCobraRichTextBox)
         doc.Text = "Add [1, 2];Add [3, 4]"
