@@ -80,6 +80,8 @@ Public Class EVLEDEXPerformanceChart
 
     Public Sub RefreshInformation()
         ' The bitmap grows by 5 pixels on every refresh, e.g. 60 ticks give 10 + 300 = 310 pixels.
+        ' After 600 refreshes (3000 pixels) the history starts again, as on a mode change.
+        If DrawBitmap.Width >= 3000 Then ChartMode = Mode
         DrawBitmap = SYVERELImageFunctions.ResizeImage(DrawBitmap, New Size(DrawBitmap.Width + 5, DrawBitmap.Height), Color.Black)
         DrawGs = Graphics.FromImage(DrawBitmap)
         Dim Value As Integer

@@ -93,6 +93,19 @@ Public Class ControlTests
     End Sub
 
     <Fact>
+    Public Sub PerformanceChartKeepsDrawingWithoutGrowingPastItsHistory()
+        Using host As New Form
+            Dim chart As New EVLEDEXPerformanceChart With {.AutoRefreshInformation = False}
+            host.Controls.Add(chart)
+            host.Show()
+            For i As Integer = 1 To 700
+                chart.RefreshInformation()
+            Next
+            Assert.InRange(chart.PictureBox1.Image.Width, 500, 3000)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StyleSelectorListsTheFolderAndReportsTheClickedFile()
         Dim folder As String = NewFolder()
         For Each name As String In {"b.jpg", "a.jpg", "c.jpg", "skip.png"}
