@@ -941,13 +941,13 @@ Public Class SYVERELImageFunctions
     End Function
 
     ''' <summary>
-    ''' Both tags must exist or GetPropertyItem throws. The two values are joined with one
-    ''' space.
+    ''' Both tags must exist or GetPropertyItem throws. Each is degrees, minutes and seconds,
+    ''' joined with commas, and the two values are joined with one space.
     ''' </summary>
     Public Shared Function GetImageTakenLocation(ByVal ImageIn As String) As String
         Dim TheImage As Image = System.Drawing.Image.FromFile(ImageIn)
-        Dim Lat As String = PropertyTag.getValue(TheImage.GetPropertyItem(20))
-        Dim [Long] As String = PropertyTag.getValue(TheImage.GetPropertyItem(22))
+        Dim Lat As String = String.Join(",", CType(PropertyTag.getValue(TheImage.GetPropertyItem(PropertyTagId.GpsLatitude)), Object()))
+        Dim [Long] As String = String.Join(",", CType(PropertyTag.getValue(TheImage.GetPropertyItem(PropertyTagId.GpsLongitude)), Object()))
         Return Lat & " " & [Long]
     End Function
 

@@ -93,7 +93,7 @@ Public Class RegistryAndHelperTests
         End Using
     End Sub
 
-    ''' <summary>A JPEG carrying an EXIF camera model and date.</summary>
+    ''' <summary>A JPEG carrying an EXIF camera model, date and GPS position (51 30 0 N, 0 7 30 W).</summary>
     Private Shared Function JpegWithExif(model As String, taken As String) As Byte()
         Dim jpeg As Byte()
         Using picture As New Bitmap(8, 8), stream As New IO.MemoryStream
@@ -104,15 +104,28 @@ Public Class RegistryAndHelperTests
         Dim dateBytes As Byte() = Encoding.ASCII.GetBytes(taken & ChrW(0))
         Dim tiff As New List(Of Byte)
         tiff.AddRange({&H49, &H49, &H2A, 0, 8, 0, 0, 0}) ' little-endian header, IFD at 8
-        tiff.AddRange(BitConverter.GetBytes(CUShort(2)))
-        Dim dataOffset As Integer = 8 + 2 + 2 * 12 + 4
+        tiff.AddRange(BitConverter.GetBytes(CUShort(3)))
+        Dim dataOffset As Integer = 8 + 2 + 3 * 12 + 4
+        Dim gpsOffset As Integer = dataOffset + modelBytes.Length + dateBytes.Length
         tiff.AddRange(BitConverter.GetBytes(CUShort(&H110))) : tiff.AddRange(BitConverter.GetBytes(CUShort(2)))
         tiff.AddRange(BitConverter.GetBytes(modelBytes.Length)) : tiff.AddRange(BitConverter.GetBytes(dataOffset))
         tiff.AddRange(BitConverter.GetBytes(CUShort(&H132))) : tiff.AddRange(BitConverter.GetBytes(CUShort(2)))
         tiff.AddRange(BitConverter.GetBytes(dateBytes.Length)) : tiff.AddRange(BitConverter.GetBytes(dataOffset + modelBytes.Length))
+        tiff.AddRange(BitConverter.GetBytes(CUShort(&H8825))) : tiff.AddRange(BitConverter.GetBytes(CUShort(4)))
+        tiff.AddRange(BitConverter.GetBytes(1)) : tiff.AddRange(BitConverter.GetBytes(gpsOffset))
         tiff.AddRange(BitConverter.GetBytes(0))
         tiff.AddRange(modelBytes)
         tiff.AddRange(dateBytes)
+        ' The GPS directory: latitude (tag 2) and longitude (tag 4), three rationals each.
+        tiff.AddRange(BitConverter.GetBytes(CUShort(2)))
+        For Each tag As Integer In {2, 4}
+            tiff.AddRange(BitConverter.GetBytes(CUShort(tag))) : tiff.AddRange(BitConverter.GetBytes(CUShort(5)))
+            tiff.AddRange(BitConverter.GetBytes(3)) : tiff.AddRange(BitConverter.GetBytes(gpsOffset + 30 + (tag - 2) * 12))
+        Next
+        tiff.AddRange(BitConverter.GetBytes(0))
+        For Each number As Integer In {51, 30, 0, 0, 7, 30}
+            tiff.AddRange(BitConverter.GetBytes(number)) : tiff.AddRange(BitConverter.GetBytes(1))
+        Next
         Dim app1 As New List(Of Byte)(Encoding.ASCII.GetBytes("Exif" & ChrW(0) & ChrW(0)))
         app1.AddRange(tiff)
         Dim result As New List(Of Byte)({jpeg(0), jpeg(1), &HFF, &HE1, CByte((app1.Count + 2) >> 8), CByte((app1.Count + 2) And &HFF)})
@@ -128,5 +141,6 @@ Public Class RegistryAndHelperTests
 
         Assert.Equal("TestCam 1", SYVERELImageFunctions.GetCameraModel(file))
         Assert.Equal("2024:03:05 10:11:12", SYVERELImageFunctions.GetImageTakenDate(file))
+        Assert.Equal("51/1,30/1,0/1 0/1,7/1,30/1", SYVERELImageFunctions.GetImageTakenLocation(file))
     End Sub
 End Class
