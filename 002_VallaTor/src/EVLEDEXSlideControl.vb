@@ -112,13 +112,14 @@ Friend Class EVLEDEXSlideControl
 
         ' Find the upper left corner of the cropped area.
         Dim point1 As New Point(0, 0)
-        ' The client origin in screen coordinates, minus Left and Top, gives the source
-        ' rectangle's origin within bm.
+        ' The client origin in screen coordinates, minus the control's own corner on the screen,
+        ' gives the source rectangle's origin within bm.
         point1 = Me.PointToScreen(point1)
+        Dim corner As Point = If(Me.Parent Is Nothing, Me.Location, Me.Parent.PointToScreen(Me.Location))
 
         ' Crop.
-        Dim dx As Integer = point1.X - Me.Left
-        Dim dy As Integer = point1.Y - Me.Top
+        Dim dx As Integer = point1.X - corner.X
+        Dim dy As Integer = point1.Y - corner.Y
         Dim gr As Graphics = Graphics.FromImage(cropped_bm)
         gr.DrawImage(bm, 0, 0,
             New Rectangle(dx, dy, wid, hgt),

@@ -37,6 +37,18 @@ Public Class OtherControlTests
     End Sub
 
     <Fact>
+    Public Sub SlideImageWithoutBordersShowsTheSlidesInside()
+        Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(200, 150), .Size = New Size(500, 400)}
+            Dim slide As New EVLEDEXSlideControl With {.Location = New Point(40, 30), .BackColor = Color.Red}
+            host.Controls.Add(slide)
+            host.Show()
+            Dim inside As Bitmap = slide.GetFormImage(False)
+            Assert.Equal(slide.ClientSize, inside.Size)
+            Assert.Equal(Color.Red.ToArgb, inside.GetPixel(inside.Width - 1, inside.Height - 1).ToArgb)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RecordGridSavesAndOpensRuxAndCsv()
         Dim folder As String = NewFolder()
         Using host As New Form
