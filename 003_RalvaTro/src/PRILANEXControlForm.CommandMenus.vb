@@ -299,15 +299,19 @@ Partial Friend Class PRILANEXControlForm
     End Sub
 
     Private Sub RandomNumberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RandomNumberToolStripMenuItem.Click
-        Dim randomCommand As String
-        ' CInt throws on a blank or non-numeric reply, and there is no Try here. A fractional
-        ' reply is rounded, using banker's rounding, so "2.5" becomes 2. The minimum and maximum
-        ' are written in the order they were entered, without comparing them.
-        Dim start As Integer = CInt(SYVERELDisplays.BBTextInputBox("Please insert the minimum number.", mColour1, mColour2))
-        Dim finish As Integer = CInt(SYVERELDisplays.BBTextInputBox("Please insert the maximum number.", mColour1, mColour2))
-        randomCommand = "random [" & start & ", " & finish & "]"
+        Try
+            Dim randomCommand As String
+            ' CInt throws on a blank or non-numeric reply, and then nothing is inserted. A fractional
+            ' reply is rounded, using banker's rounding, so "2.5" becomes 2. The minimum and maximum
+            ' are written in the order they were entered, without comparing them.
+            Dim start As Integer = CInt(SYVERELDisplays.BBTextInputBox("Please insert the minimum number.", mColour1, mColour2))
+            Dim finish As Integer = CInt(SYVERELDisplays.BBTextInputBox("Please insert the maximum number.", mColour1, mColour2))
+            randomCommand = "random [" & start & ", " & finish & "]"
 
-        Document.SelectedText = randomCommand
+            Document.SelectedText = randomCommand
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub BuiltInQuestionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuiltInQuestionToolStripMenuItem.Click

@@ -38,6 +38,11 @@ Public Class CommandMenuTests
             Answer("")
             Item(commands, "AddToolStripMenuItem").PerformClick()
             Assert.Equal("Add []", document.Text)
+
+            ' A blank range inserts nothing.
+            Answer("")
+            Item(commands, "RandomNumberToolStripMenuItem").PerformClick()
+            Assert.Equal("Add []", document.Text)
         End Using
     End Sub
 
