@@ -90,8 +90,8 @@ Public Class EVLEDEXFileCollector
     ''' </summary>
     Public Sub UpDirectory()
         ' Reloads through RefreshFiles with the current Filters, so any grouping by extension or
-        ' first letter is replaced by the single "Files" group.
-        RefreshFiles(My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent.FullName, Filters)
+        ' first letter is replaced by the single "Files" group. A drive root has no parent and stays.
+        If My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent IsNot Nothing Then RefreshFiles(My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent.FullName, Filters)
     End Sub
 
     ''' <summary>
@@ -113,6 +113,7 @@ Public Class EVLEDEXFileCollector
         ImageList.ImageSize = New Size(32, 32)
 
 
+        ImageList.Images.Clear()
         ImageList.Images.Add("0", My.Resources.Folder)
 
         Me.ShowGroups = True
@@ -426,7 +427,7 @@ Public Class EVLEDEXFileCollector
     ''' </summary>
     Private Sub MeKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.Left Then
-            If My.Computer.Keyboard.AltKeyDown = True Then
+            If My.Computer.Keyboard.AltKeyDown = True AndAlso My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent IsNot Nothing Then
 
                 RaiseEvent GoingUp(My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent.FullName)
 

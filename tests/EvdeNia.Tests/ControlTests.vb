@@ -106,6 +106,22 @@ Public Class ControlTests
     End Sub
 
     <Fact>
+    Public Sub FileCollectorGroupsAgainWithItsOwnIconsAndStopsAtTheTop()
+        Dim folder As String = NewFolder()
+        For Each name As String In {"a.txt", "b.png"}
+            IO.File.WriteAllText(IO.Path.Combine(folder, name), "x")
+        Next
+        Dim files As New EVLEDEXFileCollector
+        files.RefreshFilesByExt(folder)
+        files.RefreshFilesByExt(folder)
+        Assert.Equal(3, files.LargeImageList.Images.Count)
+
+        files.RefreshFiles(IO.Path.GetPathRoot(folder), New List(Of String))
+        files.UpDirectory()
+        Assert.NotEmpty(files.Items)
+    End Sub
+
+    <Fact>
     Public Sub StyleSelectorListsTheFolderAndReportsTheClickedFile()
         Dim folder As String = NewFolder()
         For Each name As String In {"b.jpg", "a.jpg", "c.jpg", "skip.png"}
