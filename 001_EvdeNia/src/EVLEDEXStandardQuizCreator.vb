@@ -51,7 +51,7 @@ Public Class EVLEDEXStandardQuizCreator
         NextQuestion()
     End Sub
     Public Sub NextQuestion()
-        ' PreviousQuestion can leave the position at -1, so it is brought back to 0 first.
+        ' A position below 0 is brought back to 0 first.
         If questionPos < 0 Then
             questionPos = 0
         End If
@@ -137,9 +137,8 @@ Public Class EVLEDEXStandardQuizCreator
                 FlowLayoutPanel1.Controls.Add(newTextbox)
             Next
             OptionComboBox.Text = questionList(questionPos - 1).Answer
+            questionPos -= 1
         End If
-        ' Runs in both branches, so calling this at position 0 gives -1.
-        questionPos -= 1
         lblQuizPos.Text = questionPos & "/" & questionList.Count
     End Sub
     Private Sub txtQuestion_Button3Clicked() Handles txtQuestion.Button3Clicked

@@ -92,6 +92,8 @@ Public Class ApplicationTests
             Assert.Equal("3+3?", creator.txtQuestion.Text)
             creator.txtQuestion.cmdButton3.PerformClick()
             Assert.Equal("2+2?", creator.txtQuestion.Text)
+            creator.txtQuestion.cmdButton3.PerformClick()
+            Assert.Equal("0/3", creator.lblQuizPos.Text)
             creator.txtQuestion.cmdButton2.PerformClick()
             Answer(file)
             creator.cmdSave.PerformClick()
