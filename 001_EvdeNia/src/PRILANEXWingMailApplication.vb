@@ -182,11 +182,10 @@ Friend Class PRILANEXWingMailApplication
                 txtAttachment.Text = Attachment
             End If
             SYVERELSpecialisedFunctions.RecentFilesUpdater("Software\Rennerex's Business\Wing Mail", Recent1ToolStripMenuItem, Recent2ToolStripMenuItem, Recent3ToolStripMenuItem, Recent4ToolStripMenuItem, ToolStripSeparator37, "Email")
-            ' This runs after Client has been put in the box, so the first sorted server replaces
-            ' it. Setting txtFrom next raises SelectedIndexChanged, which puts back that sender's
-            ' saved server. With no items in txtFrom this throws, and the empty Catch skips the
-            ' rest of the block.
-            selectorClient.SelectedIndex = 0
+            ' The first sorted server is chosen only when no Client was passed in. Setting txtFrom
+            ' next raises SelectedIndexChanged, which puts back that sender's saved server. With no
+            ' items in txtFrom this throws, and the empty Catch skips the rest of the block.
+            If Client = Nothing Then selectorClient.SelectedIndex = 0
             txtFrom.SelectedIndex = 0
         Catch ex As Exception
         End Try

@@ -233,13 +233,15 @@ Public Class ApplicationTests
         Dim listener As TcpListener = StartMailServer(received)
         Dim attachment As String = IO.Path.Combine(NewFolder(), "notes.txt")
         IO.File.WriteAllText(attachment, "attached notes")
+        Dim server As String = Nothing
         WhenShown(Of PRILANEXWingMailApplication)(Sub(mail)
-                                                     mail.selectorClient.Text = "127.0.0.1"
+                                                     server = mail.selectorClient.Text
                                                      mail.txtSubject.Text = "Hello"
                                                      mail.cmdSendEmail.PerformClick()
                                                  End Sub)
         Try
             Assert.True(SYVERELCommunication.BBSendEmail(Color.Black, Color.White, "bob@example.org", "ann@example.org", "secret", "127.0.0.1", "Dear Bob", attachment))
+            Assert.Equal("127.0.0.1", server)
             WaitFor(Function() received.Count > 0)
         Finally
             listener.Stop()
