@@ -2100,6 +2100,9 @@ Public ReadOnly Property PreviewImage() As Image
         ElseIf Mode = ModeType.ColorThief Then
 
             Mode = lastMode
+            ' The dropper picks 12 pixels left of and below the pointer, as the pencil draws; a tip
+            ' off the picture picks nothing.
+            If Not New Rectangle(Point.Empty, DrawBitmap.Size).Contains(e.X - 12, e.Y + 12) Then Exit Sub
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 'Take into account if the pixel is transparent
                 Dim tmpColour As Color = DrawBitmap.GetPixel(e.X - 12, e.Y + 12)

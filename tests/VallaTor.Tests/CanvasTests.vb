@@ -58,6 +58,11 @@ Public Class CanvasTests
             Raise(canvas.MainImage, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 70, 50, 0))
             Assert.Equal(Color.Green.ToArgb, Pixel(canvas, 72, 52))
             Assert.NotEqual(Color.Green.ToArgb, Pixel(canvas, 2, 2))
+
+            ' A dropper whose tip is off the picture picks no colour.
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.ColorThief
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(5, 75))
+            Assert.Equal(Color.Red.ToArgb, canvas.PrimaryColor.ToArgb)
         End Using
     End Sub
 
