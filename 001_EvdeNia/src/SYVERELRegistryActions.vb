@@ -18,10 +18,11 @@ Public Class SYVERELRegistryActions
         HKCU = CurrentUser
     End Enum
     Public Shared Function CheckIfRegistryKeyExists(ParentKey As RegistryKey, Subkey As String) As Boolean
-        Dim ReturnAble As RegistryKey = ParentKey.OpenSubKey(Subkey, True)
+        Dim ReturnAble As RegistryKey = ParentKey.OpenSubKey(Subkey)
         If ReturnAble Is Nothing Then
             Return False
         End If
+        ReturnAble.Close()
         Return True
     End Function
     Shared Sub RegistryWrite(KeyClass As RegistryType, SubKey As String, ValueName As String, Value As Object)
