@@ -599,8 +599,9 @@ Class PRILANEXPrintPreviewDocument
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click
         PrintDocument1 = PreparePrintDocument()
 
-        PrintDocument1.PrinterSettings.FromPage = PrintPreview.StartPage
-        PrintDocument1.PrinterSettings.ToPage = PrintPreview.StartPage
+        ' StartPage counts from 0 and printer pages from 1.
+        PrintDocument1.PrinterSettings.FromPage = PrintPreview.StartPage + 1
+        PrintDocument1.PrinterSettings.ToPage = PrintPreview.StartPage + 1
         PrintDocument1.PrinterSettings.PrintRange = Printing.PrintRange.SomePages
         PrintDocument1.Print()
 
