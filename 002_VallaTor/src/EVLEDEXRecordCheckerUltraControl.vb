@@ -163,7 +163,7 @@ Public Class EVLEDEXRecordCheckerUltraControl
         Dim accColumn As DataGridViewColumn
         Dim cellOl As DataGridViewCell
         For i As Integer = 0 To BackupRich.Lines.Length - 2 'changed to -2 because of extra new line at end of file
-            SplitString = Split(BackupRich.Lines(i), spliter)
+            SplitString = CsvFields(BackupRich.Lines(i), spliter)
             If i = 0 Then 'for titles
                 For t As Integer = 0 To SplitString.Length - 1
                     If SplitString(t).StartsWith("bool") Then
@@ -366,13 +366,13 @@ Public Class EVLEDEXRecordCheckerUltraControl
             While columnIndex <> Me.ColumnCount
                 If columnIndex = Me.ColumnCount - 1 Then
                     If rowIndex = Me.RowCount - 1 Then
-                        acc &= GetCellValue(columnIndex, rowIndex)
+                        acc &= CsvField(GetCellValue(columnIndex, rowIndex), splitter)
                     Else
-                        acc &= GetCellValue(columnIndex, rowIndex) & vbNewLine
+                        acc &= CsvField(GetCellValue(columnIndex, rowIndex), splitter) & vbNewLine
                     End If
 
                 Else
-                    acc &= GetCellValue(columnIndex, rowIndex) & splitter
+                    acc &= CsvField(GetCellValue(columnIndex, rowIndex), splitter) & splitter
                 End If
                 columnIndex += 1
             End While
@@ -384,12 +384,33 @@ Public Class EVLEDEXRecordCheckerUltraControl
         ' break.
         For i As Integer = 0 To Me.ColumnCount - 1
             If i = Me.ColumnCount - 1 Then
-                retString &= Me.Columns.Item(i).Name & vbNewLine
+                retString &= CsvField(Me.Columns.Item(i).Name, splitter) & vbNewLine
             Else
-                retString &= Me.Columns.Item(i).Name & splitter
+                retString &= CsvField(Me.Columns.Item(i).Name, splitter) & splitter
             End If
         Next
         Return retString & acc
+    End Function
+
+    ''' <summary>
+    ''' A value holding the splitter or a quote is written in quotes, with its own quotes doubled,
+    ''' so it reads back as one field.
+    ''' </summary>
+    Private Shared Function CsvField(Value As Object, splitter As String) As String
+        Dim Field As String = CStr(Value)
+        If Field IsNot Nothing AndAlso (Field.Contains(splitter) Or Field.Contains("""")) Then Return """" & Field.Replace("""", """""") & """"
+        Return Field
+    End Function
+
+    ''' <summary>
+    ''' Splits one line into its fields. A line with no field in quotes is split as it always was.
+    ''' </summary>
+    Private Shared Function CsvFields(Line As String, spliter As String) As String()
+        If Not Line.StartsWith("""") And Not Line.Contains(spliter & """") Then Return Split(Line, spliter)
+        Using Parser As New FileIO.TextFieldParser(New IO.StringReader(Line)) With {.HasFieldsEnclosedInQuotes = True, .TrimWhiteSpace = False}
+            Parser.SetDelimiters(spliter)
+            Return Parser.ReadFields
+        End Using
     End Function
 
     ''' <summary>

@@ -57,7 +57,7 @@ Public Class OtherControlTests
             host.Show()
             grid.Columns.Add("Name", "Name")
             grid.Columns.Add("Town", "Town")
-            grid.Rows.Add("Ann", "Leeds")
+            grid.Rows.Add("Ann", "Leeds, ""West"" Yorkshire")
             grid.Rows.Add("Bob", "York")
             grid.SaveFile(IO.Path.Combine(folder, "people.rux"))
             grid.SaveFile(IO.Path.Combine(folder, "people.csv"))
@@ -67,6 +67,7 @@ Public Class OtherControlTests
                 host.Controls.Add(again)
                 again.OpenFile(IO.Path.Combine(folder, name))
                 Assert.Equal("York", again.Rows(1).Cells(1).Value)
+                Assert.Equal("Leeds, ""West"" Yorkshire", again.Rows(0).Cells(1).Value)
                 Assert.Equal("Town", again.Columns(1).HeaderText)
             Next
         End Using
