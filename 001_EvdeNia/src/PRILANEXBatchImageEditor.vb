@@ -83,6 +83,7 @@ Friend Class PRILANEXBatchImageEditor
 
                         ' save the current bmp file
                         curbmp.Save(IO.Path.Combine(DirectoryBox.Text, "Batch Edited", filenametosave))
+                        curbmp.Dispose()
                         ' Re-enable the form
                         Me.Enabled = True
                         ' Increment the progress bar

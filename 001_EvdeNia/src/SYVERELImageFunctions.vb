@@ -413,19 +413,21 @@ Public Class SYVERELImageFunctions
                             Bitmapp = New Bitmap(Width, Height)
                             Graphic = Graphics.FromImage(Bitmapp)
                             Graphic.DrawImage(ReturnBitmap, 0, 0, Width, Height)
+                            ReturnBitmap.Dispose()
                             ReturnBitmap = Bitmapp
                         End If
                     Else
                         If Height = 0 Or Width = 0 Then
                             ' Image.FromFile keeps the source file open for the life of the
-                            ' image. Results go into the subfolder, so the save does not
-                            ' collide with that open file.
+                            ' image, until it is disposed after the save. Results go into the
+                            ' subfolder, so the save does not collide with that open file.
                             ReturnBitmap = Image.FromFile(x)
                         Else
                             ReturnBitmap = Image.FromFile(x)
                             Bitmapp2 = New Bitmap(Width, Height)
                             Graphic2 = Graphics.FromImage(Bitmapp2)
                             Graphic2.DrawImage(ReturnBitmap, 0, 0, Width, Height)
+                            ReturnBitmap.Dispose()
                             ReturnBitmap = Bitmapp2
                         End If
                     End If
@@ -462,6 +464,7 @@ Public Class SYVERELImageFunctions
                     Else
                         ReturnBitmap.Save(FiletoSave & ".bmp", ImageFormat.Bmp)
                     End If
+                    ReturnBitmap.Dispose()
                 End If
             Next
             If ShowMessage = True Then
@@ -936,8 +939,9 @@ Public Class SYVERELImageFunctions
     ''' use the file's creation time instead.
     ''' </summary>
     Public Shared Function GetImageTakenDate(ByVal ImageIn As String) As String
-        Dim TheImage As Image = System.Drawing.Image.FromFile(ImageIn)
-        Return PropertyTag.getValue(TheImage.GetPropertyItem(PropertyTag.DateTime))
+        Using TheImage As Image = System.Drawing.Image.FromFile(ImageIn)
+            Return PropertyTag.getValue(TheImage.GetPropertyItem(PropertyTag.DateTime))
+        End Using
     End Function
 
     ''' <summary>
