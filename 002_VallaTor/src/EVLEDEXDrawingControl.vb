@@ -2122,6 +2122,7 @@ Public ReadOnly Property PreviewImage() As Image
                 Else
                     mPrimaryColor = tmpColour
                 End If
+                RaiseEvent PrimaryColourHasBeenUserChanged()
 
             ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
                 'Take into account transparency

@@ -59,10 +59,16 @@ Public Class CanvasTests
             Assert.Equal(Color.Green.ToArgb, Pixel(canvas, 72, 52))
             Assert.NotEqual(Color.Green.ToArgb, Pixel(canvas, 2, 2))
 
-            ' A dropper whose tip is off the picture picks no colour.
+            ' A dropper whose tip is off the picture picks no colour; on it, it picks and reports the colour.
             canvas.Mode = EVLEDEXDrawingControl.ModeType.ColorThief
             Drag(canvas.MainImage, MouseButtons.Left, New Point(5, 75))
             Assert.Equal(Color.Red.ToArgb, canvas.PrimaryColor.ToArgb)
+            Dim picked As Boolean
+            AddHandler canvas.PrimaryColourHasBeenUserChanged, Sub() picked = True
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.ColorThief
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(42, 43))
+            Assert.Equal(Color.Blue.ToArgb, canvas.PrimaryColor.ToArgb)
+            Assert.True(picked)
         End Using
     End Sub
 
