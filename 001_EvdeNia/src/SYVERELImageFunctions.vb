@@ -419,8 +419,8 @@ Public Class SYVERELImageFunctions
                     Else
                         If Height = 0 Or Width = 0 Then
                             ' Image.FromFile keeps the source file open for the life of the
-                            ' image, until it is disposed after the save. Results go into the
-                            ' subfolder, so the save does not collide with that open file.
+                            ' image. Results go into the subfolder, so the save does not
+                            ' collide with that open file.
                             ReturnBitmap = Image.FromFile(x)
                         Else
                             ReturnBitmap = Image.FromFile(x)
