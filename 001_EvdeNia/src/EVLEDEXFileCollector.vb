@@ -91,7 +91,8 @@ Public Class EVLEDEXFileCollector
     Public Sub UpDirectory()
         ' Reloads through RefreshFiles with the current Filters, so any grouping by extension or
         ' first letter is replaced by the single "Files" group. A drive root has no parent and stays.
-        If My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent IsNot Nothing Then RefreshFiles(My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent.FullName, Filters)
+        Dim Parent As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(CurrentLocation).Parent
+        If Parent IsNot Nothing Then RefreshFiles(Parent.FullName, Filters)
     End Sub
 
     ''' <summary>
