@@ -197,9 +197,10 @@ Public Class EVLEDEXCobraBookmarkViewer
                         objNew.Text = BookmarkName
                         objNew.Name = BookmarkName & " (" & (LinkedDocument.SelectionStart) & ")"
                         SelectedNode.Nodes.Add(objNew)
-                        ' Selection moves to the new node's parent rather than to the new node.
+                        ' Selection stays on the new node's parent, the node already selected, so no
+                        ' selection event follows and the flag stays clear.
                         SelectedNode = objNew.Parent
-                        AddingBookmark = True
+                        AddingBookmark = False
                         Exit Sub
                     Else
                         LinkedDocument.ModifiedDocument = True

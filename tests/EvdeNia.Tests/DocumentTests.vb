@@ -73,6 +73,32 @@ Public Class DocumentTests
             numbered.CreateBookmark(CStr(place))
         Next
         Assert.All(numbered.Nodes.Cast(Of TreeNode), Sub(n) Assert.StartsWith(n.Text & " (", n.Name))
+
+        ' A sub-title under a child leaves the next choice free to jump, and text added before
+        ' it moves it on.
+        viewer.SelectedNode = viewer.Nodes(0).Nodes(0)
+        doc.Select(20, 0)
+        viewer.CreateSubTitleBookmark("Deeper")
+        viewer.SelectedNode = viewer.Nodes(0)
+        Assert.Equal(5, doc.SelectionStart)
+        viewer.IncrementAllBookmarksAfterPointByValue(15, 3, True)
+        Assert.Equal("Deeper (23)", viewer.Nodes(0).Nodes(0).Nodes(0).Name)
+
+        ' Moving a bookmark up or down swaps it with its neighbour at its own level.
+        Dim moving As New EVLEDEXCobraBookmarkViewer With {.LinkedDocument = doc}
+        doc.Parent.Controls.Add(moving)
+        For Each title As String In {"A", "B", "C", "D"}
+            doc.Select(Asc(title), 0)
+            moving.CreateBookmark(title)
+        Next
+        moving.SelectedNode = moving.Nodes(2)
+        moving.MoveBookmarkUp()
+        moving.CreateSubBookmark("c1")
+        moving.CreateSubBookmark("c2")
+        moving.SelectedNode = moving.Nodes(1).Nodes(0)
+        moving.MoveBookmarkDown()
+        Assert.Equal("A C B D", String.Join(" ", moving.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text)))
+        Assert.Equal("c2 c1", String.Join(" ", moving.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text)))
     End Sub
 
     <Fact>
