@@ -220,8 +220,8 @@ Public Class EVLEDEXCobraBookmarkViewer
 
     ''' <summary>
     ''' When UseGreaterThan is True, positions at or after the point grow by the value. When it is
-    ''' False, positions at or before the point shrink. Only top-level nodes and their direct
-    ''' children are visited. For example, "A (50)" with point 40, value 5 and True becomes "A
+    ''' False, positions at or before the point shrink. Top-level nodes, their children and their
+    ''' grandchildren are visited. For example, "A (50)" with point 40, value 5 and True becomes "A
     ''' (55)".
     ''' </summary>
     Public Sub IncrementAllBookmarksAfterPointByValue(ByVal CharacterPosition As Integer, ByVal ValueToIncrement As Integer, ByVal UseGreaterThan As Boolean)
@@ -265,6 +265,20 @@ Public Class EVLEDEXCobraBookmarkViewer
                     Dim NewName As String = Nodes(i).Nodes(j).Name.Substring(0, iOne2) & "(" & CDbl(StringOne2) - ValueToIncrement & ")"
                     Nodes(i).Nodes(j).Name = NewName
                 End If
+                For k As Integer = 0 To Nodes(i).Nodes(j).Nodes.Count - 1
+                    Dim Grandchild As TreeNode = Nodes(i).Nodes(j).Nodes(k)
+                    Dim iOne3 As Integer = Grandchild.Name.Length - 2
+                    Dim StringOne3 As String = Nothing
+                    While CStr(Grandchild.Name(iOne3)) <> "("
+                        StringOne3 = CStr(Grandchild.Name(iOne3)) & StringOne3
+                        iOne3 = iOne3 - 1
+                    End While
+                    If CInt(Val(StringOne3)) >= CharacterPosition And UseGreaterThan = True Then
+                        Grandchild.Name = Grandchild.Name.Substring(0, iOne3) & "(" & CDbl(StringOne3) + ValueToIncrement & ")"
+                    ElseIf CInt(Val(StringOne3)) <= CharacterPosition And UseGreaterThan = False Then
+                        Grandchild.Name = Grandchild.Name.Substring(0, iOne3) & "(" & CDbl(StringOne3) - ValueToIncrement & ")"
+                    End If
+                Next
 
             Next
         Next
