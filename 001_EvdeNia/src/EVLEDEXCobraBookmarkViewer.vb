@@ -314,12 +314,15 @@ Public Class EVLEDEXCobraBookmarkViewer
             LinkedDocument.ModifiedDocument = True
             Dim up As TreeNode
             Dim Child As TreeNode = SelectedNode
-            ' On the first bookmark Index - 1 is -1, which throws and shows the message.
-            up = Nodes(SelectedNode.Index - 1)
+            ' Works within the bookmark's own level. On its first bookmark Position is -1, which
+            ' throws and shows the message. A removed node keeps no index, so Position is kept.
+            Dim Siblings As TreeNodeCollection = If(Child.Parent Is Nothing, Nodes, Child.Parent.Nodes)
+            Dim Position As Integer = Child.Index - 1
+            up = Siblings(Position)
             up.Remove()
             Child.Remove()
-            Nodes.Insert(Child.Index, up)
-            Nodes.Insert(Child.Index - 1, Child)
+            Siblings.Insert(Position, up)
+            Siblings.Insert(Position, Child)
             SelectedNode = Child
         Catch ex As Exception
             MsgBox("This cannot be completed with this bookmark")
