@@ -292,13 +292,15 @@ Public Class EVLEDEXCobraBookmarkViewer
         Try
             LinkedDocument.ModifiedDocument = True
             Dim Parent As TreeNode = SelectedNode
-            ' Uses the top-level collection only. On the last bookmark the index is out of range
-            ' and the message below is shown.
-            Dim down As TreeNode = Nodes(SelectedNode.Index + 1)
+            ' Works within the bookmark's own level. On its last bookmark the index is out of range
+            ' and the message below is shown. A removed node keeps no index, so Position is kept.
+            Dim Siblings As TreeNodeCollection = If(Parent.Parent Is Nothing, Nodes, Parent.Parent.Nodes)
+            Dim Position As Integer = Parent.Index
+            Dim down As TreeNode = Siblings(Position + 1)
             down.Remove()
             Parent.Remove()
-            Nodes.Insert(Parent.Index, down)
-            Nodes.Insert(Parent.Index + 1, Parent)
+            Siblings.Insert(Position, down)
+            Siblings.Insert(Position + 1, Parent)
             SelectedNode = Parent
         Catch ex As Exception
             MsgBox("This cannot be completed with this bookmark")
