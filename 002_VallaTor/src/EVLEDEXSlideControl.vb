@@ -19,13 +19,14 @@ Friend Class EVLEDEXSlideControl
         Dim BBESlideAwaySlideExtensionObject As New BBESlideAwaySlideExtension
         Dim SlideList1 As New List(Of Object)
         ' Each entry is one space-separated line: type name, width, height, x, y, then for buttons
-        ' the text (which may hold spaces) and an ARGB integer, for list boxes the ARGB integer.
+        ' the text (which may hold spaces) and an ARGB integer, for list and picture boxes the ARGB
+        ' integer.
         BBESlideAwaySlideExtensionObject.OpenSlide(Filename, SlideList1, BackgroundImage)
         ' Loaded controls are added to those already present, since nothing is cleared first.
         For Each LineArray As String In SlideList1
             Dim Split1() As String = LineArray.Split(" "c)
             Dim SlideControl As Control
-            ' Button and list box lines are rebuilt; lines with other type names are skipped.
+            ' Button, list box and picture box lines are rebuilt; lines with other type names are skipped.
             Select Case LCase(Split1(0))
                 Case "system.windows.forms.button"
                     SlideControl = ReturnStringAsControl(Split1(0))
@@ -36,7 +37,7 @@ Friend Class EVLEDEXSlideControl
                     SlideControl.Text = String.Join(" ", Split1, 5, Split1.Length - 6)
                     SlideControl.BackColor = Color.FromArgb(CInt(Split1(Split1.Length - 1)))
                     Controls.Add(SlideControl)
-                Case "system.windows.forms.listbox"
+                Case "system.windows.forms.listbox", "system.windows.forms.picturebox"
                     SlideControl = ReturnStringAsControl(Split1(0))
                     SlideControl.Size = New System.Drawing.Size(CInt(Split1(1)), CInt(Split1(2)))
                     SlideControl.Location = New System.Drawing.Point(CInt(Split1(3)), CInt(Split1(4)))
@@ -54,7 +55,7 @@ Friend Class EVLEDEXSlideControl
                     ' The field order must match the indexes LoadSlide reads. ToArgb keeps alpha,
                     ' so Color.FromArgb restores the same colour.
                     SlideList1.Add(Slidething.GetType.ToString & " " & Slidething.Size.Width & " " & Slidething.Size.Height & " " & Slidething.Location.X & " " & Slidething.Location.Y & " " & Slidething.Text & " " & Slidething.BackColor.ToArgb)
-                Case "system.windows.forms.listbox"
+                Case "system.windows.forms.listbox", "system.windows.forms.picturebox"
                     SlideList1.Add(Slidething.GetType.ToString & " " & Slidething.Size.Width & " " & Slidething.Size.Height & " " & Slidething.Location.X & " " & Slidething.Location.Y & " " & Slidething.BackColor.ToArgb)
             End Select
         Next

@@ -26,6 +26,8 @@ Public Class OtherControlTests
         Dim button As Control = slide.EvledexSlideControl1.Controls.OfType(Of Button).Single
         button.Text = "Next slide"
         button.Location = New Point(15, 25)
+        slide.AddPictureBox()
+        slide.EvledexSlideControl1.Controls.OfType(Of PictureBox).Single.Location = New Point(60, 70)
         slide.SaveSlide(file)
 
         Dim opened As New PRILANEXSlideShowSlide
@@ -34,6 +36,7 @@ Public Class OtherControlTests
         Assert.Equal("Next slide", copy.Text)
         Assert.Equal(New Point(15, 25), copy.Location)
         Assert.Equal(New Size(100, 25), copy.Size)
+        Assert.Equal(New Point(60, 70), opened.EvledexSlideControl1.Controls.OfType(Of PictureBox).Single.Location)
     End Sub
 
     <Fact>
