@@ -412,12 +412,16 @@ Public Class EVLEDEXFileCollector
         Next
     End Sub
     ''' <summary>
-    ''' Copies each collected path into CurrentLocation under the same file name. If a copy throws,
-    ''' for example because the target already exists, the list is not cleared.
+    ''' Copies each collected file or folder into CurrentLocation under the same name. If a copy
+    ''' throws, for example because the target already exists, the list is not cleared.
     ''' </summary>
     Public Sub Paste()
         For Each iTem As String In cList
-            My.Computer.FileSystem.CopyFile(iTem, CurrentLocation + "\" + My.Computer.FileSystem.GetFileInfo(iTem).Name)
+            If My.Computer.FileSystem.DirectoryExists(iTem) Then
+                My.Computer.FileSystem.CopyDirectory(iTem, CurrentLocation + "\" + My.Computer.FileSystem.GetDirectoryInfo(iTem).Name)
+            Else
+                My.Computer.FileSystem.CopyFile(iTem, CurrentLocation + "\" + My.Computer.FileSystem.GetFileInfo(iTem).Name)
+            End If
         Next
 
         cList.Clear()

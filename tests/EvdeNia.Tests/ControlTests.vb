@@ -116,6 +116,20 @@ Public Class ControlTests
         files.RefreshFilesByExt(folder)
         Assert.Equal(3, files.LargeImageList.Images.Count)
 
+        ' A copied folder is pasted with its files.
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "sub"))
+        IO.File.WriteAllText(IO.Path.Combine(folder, "sub", "c.txt"), "x")
+        files.CreateControl()
+        files.RefreshFiles(folder, New List(Of String))
+        For Each item As ListViewItem In files.Items
+            item.Selected = True
+        Next
+        files.Copy()
+        Dim target As String = NewFolder()
+        files.RefreshFiles(target, New List(Of String))
+        files.Paste()
+        Assert.True(IO.File.Exists(IO.Path.Combine(target, "sub", "c.txt")) AndAlso IO.File.Exists(IO.Path.Combine(target, "b.png")))
+
         files.RefreshFiles(IO.Path.GetPathRoot(folder), New List(Of String))
         files.UpDirectory()
         Assert.NotEmpty(files.Items)
