@@ -1,6 +1,6 @@
 Friend Class PRILANEXBatchImageEditor
     'This imports an API that makes a sleep function
-    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub cmdChangeLocation_Click(sender As System.Object, e As System.EventArgs) Handles cmdChangeLocation.Click
         'This lets the user select a directory
