@@ -208,7 +208,11 @@ Friend Class PRILANEXEditImage
     End Sub
 
     Private Sub btnGeneratePreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGeneratePreview.Click
-        RefreshEffects()
+        Try
+            RefreshEffects()
+        Catch ex As Exception
+            MsgBox("An error occured with the image")
+        End Try
     End Sub
 
     Private Sub radioBPercentage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radioBPercentage.Click, radioBDynamic.Click, radioBShrinkToFit.Click

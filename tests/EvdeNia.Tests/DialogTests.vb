@@ -170,6 +170,12 @@ Public Class PickerAndImageDialogTests
     <Fact>
     Public Sub EditImageDialogTurnsThePictureTheWayItsRotationSays()
         WhenShown(Of PRILANEXEditImage)(Sub(box)
+                                            ' A width that is no number is refused by a message, and the dialog stays.
+                                            box.radioBDynamic.PerformClick()
+                                            box.txtWidth.Text = "wide"
+                                            Answer("OK")
+                                            box.btnGeneratePreview.PerformClick()
+                                            box.radioBPercentage.PerformClick()
                                             box.cmboxRotate.Text = "Left 90/Right 270"
                                             box.OK_Button.PerformClick()
                                         End Sub)
