@@ -1444,9 +1444,10 @@ Public ReadOnly Property PreviewImage() As Image
 
             GetMainImage.Save(Filename, Imaging.ImageFormat.Icon)
 
-        ElseIf Filename.EndsWith(".bmp") Or Filename.EndsWith(".gif") Or Filename.EndsWith(".jpg") Or Filename.EndsWith(".png") _
-        Or Filename.EndsWith(".emf") Or Filename.EndsWith(".tiff") Or Filename.EndsWith(".ico") Then
+        Else
 
+            ' .bmp, .gif, .jpg, .png, .emf, .tiff and any other name, such as "a.PNG" or "a.jpeg",
+            ' as OpenFile reads them.
             GetMainImage.Save(Filename)
 
         End If

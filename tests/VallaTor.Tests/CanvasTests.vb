@@ -69,6 +69,12 @@ Public Class CanvasTests
             Drag(canvas.MainImage, MouseButtons.Left, New Point(42, 43))
             Assert.Equal(Color.Blue.ToArgb, canvas.PrimaryColor.ToArgb)
             Assert.True(picked)
+
+            ' Cutting a selection clears it.
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.Selection
+            Drag(canvas.MainImage, MouseButtons.Left, New Point(20, 30), New Point(40, 50), New Point(60, 70))
+            canvas.Cut()
+            Assert.Equal(0, Color.FromArgb(Pixel(canvas, 30, 55)).A)
         End Using
     End Sub
 
@@ -80,15 +86,24 @@ Public Class CanvasTests
             canvas.FillEllipse(New SolidBrush(Color.Green), New Rectangle(10, 10, 30, 30))
             canvas.SaveFile(IO.Path.Combine(folder, "a.bif"))
             canvas.SaveFile(IO.Path.Combine(folder, "a.png"))
+            canvas.SaveFile(IO.Path.Combine(folder, "b.PNG"))
+            Assert.True(IO.File.Exists(IO.Path.Combine(folder, "b.PNG")))
             canvas.GetMainImage.Save(IO.Path.Combine(folder, "a.gif"), Imaging.ImageFormat.Gif)
 
-            For Each name As String In {"a.bif", "a.png", "a.gif"}
+            For Each name As String In {"a.bif", "a.png", "a.gif", "b.PNG"}
                 Dim again As EVLEDEXDrawingControl = NewCanvas(host)
                 again.OpenFile(IO.Path.Combine(folder, name))
                 ' What the canvas shows, at the picture's size.
                 Assert.Equal(New Size(100, 80), again.MainImage.Image.Size)
                 Assert.Equal(Color.Green.ToArgb, CType(again.MainImage.Image, Bitmap).GetPixel(25, 25).ToArgb)
             Next
+
+            ' Reverting after drawing brings back the picture as it was opened.
+            Dim drawn As EVLEDEXDrawingControl = NewCanvas(host)
+            drawn.OpenFile(IO.Path.Combine(folder, "a.png"))
+            Drag(drawn.MainImage, MouseButtons.Left, New Point(37, 13), New Point(57, 13))
+            drawn.RevertOriginalImage()
+            Assert.Equal(Color.Green.ToArgb, Pixel(drawn, 25, 25))
         End Using
     End Sub
 End Class
