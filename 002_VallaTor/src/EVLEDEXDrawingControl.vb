@@ -1138,7 +1138,7 @@ Public ReadOnly Property PreviewImage() As Image
         MainImage.BackgroundImage = Nothing
         MainImage.Image = DrawBitmap
 
-        OriginalStoredImage = DrawBitmap
+        OriginalStoredImage = New Bitmap(DrawBitmap)
 
         cropBitmap = Nothing
         mModified = False
@@ -1176,7 +1176,7 @@ Public ReadOnly Property PreviewImage() As Image
 
         MainImage.Image = DrawBitmap
 
-        OriginalStoredImage = DrawBitmap
+        OriginalStoredImage = New Bitmap(DrawBitmap)
 
         cropBitmap = Nothing
         mModified = False
@@ -1386,7 +1386,7 @@ Public ReadOnly Property PreviewImage() As Image
 
             End If
 
-            OriginalStoredImage = GetMainImage()
+            OriginalStoredImage = New Bitmap(GetMainImage())
 
             mModified = False
             ClearUndo()

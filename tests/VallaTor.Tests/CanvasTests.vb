@@ -104,6 +104,9 @@ Public Class CanvasTests
             Drag(drawn.MainImage, MouseButtons.Left, New Point(37, 13), New Point(57, 13))
             drawn.RevertOriginalImage()
             Assert.Equal(Color.Green.ToArgb, Pixel(drawn, 25, 25))
+            Drag(drawn.MainImage, MouseButtons.Left, New Point(37, 13), New Point(57, 13))
+            drawn.RevertOriginalImage()
+            Assert.Equal(Color.Green.ToArgb, Pixel(drawn, 25, 25))
         End Using
     End Sub
 End Class
