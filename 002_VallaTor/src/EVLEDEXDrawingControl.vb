@@ -1365,6 +1365,7 @@ Public ReadOnly Property PreviewImage() As Image
                 DrawBitmap = New Bitmap(NIMG.Width, NIMG.Height)
                 DrawGraphics = Graphics.FromImage(DrawBitmap)
                 DrawGraphics.DrawImage(NIMG, 0, 0)
+                NIMG.Dispose()
                 SetMainImage(DrawBitmap)
 
             ElseIf Filename.EndsWith(".evledex") Then
@@ -1379,10 +1380,14 @@ Public ReadOnly Property PreviewImage() As Image
                 Dim NewBit As New Bitmap(Filename)
                 Dim ihandle As Icon = Icon.FromHandle(NewBit.GetHicon)
                 SetMainImage(ihandle.ToBitmap)
+                NewBit.Dispose()
 
             Else
 
-                SetMainImage(New Bitmap(Filename))
+                ' SetMainImage copies the picture, so the file is let go at once.
+                Using FileBitmap As New Bitmap(Filename)
+                    SetMainImage(FileBitmap)
+                End Using
 
             End If
 
