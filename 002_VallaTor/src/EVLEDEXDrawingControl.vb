@@ -1251,6 +1251,7 @@ Public ReadOnly Property PreviewImage() As Image
 
             If Mode = ModeType.Selection Then
 
+                DeleteSelection()
                 Exit Sub
 
             End If
