@@ -101,7 +101,7 @@ Imports System.IO.Packaging
                 Using stream = part.GetStream
 
                     Dim data(CInt(stream.Length - 1)) As Byte
-                    stream.Read(data, 0, data.Length)
+                    data = New IO.BinaryReader(stream).ReadBytes(data.Length)
                     If name.EndsWith(".ser") Then
                         IO.File.WriteAllBytes((My.Computer.FileSystem.SpecialDirectories.Temp & "imgdata.ser"), data)
                     End If

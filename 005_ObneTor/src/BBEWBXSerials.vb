@@ -632,7 +632,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\sers.temp", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\sers.temp"
 
@@ -726,7 +726,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -900,7 +900,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
 
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1315,7 +1315,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1402,7 +1402,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1483,7 +1483,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1562,7 +1562,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1640,7 +1640,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
                     outStream = part.GetStream()
                     ReDim barr(CInt(outStream.Length - 1L))
-                    outStream.Read(barr, 0, barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 

@@ -396,7 +396,7 @@ Imports System.Drawing
                 Case "serial.prilanex"
                     Dim stream As IO.Stream = tmpP.GetStream()
                     ReDim buffer(CInt(stream.Length - 1))
-                    stream.Read(buffer, 0, buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\sers.temp", buffer)
 
                     UnzippedLocation = My.Computer.FileSystem.SpecialDirectories.Temp + "\sers.temp"
@@ -443,7 +443,7 @@ Imports System.Drawing
                     Dim stream As IO.Stream = tmpP.GetStream()
                     Dim buffer() As Byte
                     ReDim buffer(CInt(stream.Length - 1))
-                    stream.Read(buffer, 0, buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex", buffer)
 
                     Dim UnzippedLocation As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex"
@@ -817,7 +817,7 @@ Imports System.Drawing
                     Dim stream As IO.Stream = tmpP.GetStream()
                     Dim buffer() As Byte
                     ReDim buffer(CInt(stream.Length - 1))
-                    stream.Read(buffer, 0, buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex", buffer)
 
                     Dim UnzippedLocation As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex"
@@ -865,7 +865,7 @@ Imports System.Drawing
                     Dim stream As IO.Stream = tmpP.GetStream()
                     Dim buffer() As Byte
                     ReDim buffer(CInt(stream.Length - 1))
-                    stream.Read(buffer, 0, buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex", buffer)
 
                     Dim UnzippedLocation As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex"
