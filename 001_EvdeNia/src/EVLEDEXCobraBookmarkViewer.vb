@@ -273,9 +273,10 @@ Public Class EVLEDEXCobraBookmarkViewer
                         StringOne3 = CStr(Grandchild.Name(iOne3)) & StringOne3
                         iOne3 = iOne3 - 1
                     End While
-                    If CInt(Val(StringOne3)) >= CharacterPosition And UseGreaterThan = True Then
+                    Dim Position3 As Integer = CInt(Val(StringOne3))
+                    If Position3 >= CharacterPosition And UseGreaterThan = True Then
                         Grandchild.Name = Grandchild.Name.Substring(0, iOne3) & "(" & CDbl(StringOne3) + ValueToIncrement & ")"
-                    ElseIf CInt(Val(StringOne3)) <= CharacterPosition And UseGreaterThan = False Then
+                    ElseIf Position3 <= CharacterPosition And UseGreaterThan = False Then
                         Grandchild.Name = Grandchild.Name.Substring(0, iOne3) & "(" & CDbl(StringOne3) - ValueToIncrement & ")"
                     End If
                 Next

@@ -26,7 +26,8 @@ Friend Class EVLEDEXSlideControl
         For Each LineArray As String In SlideList1
             Dim Split1() As String = LineArray.Split(" "c)
             Dim SlideControl As Control
-            ' Button, list box and picture box lines are rebuilt; lines with other type names are skipped.
+            ' Button, list box and picture box lines are rebuilt; lines with other type names are
+            ' skipped.
             Select Case LCase(Split1(0))
                 Case "system.windows.forms.button"
                     SlideControl = ReturnStringAsControl(Split1(0))
