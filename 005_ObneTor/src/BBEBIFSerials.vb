@@ -100,8 +100,7 @@ Imports System.IO.Packaging
                 Dim name As String = part.Uri.OriginalString.Substring(1)
                 Using stream = part.GetStream
 
-                    Dim data(CInt(stream.Length - 1)) As Byte
-                    data = New IO.BinaryReader(stream).ReadBytes(data.Length)
+                    Dim data() As Byte = New IO.BinaryReader(stream).ReadBytes(CInt(stream.Length))
                     If name.EndsWith(".ser") Then
                         IO.File.WriteAllBytes((My.Computer.FileSystem.SpecialDirectories.Temp & "imgdata.ser"), data)
                     End If

@@ -631,8 +631,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case Path
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\sers.temp", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\sers.temp"
 
@@ -725,8 +724,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case path2
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -899,8 +897,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
                 Case "serial.prilanex"
 
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1314,8 +1311,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case path2
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1401,8 +1397,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case path2
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1482,8 +1477,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case path2
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1561,8 +1555,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case path2
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 
@@ -1639,8 +1632,7 @@ Imports Microsoft.VisualBasic.ApplicationServices
             Select Case path2
                 Case "serial.prilanex"
                     outStream = part.GetStream()
-                    ReDim barr(CInt(outStream.Length - 1L))
-                    barr = New BinaryReader(outStream).ReadBytes(barr.Length)
+                    barr = New BinaryReader(outStream).ReadBytes(CInt(outStream.Length))
                     File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex", barr)
                     outPath = My.Computer.FileSystem.SpecialDirectories.Temp & "\serial.prilanex"
 

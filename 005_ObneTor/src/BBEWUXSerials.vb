@@ -395,8 +395,7 @@ Imports System.Drawing
             Select Case tmp
                 Case "serial.prilanex"
                     Dim stream As IO.Stream = tmpP.GetStream()
-                    ReDim buffer(CInt(stream.Length - 1))
-                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(CInt(stream.Length))
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\sers.temp", buffer)
 
                     UnzippedLocation = My.Computer.FileSystem.SpecialDirectories.Temp + "\sers.temp"
@@ -442,8 +441,7 @@ Imports System.Drawing
                 Case "serial.prilanex"
                     Dim stream As IO.Stream = tmpP.GetStream()
                     Dim buffer() As Byte
-                    ReDim buffer(CInt(stream.Length - 1))
-                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(CInt(stream.Length))
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex", buffer)
 
                     Dim UnzippedLocation As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex"
@@ -816,8 +814,7 @@ Imports System.Drawing
                 Case "serial.prilanex"
                     Dim stream As IO.Stream = tmpP.GetStream()
                     Dim buffer() As Byte
-                    ReDim buffer(CInt(stream.Length - 1))
-                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(CInt(stream.Length))
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex", buffer)
 
                     Dim UnzippedLocation As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex"
@@ -864,8 +861,7 @@ Imports System.Drawing
                 Case "serial.prilanex"
                     Dim stream As IO.Stream = tmpP.GetStream()
                     Dim buffer() As Byte
-                    ReDim buffer(CInt(stream.Length - 1))
-                    buffer = New IO.BinaryReader(stream).ReadBytes(buffer.Length)
+                    buffer = New IO.BinaryReader(stream).ReadBytes(CInt(stream.Length))
                     IO.File.WriteAllBytes(My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex", buffer)
 
                     Dim UnzippedLocation As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\serial.prilanex"
