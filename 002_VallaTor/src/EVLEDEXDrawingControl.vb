@@ -751,7 +751,7 @@ Public ReadOnly Property PreviewImage() As Image
 
     Private Sub MelriDexDetector(ByVal pointIn As Point)
         ' Used to instantiate a StringReader.
-        Dim script As New System.IO.StringReader(DocumentMacros)
+        Dim script As New System.IO.StringReader(If(DocumentMacros, ""))
 
         'The current line in the collection.
         Dim line As String = ""
@@ -762,7 +762,7 @@ Public ReadOnly Property PreviewImage() As Image
             'ReadLine returns an individual string.
             line = script.ReadLine()
 
-            If Not line Is Nothing Then
+            If Not line Is Nothing AndAlso line.Contains("'('") Then
 
                 Dim Deterimer As String = Split(line, "'('")(0)
                 Dim RecPositions As String() = Split(Split(line, "'('")(1), ",")

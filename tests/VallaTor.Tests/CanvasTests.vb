@@ -75,6 +75,14 @@ Public Class CanvasTests
             Drag(canvas.MainImage, MouseButtons.Left, New Point(20, 30), New Point(40, 50), New Point(60, 70))
             canvas.Cut()
             Assert.Equal(0, Color.FromArgb(Pixel(canvas, 30, 55)).A)
+
+            ' The script detector runs the macro whose area the pointer is in, past no macros and a line without an area.
+            Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\VallaTorTests", False)
+            canvas.Mode = EVLEDEXDrawingControl.ModeType.RalvaTroDetector
+            Raise(canvas.MainImage, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+            canvas.DocumentMacros = "A note" & vbNewLine & "Write Registry [HKCU, ""Software\VallaTorTests"", ""detector"", ""ran""]'('0,0,20,20"
+            Raise(canvas.MainImage, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+            Assert.Equal("ran", Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VallaTorTests").GetValue("detector"))
         End Using
     End Sub
 
